@@ -1,0 +1,262 @@
+Option Strict Off
+Option Explicit On
+
+Imports PdfGuiDT.MainModule
+
+Friend Class FolderPropertiesForm
+	Inherits System.Windows.Forms.Form
+	
+	Private Sub btnCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnCancel.Click
+		Me.Close()
+	End Sub
+	
+	Private Sub btnDestBrowse_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnDestBrowse.Click
+        Dim szBrowsed, szExtensions As String
+        Dim i As Short
+        Dim selDefaultFileFormat As clsCVFileFormat
+
+        szExtensions = TrimWhitespace(txtDestPath.Text) 'used to determine what the current extension is.
+
+        ' File or folder mode is read from the caption that SetFormProperties sets; a caption
+        ' containing "file" in any case selects the file dialog, and anything else selects the
+        ' folder browser.
+        If InStr(1, Me.Text, "file", CompareMethod.Text) > 0 Then
+
+            If UISettings.operationType = PdfGUIConstants.OperationTypeSpecifier.ACTION_DECOMPRESS Then
+                FileDialog.Filter = My.Resources.S_FTYPE_TIFF_FILES & "|*.tif;*.tiff"
+                ' Starts at 2, so the first Formats entry gets no filter entry of its own; the
+                ' TIFF entry written above leads the list.
+                For i = 2 To DecompressionFormats.Formats.Count
+                    selDefaultFileFormat = DecompressionFormats.Formats(i)
+                    FileDialog.Filter = FileDialog.Filter & "|" & selDefaultFileFormat.displayName & _
+                        " files|*." & selDefaultFileFormat.extension
+                Next i
+                MainModule.ChangeFileExtension(szExtensions, "tif", True)
+                FileDialog.DefaultExt = ".tif"
+
+            ElseIf UISettings.operationType = PdfGUIConstants.OperationTypeSpecifier.ACTION_COMPRESS Then
+                FileDialog.Filter = My.Resources.S_FTYPE_PDF_FILES & "|*.pdf"
+                MainModule.ChangeFileExtension(szExtensions, "pdf", True)
+                FileDialog.DefaultExt = ".pdf"
+            End If
+
+            ' Unlike the source dialog, the destination may be a file that does not exist yet, but
+            ' its folder must exist.
+            FileDialog.CheckFileExists = False
+            FileDialog.CheckPathExists = True
+            FileDialog.FileName = szExtensions
+            ' Any error from here to the end of the Sub jumps to ExitSub, leaving txtDestPath as
+            ' it was.
+            On Error GoTo ExitSub
+            FileDialog.ShowDialog()
+            txtDestPath.Text = GetUNCPath(FileDialog.FileName)
+ExitSub:
+        Else
+            szBrowsed = BrowseDirectoriesOnly.BrowseForFolder(Me, My.Resources.S_SELECT_A_FOLDER, txtDestPath.Text)
+            If Len(szBrowsed) > 0 Then
+                txtDestPath.Text = szBrowsed
+                ' Strips one trailing backslash, so "D:\Out\" becomes "D:\Out", and a drive root
+                ' "C:\" becomes "C:".
+                If Strings.Right(txtDestPath.Text, 1) = "\" Then txtDestPath.Text = Strings.Left(txtDestPath.Text, Len(txtDestPath.Text) - 1)
+                txtDestPath.Text = GetUNCPath(txtDestPath.Text)
+            End If
+        End If
+	End Sub
+	
+	Private Sub btnOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnOK.Click
+        Dim dummy As Short
+
+        ' Trimming first makes a path of only spaces count as blank, and the trimmed text is what
+        ' gets passed back.
+        txtSrcPath.Text = Trim(txtSrcPath.Text)
+        txtDestPath.Text = Trim(txtDestPath.Text)
+
+        If Len(txtSrcPath.Text) = 0 Then
+            MsgBox(My.Resources.S_SOURCE_PATH_CANNOT_BE_BLANK, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, My.Resources.S_INPUT_ERROR)
+            txtSrcPath.Focus()
+            Exit Sub
+        ElseIf Len(txtDestPath.Text) = 0 Then
+            MsgBox(My.Resources.S_DESTINATION_PATH_CANNOT_BE_BLANK, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, My.Resources.S_INPUT_ERROR)
+            txtDestPath.Focus()
+            Exit Sub
+        End If
+        ' The OK checks pick file or folder mode from the source label, not from the caption used
+        ' by the browse buttons.
+        If InStr(1, lblSource.Text, "folder", CompareMethod.Text) > 0 Then
+            If Not (System.IO.Directory.Exists(txtSrcPath.Text)) Then
+                MsgBox(My.Resources.S_SOURCE_DOES_NOT_EXIST, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, My.Resources.S_INPUT_ERROR)
+                Exit Sub
+            End If
+            If Not (System.IO.Directory.Exists(txtDestPath.Text)) Then
+                Dim Result As Short
+                Result = MsgBox(My.Resources.S_PROMPT_CREATE_DESTINATION_FOLDER, _
+                                MsgBoxStyle.Question + MsgBoxStyle.OkCancel, My.Resources.S_CREATE_NEW_FOLDER_Q)
+                If Result = MsgBoxResult.Ok Then
+                    ' A return of 0 from CreateNestedFolder is treated as failure.
+                    If CreateNestedFolder(txtDestPath.Text) = 0 Then
+                        MsgBox(My.Resources.S_COULD_NOT_CREATE_FOLDER, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, My.Resources.S_ERROR)
+                        Exit Sub
+                    End If
+                Else
+                    txtDestPath.Focus()
+                    Exit Sub
+                End If
+            End If
+        Else 'check destination
+            If Not (FileIO.FileSystem.FileExists(txtSrcPath.Text)) Then
+                MsgBox(My.Resources.S_SOURCE_FILE_DOES_NOT_EXIST, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, My.Resources.S_INPUT_ERROR)
+                Exit Sub
+            End If
+            Dim sDestinationPath As String
+            ' Only the parent folder of the output file is checked, for example "D:\out" for
+            ' "D:\out\a.pdf".
+            sDestinationPath = System.IO.Directory.GetParent(txtDestPath.Text).FullName
+            If Not (System.IO.Directory.Exists(sDestinationPath)) Then
+                Dim Result As Short
+                Result = MsgBox(My.Resources.S_PROMPT_CREATE_DESTINATION_FOLDER, _
+                                                    MsgBoxStyle.Question + MsgBoxStyle.OkCancel, My.Resources.S_CREATE_NEW_FOLDER_Q)
+                If Result = MsgBoxResult.Ok Then
+                    ' Here the return value is ignored, and success is judged by whether the
+                    ' folder now exists.
+                    CreateNestedFolder(sDestinationPath)
+                    If Not (System.IO.Directory.Exists(sDestinationPath)) Then
+                        MsgBox(My.Resources.S_COULD_NOT_CREATE_FOLDER, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, My.Resources.S_ERROR)
+                        Exit Sub
+                    End If
+                Else
+                    txtDestPath.Focus()
+                    Exit Sub
+                End If
+            End If
+            If UISettings.operationType = PdfGUIConstants.OperationTypeSpecifier.ACTION_COMPRESS Then
+                ' Only the last four characters are compared, lowercased, so "A.PDF" passes.
+                If LCase(Strings.Right(txtDestPath.Text, 4)) <> ".pdf" Then
+                    MsgBox(My.Resources.S_INVALID_DESTINATION_FILE_TYPE, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, My.Resources.S_INPUT_ERROR)
+                    txtDestPath.Focus()
+                    Exit Sub
+                End If
+            ElseIf UISettings.operationType = PdfGUIConstants.OperationTypeSpecifier.ACTION_DECOMPRESS Then
+
+                Dim bIsOK As Boolean, sExt As String
+                bIsOK = False
+                For dummy = 1 To DecompressionFormats.Formats.Count
+                    sExt = "." & DecompressionFormats.Formats.Item(dummy).extension
+                    ' Only the last four characters are compared, so a Formats extension can match
+                    ' only if it has three letters, for example ".tif".
+                    If (LCase(Strings.Right(txtDestPath.Text, 4)) = sExt) Then
+                        bIsOK = True
+                        Exit For
+                    End If
+                Next dummy
+                ' Adds the longer or alternate spellings that the four-character loop above cannot
+                ' match.
+                If LCase(Strings.Right(txtDestPath.Text, 5)) = ".tiff" Or LCase(Strings.Right(txtDestPath.Text, 4)) = ".jpe" Or LCase(Strings.Right(txtDestPath.Text, 5)) = ".jpeg" Then bIsOK = True
+
+                If bIsOK = False Then
+                    MsgBox(My.Resources.S_INVALID_DESTINATION_FILE_TYPE, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, My.Resources.S_INPUT_ERROR)
+                    txtDestPath.Focus()
+                    Exit Sub
+                End If
+            End If
+        End If
+
+        ' Only watched-folder jobs reject matching paths, and the comparison is an exact,
+        ' case-sensitive string match.
+        If (UISettings.jobType = PdfGUIConstants.JobTypeSpecifier.JT_WATCHED_FOLDER) And (txtSrcPath.Text = txtDestPath.Text) Then
+            MsgBox(My.Resources.S_SOURCE_AND_DESTINATION_SAME, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, My.Resources.S_INPUT_ERROR)
+            txtDestPath.Focus()
+            Exit Sub
+        End If
+
+        ' Results go straight into frmExplorer's text boxes; Cancel closes without writing them.
+        frmExplorer.txtSrcPath.Text = txtSrcPath.Text
+        frmExplorer.txtDestPath.Text = txtDestPath.Text
+
+        Me.Close()
+
+    End Sub
+
+    ''' <summary>
+    ''' File mode is chosen only when the source is an existing file, so an empty or missing path
+    ''' gives folder mode. Call this after filling txtSrcPath and before the browse buttons are
+    ''' used.
+    ''' </summary>
+    Public Sub SetFormProperties()
+
+        If Microsoft.VisualBasic.FileIO.FileSystem.FileExists(txtSrcPath.Text) Then
+            'Set as file
+            lblSource.Text = My.Resources.S_SOURCE_FILE
+            lblDestination.Text = My.Resources.S_DESTINATION_FILE
+            Me.Text = My.Resources.S_FILE_PROPERTIES
+        Else
+            'Set as folder
+            lblSource.Text = My.Resources.S_SOURCE_FOLDER
+            lblDestination.Text = My.Resources.S_DESTINATION_FOLDER
+            Me.Text = My.Resources.S_FOLDER_PROPERTIES
+        End If
+
+    End Sub
+
+	Private Sub btnSrcBrowse_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnSrcBrowse.Click
+        Dim sBrowseFolder, sCurrentDestExt As String
+        Dim selDefaultFileFormat As clsCVFileFormat
+        Dim sFilter As String
+        Dim bFileExists As Boolean
+
+        If InStr(1, Me.Text, "file", CompareMethod.Text) > 0 Then
+            If (UISettings.operationType = PdfGUIConstants.OperationTypeSpecifier.ACTION_COMPRESS) Then
+                FileDialog.Filter = My.Resources.S_FTYPE_IMAGE_FILES & "|*.tif;*.tiff;*.pdf;*.jpg;*.bmp"
+                sFilter = My.Resources.S_FTYPE_IMAGE_FILES & "|"
+                Dim i As Short
+                For i = 1 To CompressionFormats.Formats.Count
+                    selDefaultFileFormat = CompressionFormats.Formats.Item(i)
+                    sFilter = sFilter & "*." & selDefaultFileFormat.extension & ";"
+                Next i
+                ' Drops the trailing ";"; if there are no formats, it drops the "|" instead.
+                sFilter = Strings.Left(sFilter, Len(sFilter) - 1)
+                For i = 1 To CompressionFormats.Formats.Count
+                    selDefaultFileFormat = CompressionFormats.Formats.Item(i)
+                    FileDialog.Filter = FileDialog.Filter & "|" & selDefaultFileFormat.displayName & _
+                        " files|*." & selDefaultFileFormat.extension
+                Next i
+                FileDialog.Filter = FileDialog.Filter & "|All Files|*.*"
+            ElseIf (UISettings.operationType = PdfGUIConstants.OperationTypeSpecifier.ACTION_DECOMPRESS) Then
+                FileDialog.Filter = My.Resources.S_FTYPE_PDF_FILES & "|*.pdf"
+                FileDialog.DefaultExt = ".pdf"
+            End If
+            ' The source must be an existing file, unlike the destination.
+            FileDialog.CheckFileExists = True
+            FileDialog.Multiselect = False
+            FileDialog.FileName = TrimWhitespace(txtSrcPath.Text)
+            On Error GoTo ExitSub
+            FileDialog.ShowDialog()
+            ' Fills in the paths only when the chosen name exists as a file.
+            If FileIO.FileSystem.FileExists(FileDialog.FileName) Then
+                txtSrcPath.Text = GetUNCPath(FileDialog.FileName)
+                sCurrentDestExt = txtSrcPath.Text
+                If (UISettings.operationType = PdfGUIConstants.OperationTypeSpecifier.ACTION_COMPRESS) Then
+                    bFileExists = MainModule.ChangeFileExtension(sCurrentDestExt, "pdf", True)
+                Else
+                    bFileExists = MainModule.ChangeFileExtension(sCurrentDestExt, "tif", True)
+                End If
+                If (bFileExists) Then txtDestPath.Text = GetUNCPath(sCurrentDestExt)
+            End If
+
+ExitSub:
+        Else
+            sBrowseFolder = BrowseDirectoriesOnly.BrowseForFolder(Me, My.Resources.S_SELECT_A_FOLDER, txtSrcPath.Text)
+            If Len(sBrowseFolder) > 0 Then
+                txtSrcPath.Text = sBrowseFolder
+                If Strings.Right(txtSrcPath.Text, 1) = "\" Then txtSrcPath.Text = Strings.Left(txtSrcPath.Text, Len(txtSrcPath.Text) - 1)
+                txtSrcPath.Text = GetUNCPath(txtSrcPath.Text)
+            End If
+        End If
+    End Sub
+	
+	Private Sub frmFolderProperties_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+        FileDialog.ShowReadOnly = False
+        ' Puts the process's current directory back after each dialog, so relative paths used
+        ' elsewhere keep their meaning.
+        FileDialog.RestoreDirectory = True
+    End Sub
+End Class

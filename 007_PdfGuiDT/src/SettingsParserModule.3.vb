@@ -1,0 +1,381 @@
+Option Strict Off
+Option Explicit On
+
+Imports PdfGUIConstants
+
+Partial Module SettingsParserModule
+
+    ''' <summary>
+    ''' Returns the direct child of parnt whose text equals label, or the first child when label is
+    ''' empty; Nothing when parnt is Nothing, has no children, or nothing matches.
+    ''' </summary>
+    Private Function ChooseTreeChild(ByRef label As String, ByRef tree As TreeNodeCollection, ByRef parnt As TreeNode) As TreeNode
+
+        Dim fFound As Boolean
+        Dim i As Short
+
+        If parnt Is Nothing Then
+            ChooseTreeChild = Nothing
+            Exit Function
+        End If
+
+        fFound = False
+        With parnt
+            ChooseTreeChild = .FirstNode
+
+            For i = 1 To parnt.GetNodeCount(False)
+
+                ' if label is an empty string (""), choose the first available child label
+                If label = "" Then
+                    fFound = True
+                    Exit For
+                End If
+
+                If ChooseTreeChild.Text = label Then
+                    fFound = True
+                    Exit For
+                End If
+
+                ' Staying on the last node keeps ChooseTreeChild non-Nothing for the remaining
+                ' passes, since the loop runs once per child.
+                If ChooseTreeChild Is ChooseTreeChild.Parent.LastNode Then
+                    'don't try to increment past the last node
+                Else
+                    ChooseTreeChild = ChooseTreeChild.NextNode
+                End If
+            Next i
+
+        End With
+
+        If fFound Then
+            Exit Function
+        Else
+            ChooseTreeChild = Nothing
+            Exit Function
+        End If
+
+    End Function
+
+    ''' <summary>
+    ''' Searches only the siblings after curnod, so curnod itself never matches; an empty label
+    ''' returns the very next sibling, and Nothing comes back when curnod is the last child.
+    ''' </summary>
+    Private Function ChooseNextSibling(ByRef label As String, ByRef tree As TreeNodeCollection, ByRef curnod As TreeNode) As TreeNode
+
+        Dim fFound As Boolean
+        Dim nodTmp As TreeNode
+
+        If curnod Is Nothing Then
+            ChooseNextSibling = Nothing
+            Exit Function
+        End If
+
+        fFound = False
+        nodTmp = curnod
+        With curnod
+            Do While Not (nodTmp Is .Parent.LastNode)
+                nodTmp = nodTmp.NextNode
+
+                If label = "" Then
+                    fFound = True
+                    Exit Do
+                End If
+
+                If nodTmp.Text = label Then
+                    fFound = True
+                    Exit Do
+                End If
+            Loop
+
+        End With
+
+        If fFound Then
+            ChooseNextSibling = nodTmp
+            Exit Function
+        Else
+            ChooseNextSibling = Nothing
+            Exit Function
+        End If
+
+    End Function
+
+    ''' <summary>
+    ''' A value is stored as the single text child of its tag node, so this returns that
+    ''' grandchild's text; "" when curnod is Nothing, the tag is absent or has no value.
+    ''' </summary>
+    Private Function GetTreeValue(ByRef tagname As String, ByRef tree As TreeNodeCollection, ByRef curnod As TreeNode) As String
+
+        Dim fFound As Boolean
+        Dim tmpnod As TreeNode
+        Dim i As Short
+
+        If curnod Is Nothing Then
+            GetTreeValue = ""
+            Exit Function
+        End If
+
+        fFound = False
+
+        With curnod
+            tmpnod = .FirstNode
+
+            For i = 1 To curnod.GetNodeCount(False)
+                If tmpnod.Text = tagname Then
+                    fFound = True
+                    Exit For
+                End If
+
+                If tmpnod Is curnod.LastNode Then
+                    'don't try to increment past the last node
+                Else
+                    tmpnod = tmpnod.NextNode
+                End If
+            Next i
+
+            If Not fFound Then
+                GetTreeValue = ""
+                Exit Function
+            End If
+
+            If tmpnod.FirstNode Is Nothing Then
+                GetTreeValue = ""
+                Exit Function
+            Else
+                GetTreeValue = tmpnod.FirstNode.Text
+                Exit Function
+            End If
+
+        End With
+
+    End Function
+
+    Public Sub SaveGUIOptions(ByRef fname As String)
+        On Error GoTo Err_SaveJobProperties
+        Dim fout As System.IO.StreamWriter
+        Dim cur_node As TreeNode
+        Dim cur_val As String
+        Dim tvTemp As TreeNodeCollection
+        Dim blnWriteSuccess As Boolean
+        Dim tmpStr As String
+        Dim tmpVal As String
+
+
+        fout = New System.IO.StreamWriter(fname)
+
+
+        ' The settings tree control is the working tree for both saving and loading, so clearing
+        ' it discards whatever was last loaded.
+        tvTemp = fMainForm.tvConfigSettings.Nodes
+        tvTemp.Clear()
+        cur_node = tvTemp.Add("root")
+
+        ' ----------------- Program Config Settings ------------------- '
+
+        tmpStr = "config" : BeginXMLTreeGroup(tmpStr, tvTemp, cur_node)
+
+        ' program settings
+        tmpStr = "program" : BeginXMLTreeGroup(tmpStr, tvTemp, cur_node)
+
+        ' startup options
+        tmpStr = "startup" : BeginXMLTreeGroup(tmpStr, tvTemp, cur_node)
+        If UISettings.startupGUIMode = StartupModeSpecifier.STARTMODE_QUICKRUN Then
+            tmpVal = "quickrun"
+        ElseIf UISettings.startupGUIMode = StartupModeSpecifier.STARTMODE_FULL_GUI Then
+            tmpVal = "fullgui"
+        Else
+            ' Any mode other than quickrun or full GUI is saved as "choose", which LoadGUIOptions
+            ' reads back as STARTMODE_CHOOSE.
+            tmpVal = "choose"
+        End If
+        tmpStr = "guimode" : AddXMLTreeValue(tmpStr, tmpVal, tvTemp, cur_node)
+        tmpStr = "startup" : EndXMLTreeGroup(tmpStr, tvTemp, cur_node)
+
+        ' show existing watched folders on startup?
+        tmpStr = "watchedfolders" : BeginXMLTreeGroup(tmpStr, tvTemp, cur_node)
+        ' LCase of a Boolean gives "true" or "false", which CBool accepts on reload.
+        tmpStr = "showexisting" : AddXMLTreeValue(tmpStr, LCase(UISettings.showExistingWatchedFolders), tvTemp, cur_node)
+        tmpStr = "watchedfolders" : EndXMLTreeGroup(tmpStr, tvTemp, cur_node)
+
+        ' notices
+        tmpStr = "notices" : BeginXMLTreeGroup(tmpStr, tvTemp, cur_node)
+        tmpStr = "streammerge" : AddXMLTreeValue(tmpStr, LCase(UISettings.warnOnStreamMerge), tvTemp, cur_node)
+        tmpStr = "notices" : EndXMLTreeGroup(tmpStr, tvTemp, cur_node)
+
+        ' options which will be saved from job to job
+        tmpStr = "stickyoptions" : BeginXMLTreeGroup(tmpStr, tvTemp, cur_node)
+        tmpStr = "autosave" : AddXMLTreeValue(tmpStr, LCase(StickyOptions.autoSave), tvTemp, cur_node)
+        tmpStr = "compression" : AddXMLTreeValue(tmpStr, LCase(StickyOptions.saveCompressionOptions), tvTemp, cur_node)
+        tmpStr = "docfeatures" : AddXMLTreeValue(tmpStr, LCase(StickyOptions.saveDocFeatures), tvTemp, cur_node)
+        tmpStr = "annotations" : AddXMLTreeValue(tmpStr, LCase(StickyOptions.saveAnnotations), tvTemp, cur_node)
+        tmpStr = "security" : AddXMLTreeValue(tmpStr, LCase(StickyOptions.saveSecuritySettings), tvTemp, cur_node)
+        tmpStr = "doclist" : AddXMLTreeValue(tmpStr, LCase(StickyOptions.saveDocList), tvTemp, cur_node)
+        tmpStr = "logging" : AddXMLTreeValue(tmpStr, LCase(StickyOptions.saveLoggingOptions), tvTemp, cur_node)
+        tmpStr = "uisettings" : AddXMLTreeValue(tmpStr, LCase(StickyOptions.saveUIOptions), tvTemp, cur_node)
+        tmpStr = "stickyoptions" : EndXMLTreeGroup(tmpStr, tvTemp, cur_node)
+
+        ' end program node
+        tmpStr = "program" : EndXMLTreeGroup(tmpStr, tvTemp, cur_node)
+        ' end config node
+        tmpStr = "config" : EndXMLTreeGroup(tmpStr, tvTemp, cur_node)
+
+
+        blnWriteSuccess = WriteChildrenToXMLFile(0, cur_node, fout)
+
+        ' Closed before the result is checked, so a False result still releases the file; any
+        ' error or failed write ends the sub with nothing reported to the caller.
+        fout.Close()
+
+        If Not blnWriteSuccess Then
+            GoTo Err_SaveJobProperties
+        End If
+
+        Exit Sub
+
+Err_SaveJobProperties:
+
+    End Sub
+
+    Public Sub LoadGUIOptions(ByRef fname As String)
+
+        On Error GoTo Err_LoadJobProperties
+
+        Dim tmpNod As TreeNode
+        Dim node_program As TreeNode
+        Dim node_startup As TreeNode
+        Dim node_filesizes As TreeNode
+        Dim tmpStr As String
+
+        ' A missing file is not an error: defaults are applied and nothing is deleted.
+        If Not FileIO.FileSystem.FileExists(fname) Then
+            SetGuiOptionDefaults()
+            Exit Sub
+        End If
+
+        With fMainForm.tvConfigSettings.Nodes
+            .Clear()
+            ReadXMLFile(fname, fMainForm.tvConfigSettings.Nodes)
+            ' Item(0) raises when nothing was read, which also sends control to the handler.
+            tmpNod = .Item(0).FirstNode
+
+            ' node should be a config node
+            If tmpNod.Text <> "config" Then
+                GoTo Err_LoadJobProperties
+            End If
+
+            ' get default startup mode
+            tmpStr = "program" : node_program = ChooseTreeChild(tmpStr, fMainForm.tvConfigSettings.Nodes, tmpNod)
+            ' If program or startup is missing, these lookups give Nothing, GetTreeValue returns
+            ' "" and the mode falls to choose; the .Parent step below then raises and lands in the
+            ' handler.
+            tmpStr = "startup" : node_startup = ChooseTreeChild(tmpStr, fMainForm.tvConfigSettings.Nodes, node_program)
+            tmpStr = "guimode" : tmpStr = LCase(GetTreeValue(tmpStr, fMainForm.tvConfigSettings.Nodes, node_startup))
+            If tmpStr = "quickrun" Then
+                UISettings.startupGUIMode = StartupModeSpecifier.STARTMODE_QUICKRUN
+                UISettings.useQuickRun = True
+            ElseIf tmpStr = "fullgui" Then
+                UISettings.startupGUIMode = StartupModeSpecifier.STARTMODE_FULL_GUI
+                UISettings.useQuickRun = False
+            Else
+                UISettings.startupGUIMode = StartupModeSpecifier.STARTMODE_CHOOSE
+                UISettings.useQuickRun = False
+            End If
+            ' Steps back to the program node, the parent for the watchedfolders and notices
+            ' lookups.
+            node_startup = node_startup.Parent
+
+            ' get whether we should show existing watched folders or not
+            tmpStr = "watchedfolders"
+            ' watchedfolders is optional: when absent, showExistingWatchedFolders keeps its
+            ' current value and the file is still accepted.
+            If Not ChooseTreeChild(tmpStr, fMainForm.tvConfigSettings.Nodes, node_startup) Is Nothing Then
+                tmpStr = "watchedfolders" : node_startup = ChooseTreeChild(tmpStr, fMainForm.tvConfigSettings.Nodes, node_startup)
+                With UISettings
+                    tmpStr = "showexisting" : .showExistingWatchedFolders = CBool(GetTreeValue(tmpStr, fMainForm.tvConfigSettings.Nodes, node_startup))
+                End With
+                node_startup = node_startup.Parent
+            End If
+
+            ' get notice options
+            tmpStr = "notices" : node_startup = ChooseTreeChild(tmpStr, fMainForm.tvConfigSettings.Nodes, node_startup)
+            With UISettings
+                ' Unlike watchedfolders, a missing notices group or value gives "", and CBool("")
+                ' raises, so the whole file is deleted and defaults are restored.
+                tmpStr = "streammerge" : .warnOnStreamMerge = CBool(GetTreeValue(tmpStr, fMainForm.tvConfigSettings.Nodes, node_startup))
+            End With
+            node_startup = node_startup.Parent
+
+            ' get sticky value options
+            tmpStr = "stickyoptions" : node_startup = ChooseTreeChild(tmpStr, fMainForm.tvConfigSettings.Nodes, node_program)
+            With StickyOptions
+                ' Each sticky value must be present and read as a Boolean; a missing or
+                ' non-Boolean value raises and resets everything to defaults, including values
+                ' already read above.
+                tmpStr = "autosave" : .autoSave = CBool(GetTreeValue(tmpStr, fMainForm.tvConfigSettings.Nodes, node_startup))
+                tmpStr = "compression" : .saveCompressionOptions = CBool(GetTreeValue(tmpStr, fMainForm.tvConfigSettings.Nodes, node_startup))
+                tmpStr = "docfeatures" : .saveDocFeatures = CBool(GetTreeValue(tmpStr, fMainForm.tvConfigSettings.Nodes, node_startup))
+                tmpStr = "annotations" : .saveAnnotations = CBool(GetTreeValue(tmpStr, fMainForm.tvConfigSettings.Nodes, node_startup))
+                tmpStr = "security" : .saveSecuritySettings = CBool(GetTreeValue(tmpStr, fMainForm.tvConfigSettings.Nodes, node_startup))
+                tmpStr = "doclist" : .saveDocList = CBool(GetTreeValue(tmpStr, fMainForm.tvConfigSettings.Nodes, node_startup))
+                tmpStr = "logging" : .saveLoggingOptions = CBool(GetTreeValue(tmpStr, fMainForm.tvConfigSettings.Nodes, node_startup))
+                tmpStr = "uisettings" : .saveUIOptions = CBool(GetTreeValue(tmpStr, fMainForm.tvConfigSettings.Nodes, node_startup))
+            End With
+            node_startup = node_startup.Parent
+
+            ' Two steps up: stickyoptions, then program, then config. The text check confirms the
+            ' file had the expected nesting.
+            node_startup = node_startup.Parent
+
+            If node_startup.Text <> "config" Then
+                GoTo Err_LoadJobProperties
+            End If
+
+        End With
+
+        Exit Sub
+
+Err_LoadJobProperties:
+        ' ------------------------------------------------------------------- '
+        ' ------------------- Error parsing config.xml -------------------- '
+        ' ------------------------------------------------------------------- '
+        ' do the best we can to restore the settings to defaults
+        If FileIO.FileSystem.FileExists(fname) Then Kill(fname)
+        ' The file is deleted first so the next load finds no file and goes straight to defaults.
+        SetGuiOptionDefaults()
+        Exit Sub
+
+    End Sub
+
+    ''' <summary>
+    ''' Removes and returns the leading field of s up to the first delimiter, shortening s in place.
+    ''' With the default space, s is trimmed and the rest left-trimmed, so runs of spaces count as
+    ''' one: "  -q  file.pdf" returns "-q" and leaves "file.pdf".
+    ''' </summary>
+    Public Function PopStringParameter(ByRef s As String, Optional ByRef delimiter As String = " ") As String
+        'parses off a space delimited string from the string argument
+        Dim l As Short
+
+        If delimiter = " " Then s = Trim(s)
+        l = InStr(1, s, delimiter)
+        ' No delimiter left: the whole remainder is the last field and s becomes empty; an empty s
+        ' returns "".
+        If l = 0 Then
+            PopStringParameter = s
+            s = ""
+            Exit Function
+        End If
+        ' Reached only for other delimiters, since a trimmed s cannot start with a space; yields
+        ' an empty field, so "a,,b" gives "a", "", "b".
+        If l = 1 Then
+            PopStringParameter = ""
+            s = Mid(s, l + 1)
+            If delimiter = " " Then s = LTrim(s)
+            Exit Function
+        End If
+
+        PopStringParameter = Mid(s, 1, l - 1)
+        s = Mid(s, l + 1)
+        If delimiter = " " Then s = LTrim(s)
+
+    End Function
+
+End Module
