@@ -96,7 +96,7 @@ namespace SolneLin
 
 		public unsafe bool Prev()
 		{
-			return pAPI->Next();
+			return pAPI->Prev();
 		}
 
 		public unsafe bool GoToPage(int iPageNumber)
