@@ -154,7 +154,7 @@ Module HelperFunctions
         Else
             strTmp = QueryValue(HKEY_LOCAL_MACHINE, strMainRegKey, "LastCompOptions")
         End If
-        If Not strTmp Is Nothing Then
+        If strTmp <> "" Then
             tCompOptions = strTmp
         End If
 
@@ -273,7 +273,7 @@ Module HelperFunctions
         tCompOptions = "" 'for now all decompression options are default values
 
         strTmp = QueryValue(HKEY_LOCAL_MACHINE, strMainRegKey, "LastDecompOptions")
-        If Not strTmp Is Nothing Then
+        If strTmp <> "" Then
             tCompOptions = strTmp
         End If
 

@@ -3,6 +3,6 @@ Option Explicit On
 ''' <summary>
 ''' Layout and content come entirely from the designer-generated partial class.
 ''' </summary>
-Friend Class AboutForm
+Partial Friend Class AboutForm
 	Inherits System.Windows.Forms.Form
 End Class

@@ -7,6 +7,7 @@ Friend Class AboutForm
 
 		'This call is required by the Windows Form Designer.
 		InitializeComponent()
+		InitializeVersionComponent()
 	End Sub
 
 #Region "Upgrade Support "

@@ -74,7 +74,62 @@ Partial Friend Class AnnotationsForm
 			' A new watermark starts at 10 percent, which ApplyOptions would store as 0.1.
 			udOpacity.Value = 10
 		End If
+
+		LoadTextAnnotationGroup()
+		RefreshItems()
+		RefreshStampItems()
+		If FieldTypeCombo.SelectedIndex < 0 Then FieldTypeCombo.SelectedIndex = 0
 	End Sub
+
+	''' <summary>
+	''' Header and footer share one set of controls: this loads the group of the tab showing.
+	''' </summary>
+	Private Sub LoadTextAnnotationGroup()
+		Dim group As cvTextAnnotationGroup
+		Dim isHeader As Boolean = (TabControl1.SelectedIndex <> 1)
+
+		If isHeader Then group = MainModule.HeaderAnnotations Else group = MainModule.FooterAnnotations
+		AddModFrameLabel.Text = IIf(isHeader, My.Resources.S_ADD_HEADER, My.Resources.S_ADD_FOOTER)
+		OverallSettingsFrame.Text = IIf(isHeader, My.Resources.S_OVERALL_HEADER_SETTINGS, My.Resources.S_OVERALL_FOOTER_SETTINGS)
+		HeaderFrame.Text = IIf(isHeader, My.Resources.S_HEADER_LIST, My.Resources.S_FOOTER_LIST)
+		lblTopBottom.Text = IIf(isHeader, My.Resources.S_ANNOTATION_DIMENSION_TOP, My.Resources.S_ANNOTATION_DIMENSION_BOTTOM)
+		udTop.Visible = isHeader
+		udBottom.Visible = Not isHeader
+		udTop.Value = group.tMargin
+		udLeft.Value = group.lMargin
+		udRight.Value = group.rMargin
+		udBottom.Value = group.bMargin
+		If group.firstPage = 0 Or group.lastPage = 0 Then
+			optHeaderPageRange_0.Checked = True
+		Else
+			optHeaderPageRange_1.Checked = True
+			txtFirstHeaderPage.Text = CStr(group.firstPage)
+			txtLastHeaderPage.Text = CStr(group.lastPage)
+		End If
+		cbHeaderAlternation.SelectedIndex = group.alternation
+	End Sub
+
+	' The tab being left is written back before the shared controls show the other group.
+	Private Sub TabControl1_Deselecting(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TabControlCancelEventArgs) Handles TabControl1.Deselecting
+		If IsInitialized And TabControl1.SelectedIndex < 2 Then ApplyOptions()
+	End Sub
+
+	Private Sub TabControl1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabControl1.SelectedIndexChanged
+		If Not IsInitialized Or TabControl1.SelectedIndex > 1 Then Exit Sub
+		TabControl1.SelectedTab.Controls.AddRange(New System.Windows.Forms.Control() {AddModFrameLabel, OverallSettingsFrame, btnPreview, HeaderFrame})
+		LoadTextAnnotationGroup()
+		RefreshItems()
+	End Sub
+
+	Public Overrides Function CheckForm() As Boolean
+		If chkUseWatermark.CheckState = System.Windows.Forms.CheckState.Checked And Trim(txtWMFilename.Text) = "" Then
+			MsgBox(My.Resources.S_WATERMARK_MUST_SPECIFY, MsgBoxStyle.Exclamation, My.Resources.S_INPUT_ERROR)
+			TabControl1.SelectedIndex = 3
+			txtWMFilename.Focus()
+			Return False
+		End If
+		Return True
+	End Function
 
 	Public Overrides Sub ApplyOptions()
 		' Only the tab showing at the time is written back, so margins and page range for the
@@ -192,7 +247,7 @@ Partial Friend Class AnnotationsForm
 		End If
 	End Sub
 
-	Private Sub btnAddHeaderFooter_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub btnAddHeaderFooter_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnAddHeaderFooter.Click
 		Dim curAnnot As clsCVTextAnnotation
 		Dim i As Short
 		Dim response As Short
@@ -310,24 +365,95 @@ Partial Friend Class AnnotationsForm
 		RefreshItems()
 	End Sub
 
-	Public Sub btnRemoveHeader_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Public Sub btnRemoveHeader_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnRemoveHeader.Click
 		RemoveCurrentItem()
 		' RefreshItems rebuilds the lists from the collections, so the display follows the
 		' removal.
 		RefreshItems()
 	End Sub
 
+	''' <summary>
+	''' The alignment of the list marked ACTIVE by its MouseUp handler, or -1 when that list has no
+	''' selected item.
+	''' </summary>
+	Private Function ActiveAlignment() As Short
+		Dim lists() As System.Windows.Forms.ListBox = {LeftItems, CenterItems, RightItems}
+		Dim i As Short
+		For i = 0 To 2
+			If lists(i).Tag = "ACTIVE" And lists(i).SelectedIndex >= 0 Then Return i
+		Next i
+		Return -1
+	End Function
+
+	Private Function AlignedItems(ByVal alignment As PdfGUIConstants.AlignmentType) As Collection
+		Dim group As cvTextAnnotationGroup
+		If TabControl1.SelectedIndex = 0 Then group = MainModule.HeaderAnnotations Else group = MainModule.FooterAnnotations
+		If alignment = PdfGUIConstants.AlignmentType.LEFT_JUSTIFIED Then Return group.LeftItems
+		If alignment = PdfGUIConstants.AlignmentType.CENTER_JUSTIFIED Then Return group.CenterItems
+		Return group.RightItems
+	End Function
+
+	Private Function ActiveIndex(ByVal alignment As Short) As Short
+		Return New System.Windows.Forms.ListBox() {LeftItems, CenterItems, RightItems}(alignment).SelectedIndex + 1
+	End Function
+
+	Sub RemoveCurrentItem()
+		Dim alignment As Short = ActiveAlignment()
+		If alignment >= 0 Then AlignedItems(alignment).Remove(ActiveIndex(alignment))
+	End Sub
+
+	Private Sub mnuAnnotationRemove_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuAnnotationRemove.Click
+		RemoveCurrentItem()
+		RefreshItems()
+	End Sub
+
+	Private Sub mnuAnnotationProperties_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuAnnotationProperties.Click
+		Dim alignment As Short = ActiveAlignment()
+		Dim index As Short
+		Dim curAnnot As clsCVTextAnnotation
+		Dim frm As AnnotationPropertiesForm
+
+		If alignment < 0 Then Exit Sub
+		index = ActiveIndex(alignment)
+		curAnnot = AlignedItems(alignment).Item(index)
+		frm = New AnnotationPropertiesForm
+		frm.m_annot = curAnnot
+		frm.FillFields()
+		frm.Text = IIf(TabControl1.SelectedIndex = 0, My.Resources.S_HEADER_ITEM_PROPERTIES, My.Resources.S_FOOTER_ITEM_PROPERTIES)
+		frm.lblFieldTypeValue.Text = FieldTypeCombo.Items(curAnnot.annotType)
+		If curAnnot.annotType = PdfGUIConstants.AnnotationTypeSpecifier.ANNOT_DATE Or curAnnot.annotType = PdfGUIConstants.AnnotationTypeSpecifier.ANNOT_PAGENUM Then
+			frm.lblStyleLabel.Text = My.Resources.S_ANNOTATION_FORMAT_STYLE
+			frm.StyleCombo.SelectedIndex = frm.StyleCombo.Items.IndexOf(curAnnot.annotFormat)
+			frm.CustomTextBox.Visible = False
+		Else
+			frm.lblStyleLabel.Text = IIf(curAnnot.annotType = PdfGUIConstants.AnnotationTypeSpecifier.ANNOT_BATES, My.Resources.S_ANNOTATION_FORMAT_PREFIX, My.Resources.S_ANNOTATION_FORMAT_TEXT)
+			frm.CustomTextBox.Text = curAnnot.annotFormat
+			frm.StyleCombo.Visible = False
+		End If
+		frm.FontCombo.SelectedIndex = frm.FontCombo.Items.IndexOf(curAnnot.fontName)
+		frm.FontSizeCombo.Text = CStr(curAnnot.fontSize)
+		frm.picColor.BackColor = System.Drawing.ColorTranslator.FromOle(curAnnot.color)
+		frm.AlignmentCombo.SelectedIndex = curAnnot.alignment
+		frm.ShowDialog()
+		' A new alignment moves the item to the list of that alignment.
+		If curAnnot.alignment <> alignment And curAnnot.alignment >= 0 Then
+			AlignedItems(alignment).Remove(index)
+			AlignedItems(curAnnot.alignment).Add(curAnnot)
+			RefreshItems()
+		End If
+	End Sub
+
 	Private Sub btnRemoveHeader_Enter(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
 		mnuAnnotationRemove_Click(eventSender, eventArgs)
 	End Sub
 
-	Private Sub CenterItems_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub CenterItems_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CenterItems.Leave
 		' The Remove button stays enabled only when focus moves to the button itself. Otherwise
 		' leaving the list would disable it before its click registers.
 		If Not btnRemoveHeader.Focused Then btnRemoveHeader.Enabled = False
 	End Sub
 
-	Private Sub CenterItems_MouseUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub CenterItems_MouseUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles CenterItems.MouseUp
 		' WinForms mouse button flags sit 20 bits up. Dividing by &H100000 gives the VB6 values:
 		' Left &H100000 becomes 1 and Right &H200000 becomes 2.
 		Dim Button As Short = CShort(eventArgs.Button \ &H100000)
@@ -358,7 +484,7 @@ Partial Friend Class AnnotationsForm
 		End If
 	End Sub
 
-	Private Sub ColorButton_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub ColorButton_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ColorButton.Click
 		' The result of ShowDialog is ignored. On Cancel the dialog's Color still holds the last
 		' accepted colour, so the swatch keeps that value.
 		ColorDialog1.ShowDialog()
@@ -366,7 +492,7 @@ Partial Friend Class AnnotationsForm
 		btnAddHeaderFooter.Focus()
 	End Sub
 
-	Private Sub FieldTypeCombo_SelectedIndexChanged(ByVal eventSnder As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub FieldTypeCombo_SelectedIndexChanged(ByVal eventSnder As System.Object, ByVal eventArgs As System.EventArgs) Handles FieldTypeCombo.SelectedIndexChanged
 		Dim i As Short
 		' Skip this handler while the form is still being filled during setup.
 		If Not IsInitialized Then Exit Sub
@@ -388,9 +514,7 @@ Partial Friend Class AnnotationsForm
 			Me.lblBatesStart.Visible = False
 			Me.txtBatesStart.Visible = False
 			Me.StyleCombo.Items.Clear()
-			' Page number styles are fixed at five entries, so pageStyleList must hold at least
-			' indexes 0 to 4.
-			For i = 0 To 4
+			For i = 0 To UBound(pageStyleList)
 				Me.StyleCombo.Items.Add(pageStyleList(i))
 			Next i
 			StyleCombo.SelectedIndex = 0
@@ -430,11 +554,11 @@ Partial Friend Class AnnotationsForm
 		End If
 	End Sub
 
-	Private Sub LeftItems_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub LeftItems_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles LeftItems.Leave
 		If Not btnRemoveHeader.Focused Then btnRemoveHeader.Enabled = False
 	End Sub
 
-	Private Sub LeftItems_MouseUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub LeftItems_MouseUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles LeftItems.MouseUp
 		Dim Button As Short = CShort(eventArgs.Button \ &H100000)
 		Dim Shift As Short = CShort(Control.ModifierKeys \ &H10000)
 		Dim X As Single = VB6.PixelsToTwipsX(eventArgs.X)
@@ -455,11 +579,11 @@ Partial Friend Class AnnotationsForm
 		End If
 	End Sub
 
-	Private Sub RightItems_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub RightItems_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles RightItems.Leave
 		If Not btnRemoveHeader.Focused Then btnRemoveHeader.Enabled = False
 	End Sub
 
-	Private Sub RightItems_MouseUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub RightItems_MouseUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles RightItems.MouseUp
 		Dim Button As Short = CShort(eventArgs.Button \ &H100000)
 		Dim Shift As Short = CShort(Control.ModifierKeys \ &H10000)
 		Dim X As Single = VB6.PixelsToTwipsX(eventArgs.X)

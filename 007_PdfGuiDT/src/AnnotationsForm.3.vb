@@ -124,7 +124,7 @@ Partial Friend Class AnnotationsForm
 		End Select
 	End Sub
 	
-	Private Sub btnAddStamp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub btnAddStamp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddStamp.Click
 		Dim ext As String
 		Dim Item As System.Windows.Forms.ListViewItem
 		Dim stampInfo As clsCVStampItem = New clsCVStampItem
@@ -236,7 +236,7 @@ Partial Friend Class AnnotationsForm
         ElseIf CDbl(BlueValBox_1.Text) > 255 Then 
             BlueValBox_1.Text = "255"
         End If
-        ValidateColorRange(2, 0)
+        ValidateColorRange(2, 1)
     End Sub
     
     Private Sub GreenValBox_0_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles GreenValBox_0.KeyPress
@@ -272,7 +272,7 @@ Partial Friend Class AnnotationsForm
         ElseIf CDbl(GreenValBox_1.Text) > 255 Then 
             GreenValBox_1.Text = "255"
         End If
-        ValidateColorRange(1, 0)
+        ValidateColorRange(1, 1)
     End Sub
     
     Private Sub RedValBox_0_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles RedValBox_0.KeyPress
@@ -308,7 +308,7 @@ Partial Friend Class AnnotationsForm
         ElseIf CDbl(RedValBox_1.Text) > 255 Then 
             RedValBox_1.Text = "255"
         End If
-        ValidateColorRange(0, 0)
+        ValidateColorRange(0, 1)
     End Sub
     
     Private Sub GrayValBox_0_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles GrayValBox_0.KeyPress
@@ -344,14 +344,14 @@ Partial Friend Class AnnotationsForm
         ElseIf CDbl(GrayValBox_1.Text) > 255 Then 
             GrayValBox_1.Text = "255"
         End If
-        ValidateColorRange(3, 0)
+        ValidateColorRange(3, 1)
     End Sub
     
 	''' <summary>
 	''' Both branches call the same handler because which range controls are enabled depends on the
 	''' image type as well as the masking check.
 	''' </summary>
-	Private Sub cbImageType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub cbImageType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbImageType.SelectedIndexChanged
 		
 		If Not IsInitialized Then Exit Sub
 		If cbImageType.Text = My.Resources.S_CBITEM_BITONAL Then
@@ -366,7 +366,7 @@ Partial Friend Class AnnotationsForm
 	''' This needs a selected item that is not the last one, and MouseUp enables this button only in
 	''' that case. StampItems positions are list index + 1.
 	''' </summary>
-	Private Sub btnMoveDown_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub btnMoveDown_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMoveDown.Click
 		
 		Dim sourceIndex As Short
 		Dim stampCopy As clsCVStampItem
@@ -392,7 +392,7 @@ Partial Friend Class AnnotationsForm
 	''' This needs a selected item that is not the first one, and MouseUp enables this button only
 	''' in that case.
 	''' </summary>
-	Private Sub btnMoveUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub btnMoveUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMoveUp.Click
 		
 		Dim sourceIndex As Short
 		Dim stampCopy As clsCVStampItem
@@ -412,7 +412,7 @@ Partial Friend Class AnnotationsForm
 		
 	End Sub
 	
-	Private Sub btnRemoveStamp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub btnRemoveStamp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRemoveStamp.Click
 		
 		RemoveCurrentStamp()
 		RefreshStampItems()
@@ -422,21 +422,21 @@ Partial Friend Class AnnotationsForm
 		
 	End Sub
     
-    Private Sub txtFirstStampPage_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtFirstStampPage_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtFirstStampPage.KeyPress
         If IsValidIntegerInput(e.KeyChar, txtFirstStampPage.Text, txtFirstStampPage.SelectionStart, False) = False Then
             Beep()
             e.Handled = True
         End If
     End Sub
     
-    Private Sub txtLastStampPage_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtLastStampPage_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtLastStampPage.KeyPress
         If IsValidIntegerInput(e.KeyChar, txtLastStampPage.Text, txtLastStampPage.SelectionStart, False) = False Then
             Beep()
             e.Handled = True
         End If
     End Sub
     
-	Private Sub txtFirstStampPage_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub txtFirstStampPage_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFirstStampPage.Leave
         ' The length check replaces long digit strings before CInt can overflow on them. For
         ' example, "12345678901" is numeric but becomes 1.
         If IsNumeric(txtFirstStampPage.Text) = False Or Len(txtFirstStampPage.Text) > 5 Then
@@ -445,14 +445,14 @@ Partial Friend Class AnnotationsForm
         End If
         Dim temp As Integer = CInt(txtFirstStampPage.Text)
         ' Page numbers below 1 fall back to 1.
-        If temp < 1 Or temp > 99999 Then
+        If temp < 1 Or temp > 32767 Then
             Beep()
             temp = 1
         End If
         txtFirstStampPage.Text = CStr(CShort(temp))
     End Sub
     
-    Private Sub txtLastStampPage_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtLastStampPage_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtLastStampPage.Leave
         ' An invalid last page falls back to the current first page instead of 1, so the range
         ' becomes a single page.
         If IsNumeric(txtLastStampPage.Text) = False Or Len(txtLastStampPage.Text) > 5 Then
@@ -460,7 +460,7 @@ Partial Friend Class AnnotationsForm
             txtLastStampPage.Text = txtFirstStampPage.Text
         End If
         Dim temp As Integer = CInt(txtLastStampPage.Text)
-        If temp < 1 Or temp > 99999 Then
+        If temp < 1 Or temp > 32767 Then
             Beep()
             txtLastStampPage.Text = txtFirstStampPage.Text
             temp = CInt(Val(txtFirstStampPage.Text))
@@ -553,14 +553,14 @@ Partial Friend Class AnnotationsForm
 		
 	End Sub
 	
-	Private Sub StampListView_ItemActivate(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub StampListView_ItemActivate(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StampListView.ItemActivate
 		
 		StampListView.Focus()
 		btnRemoveStamp.Enabled = True
 		
 	End Sub
 	
-	Private Sub StampListView_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+	Private Sub StampListView_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles StampListView.MouseUp
 		
 		' With no selection, every action that needs a selected stamp is turned off.
 		If StampListView.Items.Count = 0 Or StampListView.SelectedItems.Count = 0 Then
@@ -571,7 +571,7 @@ Partial Friend Class AnnotationsForm
 		End If
 		
 		If e.Button = Windows.Forms.MouseButtons.Left And StampListView.Items.Count > 0 Then
-			If StampListView.SelectedItems(0).Index < 0 Then StampListView.Items(1).Selected = True
+			If StampListView.SelectedItems(0).Index < 0 Then StampListView.Items(0).Selected = True
 			btnRemoveStamp.Enabled = True
 			' Move up is allowed only below the first row, and move down only above the last row,
 			' which the move handlers require.
@@ -587,8 +587,67 @@ Partial Friend Class AnnotationsForm
 			End If
 		End If
 		If e.Button = Windows.Forms.MouseButtons.Right Then
+			ShowStampProperties()
 		End If
 		
 	End Sub
 	
+	''' <summary>
+	''' Rebuilds the list view from StampItems, so list index i shows StampItems position i + 1.
+	''' </summary>
+	Sub RefreshStampItems()
+		Dim stampItem As clsCVStampItem
+		Dim Item As System.Windows.Forms.ListViewItem
+
+		StampListView.Items.Clear()
+		For Each stampItem In StampItems
+			Item = StampListView.Items.Add(stampItem.filename)
+			Item.SubItems.Add(VB6.GetItemString(cbImageType, stampItem.colorLevel))
+		Next stampItem
+	End Sub
+
+	' A stamp can be added once a file is named.
+	Private Sub txtStampFilename_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtStampFilename.TextChanged
+		btnAddStamp.Enabled = (Trim(txtStampFilename.Text) <> "")
+	End Sub
+
+	' Bitonal stamps may be TIFF or BMP files, other stamps JPEG files (see btnAddStamp_Click).
+	Private Sub btnBrowseStamp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowseStamp.Click
+		If cbImageType.Text = My.Resources.S_CBITEM_BITONAL Then
+			BrowseDialog.Filter = My.Resources.S_FTYPE_BITONAL & "|*.tif;*.tiff;*.bmp;*.jpg;*.jpeg"
+		Else
+			BrowseDialog.Filter = My.Resources.S_FTYPE_JPEG_FILES & "|*.jpg;*.jpeg"
+		End If
+		BrowseDialog.Title = ""
+		BrowseDialog.FileName = txtStampFilename.Text
+		If BrowseDialog.ShowDialog() = System.Windows.Forms.DialogResult.OK Then txtStampFilename.Text = BrowseDialog.FileName
+	End Sub
+
+	''' <summary>
+	''' Each chooser picks a colour and puts its red, green or blue part (or its gray level) in the
+	''' mask box beside it: btnRedChooser_1 fills RedValBox_1.
+	''' </summary>
+	Private Sub btnChooser_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRedChooser_0.Click, btnRedChooser_1.Click, btnGreenChooser_0.Click, btnGreenChooser_1.Click, btnBlueChooser_0.Click, btnBlueChooser_1.Click, btnGrayChooser_0.Click, btnGrayChooser_1.Click
+		Dim name As String = CType(sender, System.Windows.Forms.Button).Name
+		Dim valBox As System.Windows.Forms.Control = frMaskRange.Controls(Replace(Replace(name, "btn", ""), "Chooser", "ValBox"))
+		Dim rangeBnd As Short = CShort(Microsoft.VisualBasic.Right(name, 1))
+		Dim c As System.Drawing.Color
+
+		If ColorDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
+		c = ColorDialog1.Color
+		If name.StartsWith("btnRed") Then
+			valBox.Text = CStr(c.R)
+			ValidateColorRange(0, rangeBnd)
+		ElseIf name.StartsWith("btnGreen") Then
+			valBox.Text = CStr(c.G)
+			ValidateColorRange(1, rangeBnd)
+		ElseIf name.StartsWith("btnBlue") Then
+			valBox.Text = CStr(c.B)
+			ValidateColorRange(2, rangeBnd)
+		Else
+			valBox.Text = CStr(CInt(0.299 * c.R + 0.587 * c.G + 0.114 * c.B))
+			ValidateColorRange(3, rangeBnd)
+		End If
+	End Sub
+
 End Class

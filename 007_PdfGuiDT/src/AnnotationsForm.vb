@@ -5,6 +5,30 @@ Imports System.Windows.Forms
 Partial Friend Class AnnotationsForm
 	Inherits PdfCGuiPanel.PdfCGuiPanel
 	
+	Public Sub New()
+		MyBase.New()
+		' Keeps the SelectedIndexChanged handlers from running while InitializeComponent fills the
+		' combo boxes.
+		IsInitialized = False
+		InitializeComponent()
+		' The item order follows AnnotationTypeSpecifier, which btnAddHeaderFooter_Click relies on.
+		FieldTypeCombo.Items.AddRange(New Object() {My.Resources.S_DATE_STAMP, My.Resources.S_PAGESTYLE_PAGE_NUMBER, My.Resources.S_BATES_STAMP, My.Resources.S_CUSTOM_TEXT})
+		FontCombo.SelectedIndex = 0
+		FontSizeCombo.SelectedIndex = FontSizeCombo.Items.IndexOf("12")
+		AlignmentCombo.SelectedIndex = 0
+		cbImageType.SelectedIndex = 0
+		cbStampAlternation.SelectedIndex = 0
+		cbXUnits.SelectedIndex = 0
+		cbYUnits.SelectedIndex = 0
+		cbWidthUnits.SelectedIndex = 0
+		cbHeightUnits.SelectedIndex = 0
+		IsInitialized = True
+		chkMasking_CheckStateChanged(chkMasking, New System.EventArgs())
+		chkUseWatermark_CheckStateChanged(chkUseWatermark, New System.EventArgs())
+		optWMPageRange_CheckedChanged(optWMPageRange_0, New System.EventArgs())
+		txtStampFilename_TextChanged(txtStampFilename, New System.EventArgs())
+	End Sub
+
 	''' <summary>
 	''' Each control is declared WithEvents so handlers can bind to it with a Handles clause;
 	''' dropping WithEvents here breaks every such clause at compile time.
@@ -87,4 +111,68 @@ Partial Friend Class AnnotationsForm
     Public WithEvents lblWMPages1 As System.Windows.Forms.Label
     Public WithEvents lblWMPageRange As System.Windows.Forms.Label
 	Public WithEvents cbWMAlternation As System.Windows.Forms.ComboBox
+
+	Private Sub chkUseWatermark_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkUseWatermark.CheckStateChanged
+		picWMOptions.Enabled = (chkUseWatermark.CheckState = System.Windows.Forms.CheckState.Checked)
+	End Sub
+
+	Private Sub btnBrowseWM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowseWM.Click
+		BrowseDialog.Title = My.Resources.S_SELECT_WATERMARK_FILE
+		BrowseDialog.Filter = My.Resources.S_FTYPE_IMAGE_FILES & "|*.jpg;*.jpeg;*.tif;*.tiff;*.bmp;*.png"
+		BrowseDialog.FileName = txtWMFilename.Text
+		If BrowseDialog.ShowDialog() = System.Windows.Forms.DialogResult.OK Then txtWMFilename.Text = BrowseDialog.FileName
+	End Sub
+
+	' The page boxes are used only for a range of pages.
+	Private Sub optWMPageRange_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optWMPageRange_0.CheckedChanged, optWMPageRange_1.CheckedChanged
+		txtFirstWMPage.Enabled = optWMPageRange_1.Checked
+		txtLastWMPage.Enabled = optWMPageRange_1.Checked
+	End Sub
+
+	Private Sub txtFirstWMPage_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtFirstWMPage.KeyPress
+		If IsValidIntegerInput(e.KeyChar, txtFirstWMPage.Text, txtFirstWMPage.SelectionStart, False) = False Then
+			Beep()
+			e.Handled = True
+		End If
+	End Sub
+
+	Private Sub txtLastWMPage_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtLastWMPage.KeyPress
+		If IsValidIntegerInput(e.KeyChar, txtLastWMPage.Text, txtLastWMPage.SelectionStart, False) = False Then
+			Beep()
+			e.Handled = True
+		End If
+	End Sub
+
+	' Same rule as the stamp page boxes: a first page outside 1..32767 becomes 1.
+	Private Sub txtFirstWMPage_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFirstWMPage.LostFocus
+		If IsNumeric(txtFirstWMPage.Text) = False Or Len(txtFirstWMPage.Text) > 5 Then
+			Beep()
+			txtFirstWMPage.Text = 1
+		End If
+		Dim temp As Integer = CInt(txtFirstWMPage.Text)
+		If temp < 1 Or temp > 32767 Then
+			Beep()
+			temp = 1
+		End If
+		txtFirstWMPage.Text = CStr(CShort(temp))
+	End Sub
+
+	' An invalid last page falls back to the first page.
+	Private Sub txtLastWMPage_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtLastWMPage.LostFocus
+		If IsNumeric(txtLastWMPage.Text) = False Or Len(txtLastWMPage.Text) > 5 Then
+			Beep()
+			txtLastWMPage.Text = txtFirstWMPage.Text
+		End If
+		Dim temp As Integer = CInt(txtLastWMPage.Text)
+		If temp < 1 Or temp > 32767 Then
+			Beep()
+			txtLastWMPage.Text = txtFirstWMPage.Text
+			temp = CInt(Val(txtFirstWMPage.Text))
+		End If
+		txtLastWMPage.Text = CStr(CShort(temp))
+	End Sub
+
+	Private Sub lblNotSupported_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblNotSupported.Click
+
+	End Sub
 End Class

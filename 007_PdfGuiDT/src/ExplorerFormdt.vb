@@ -23,6 +23,13 @@ Friend Class ExplorerFormDT
     'Total width of left margin of the viewer image area
     Private Const ImageAreaMarginWidth As Integer = 5
 
+    ''' <summary>Left out when centring picInner, as the viewer leaves out the main window's sidebar.</summary>
+    Private ReadOnly Property xOffset() As Integer
+        Get
+            Return fMainForm.picLeftMain.Width
+        End Get
+    End Property
+
 #End Region
 
 
@@ -56,7 +63,7 @@ Friend Class ExplorerFormDT
         ok = CreateAPIWriterObject(oWriter)
 
         llleft = CInt((picOuter.ClientRectangle.Width - lblLoadingImage.Width) / 2)
-        lltop = CInt(picInner.Bottom + (picOuter.ClientRectangle.Width - picInner.Bottom - lblLoadingImage.Width) / 2)
+        lltop = CInt(picInner.Bottom + (picOuter.ClientRectangle.Height - picInner.Bottom - lblLoadingImage.Height) / 2)
 
         lblLoadingImage.SetBounds(llleft, lltop, 0, 0, Windows.Forms.BoundsSpecified.Location)
 
@@ -139,9 +146,9 @@ Friend Class ExplorerFormDT
             'compression
             FileDialog.Filter = "TIFF files|*.tif;*.tiff"
 
-            For i = 2 To CompressionFormats.Formats.Count
+            For i = 2 To DecompressionFormats.Formats.Count
 
-                objFileFormat = CompressionFormats.Formats(i)
+                objFileFormat = DecompressionFormats.Formats(i)
                 FileDialog.Filter = FileDialog.Filter & "|" & objFileFormat.displayName & " files|*." & objFileFormat.extension
             Next
 
@@ -213,7 +220,7 @@ L0:
 
             Dim Index As Integer
 
-            For Index = 1 To Me.CompressionFormats.Formats.Count
+            For Index = 1 To CompressionFormats.Formats.Count
 
                 objFileFormat = CType(CompressionFormats.Formats(Index), clsCVFileFormat)
 
@@ -343,6 +350,9 @@ L0:
 
         End If
 
+        ' picInner's height follows the mode, so lay the panel out again.
+        picOuter_Resize(picOuter, EventArgs.Empty)
+
     End Sub
 
     ''' <summary>
@@ -389,7 +399,7 @@ L0:
 
             If UISettings.operationType = PdfGUIConstants.OperationTypeSpecifier.ACTION_COMPRESS Then
 
-                If Me.CompressionFormats.SupportsFormat(extension) Then
+                If CompressionFormats.SupportsFormat(extension) Then
 
                     e.Effect = DragDropEffects.All
 
@@ -442,11 +452,9 @@ L0:
         Dim filename As String
 
         filename = Trim(txtSrcPath.Text)
-        If filename = "" Then
-
-            'Do nothing
-
-        ElseIf UISettings.operationType = PdfGUIConstants.OperationTypeSpecifier.ACTION_DECOMPRESS Then
+        ' The format, its options button and split follow the list before a file is chosen too;
+        ' clearing the list (index -1) selects nothing.
+        If UISettings.operationType = PdfGUIConstants.OperationTypeSpecifier.ACTION_DECOMPRESS And cbOutputFormat.SelectedIndex >= 0 Then
 
             For i = 1 To DecompressionFormats.Formats.Count
                 DecompressionFormats.Formats(i).selected = False
@@ -489,7 +497,7 @@ L0:
 
             End If 'If System.IO.File.Exists(txtSrcPath.Text) Then
 
-        End If 'If filename = "" Then
+        End If 'If UISettings.operationType = ACTION_DECOMPRESS Then
 
     End Sub
 
@@ -945,7 +953,7 @@ L0:
 
         ' Each call opens the per-process named mutex and waits at most five seconds for it; the
         ' wait result is not checked, so the page fields are read or written either way.
-        Dim mutx As Threading.Mutex = New Threading.Mutex(True, GetPageMutexName)
+        Dim mutx As Threading.Mutex = New Threading.Mutex(False, GetPageMutexName)
         mutx.WaitOne(5 * 1000, False)
         ' Only 1..nPages is accepted, so nPages must be set before the current page; any other
         ' value leaves iCurrentPage unchanged and returns False.
@@ -969,7 +977,7 @@ L0:
     End Function
 
     Public Function GetCurrentPage() As Integer
-        Dim mutx As Threading.Mutex = New Threading.Mutex(True, GetPageMutexName)
+        Dim mutx As Threading.Mutex = New Threading.Mutex(False, GetPageMutexName)
         mutx.WaitOne(5 * 1000, False)
         Dim retVal As Integer = iCurrentPage
 
@@ -983,7 +991,7 @@ L0:
 
     Public Function DecrementCurrentPage() As Boolean
 
-        Dim mutx As Threading.Mutex = New Threading.Mutex(True, GetPageMutexName)
+        Dim mutx As Threading.Mutex = New Threading.Mutex(False, GetPageMutexName)
         mutx.WaitOne(5 * 1000, False)
         If (iCurrentPage > 1) Then
             iCurrentPage -= 1
@@ -1006,7 +1014,7 @@ L0:
 
     Public Function IncrementCurrentPage() As Boolean
 
-        Dim mutx As Threading.Mutex = New Threading.Mutex(True, GetPageMutexName)
+        Dim mutx As Threading.Mutex = New Threading.Mutex(False, GetPageMutexName)
         mutx.WaitOne(5 * 1000, False)
         ' Stepping forward needs a current page already set (above 0) and below nPages.
         If (iCurrentPage < nPages) And (iCurrentPage > 0) Then
@@ -1030,7 +1038,7 @@ L0:
 
     Public Function SetNPages(ByVal val As Integer) As Boolean
 
-        Dim mutx As Threading.Mutex = New Threading.Mutex(True, GetPageMutexName)
+        Dim mutx As Threading.Mutex = New Threading.Mutex(False, GetPageMutexName)
         mutx.WaitOne(5 * 1000, False)
         ' Zero is accepted so an empty or unloaded document can reset the count; negative counts
         ' are refused.
@@ -1057,7 +1065,7 @@ L0:
 
     Public Function GetNPages() As Integer
 
-        Dim mutx As Threading.Mutex = New Threading.Mutex(True, GetPageMutexName)
+        Dim mutx As Threading.Mutex = New Threading.Mutex(False, GetPageMutexName)
         mutx.WaitOne(5 * 1000, False)
         Dim retval As Integer = nPages
 

@@ -7,6 +7,7 @@ Partial Class ImageProcForm
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
+        Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ImageProcForm))
         Me.CleaningCheckBox = New System.Windows.Forms.CheckBox
         Me.DespeckleCheckBox = New System.Windows.Forms.CheckBox

@@ -8,7 +8,7 @@ Partial Friend Class ImageProcForm
 	
 	
 	'UPGRADE_WARNING: Event BitonalResampCombo.SelectedIndexChanged may fire when form is initialized. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="88B12AE1-6DE0-48A0-86F1-60C0686C026A"'
-	Private Sub BitonalResampCombo_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub BitonalResampCombo_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BitonalResampCombo.SelectedIndexChanged
 		' Every handler with this guard does nothing until the panel reports itself
 		' initialized, so control changes made while the form is being set up do not cascade
 		' into enable/disable logic.
@@ -188,7 +188,7 @@ Partial Friend Class ImageProcForm
 	
 	
 	'UPGRADE_WARNING: Event cbColorspace.SelectedIndexChanged may fire when form is initialized. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="88B12AE1-6DE0-48A0-86F1-60C0686C026A"'
-	Private Sub cbColorspace_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub cbColorspace_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cbColorspace.SelectedIndexChanged
 		If Not IsInitialized Then Exit Sub
 		
 		' Recompression is offered only for colourspace choice 0. A cleared selection (-1)
@@ -261,7 +261,7 @@ Partial Friend Class ImageProcForm
 	End Sub
 	
 	'UPGRADE_WARNING: Event ColorResampCheckBox.CheckStateChanged may fire when form is initialized. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="88B12AE1-6DE0-48A0-86F1-60C0686C026A"'
-	Private Sub ColorResampCheckBox_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub ColorResampCheckBox_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ColorResampCheckBox.CheckStateChanged
 		If Not IsInitialized Then Exit Sub
 		
 		'called when checkbox is checked or unchecked
@@ -287,7 +287,7 @@ Partial Friend Class ImageProcForm
 	End Sub
 	
 	'UPGRADE_WARNING: Event ColorResampCombo.SelectedIndexChanged may fire when form is initialized. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="88B12AE1-6DE0-48A0-86F1-60C0686C026A"'
-	Private Sub ColorResampCombo_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub ColorResampCombo_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ColorResampCombo.SelectedIndexChanged
 		If Not IsInitialized Then Exit Sub
 		
 		'called when combobox selection changes
@@ -302,7 +302,7 @@ Partial Friend Class ImageProcForm
 	End Sub
 	
 	'UPGRADE_WARNING: Event frmImageProc.Load may fire when form is initialized. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="88B12AE1-6DE0-48A0-86F1-60C0686C026A"'
-	Private Sub frmImageProc_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub frmImageProc_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
            picPreprocessing.BringToFront() 'get around designer issue here ...
 		
 		Dim i As Short
@@ -343,7 +343,7 @@ Partial Friend Class ImageProcForm
 	End Sub
 	
 	'UPGRADE_WARNING: Event GreyResampCheckBox.CheckStateChanged may fire when form is initialized. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="88B12AE1-6DE0-48A0-86F1-60C0686C026A"'
-	Private Sub GreyResampCheckBox_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub GreyResampCheckBox_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles GreyResampCheckBox.CheckStateChanged
 		If Not IsInitialized Then Exit Sub
 		
 		'called when checkbox is checked or unchecked
@@ -365,7 +365,7 @@ Partial Friend Class ImageProcForm
 	End Sub
 	
 	'UPGRADE_WARNING: Event GreyResampCombo.SelectedIndexChanged may fire when form is initialized. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="88B12AE1-6DE0-48A0-86F1-60C0686C026A"'
-	Private Sub GreyResampCombo_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub GreyResampCombo_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles GreyResampCombo.SelectedIndexChanged
 		If Not IsInitialized Then Exit Sub
 		
 		If GreyResampCheckBox.CheckState = 1 Then
@@ -391,7 +391,7 @@ Partial Friend Class ImageProcForm
 	
 	
 	'UPGRADE_WARNING: Event txtBitonalInner.Validating may fire when form is initialized. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="88B12AE1-6DE0-48A0-86F1-60C0686C026A"'
-	Private Sub txtBitonalInner_Validating(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs)
+	Private Sub txtBitonalInner_Validating(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles txtBitonalInner.Validating
 		' Cancel is read and written back unchanged, so focus is never held in the box. Bad
 		' input beeps and is replaced with "0.0" rather than being rejected.
 		Dim Cancel As Boolean = eventArgs.Cancel
@@ -410,7 +410,7 @@ Partial Friend Class ImageProcForm
 	
 	
 	'UPGRADE_WARNING: Event txtBitonalOuter.Validating may fire when form is initialized. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="88B12AE1-6DE0-48A0-86F1-60C0686C026A"'
-	Private Sub txtBitonalOuter_Validating(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs)
+	Private Sub txtBitonalOuter_Validating(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles txtBitonalOuter.Validating
 		Dim Cancel As Boolean = eventArgs.Cancel
 		Dim Index As Short = txtBitonalOuter.GetIndex(eventSender)
 		If Not IsNumeric(txtBitonalOuter(Index).Text) Then
@@ -423,7 +423,7 @@ Partial Friend Class ImageProcForm
 	End Sub
 	
 	'UPGRADE_WARNING: Event txtColorInner.Validating may fire when form is initialized. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="88B12AE1-6DE0-48A0-86F1-60C0686C026A"'
-	Private Sub txtColorInner_Validating(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs)
+	Private Sub txtColorInner_Validating(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles txtColorInner.Validating
 		Dim Cancel As Boolean = eventArgs.Cancel
 		Dim Index As Short = txtColorInner.GetIndex(eventSender)
 		If Not IsNumeric(txtColorInner(Index).Text) Then
@@ -436,7 +436,7 @@ Partial Friend Class ImageProcForm
 	End Sub
 	
 	'UPGRADE_WARNING: Event txtColorOuter.Validating may fire when form is initialized. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="88B12AE1-6DE0-48A0-86F1-60C0686C026A"'
-	Private Sub txtColorOuter_Validating(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs)
+	Private Sub txtColorOuter_Validating(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles txtColorOuter.Validating
 		Dim Cancel As Boolean = eventArgs.Cancel
 		Dim Index As Short = txtColorOuter.GetIndex(eventSender)
 		If Not IsNumeric(txtColorOuter(Index).Text) Then
@@ -449,7 +449,7 @@ Partial Friend Class ImageProcForm
 	End Sub
 	
 	'UPGRADE_WARNING: Event txtGreyInner.Validating may fire when form is initialized. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="88B12AE1-6DE0-48A0-86F1-60C0686C026A"'
-	Private Sub txtGreyInner_Validating(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs)
+	Private Sub txtGreyInner_Validating(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles txtGreyInner.Validating
 		Dim Cancel As Boolean = eventArgs.Cancel
 		Dim Index As Short = txtGreyInner.GetIndex(eventSender)
 		If Not IsNumeric(txtGreyInner(Index).Text) Then
@@ -462,7 +462,7 @@ Partial Friend Class ImageProcForm
 	End Sub
 	
 	'UPGRADE_WARNING: Event txtGreyOuter.Validating may fire when form is initialized. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="88B12AE1-6DE0-48A0-86F1-60C0686C026A"'
-	Private Sub txtGreyOuter_Validating(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs)
+	Private Sub txtGreyOuter_Validating(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles txtGreyOuter.Validating
 		Dim Cancel As Boolean = eventArgs.Cancel
 		Dim Index As Short = txtGreyOuter.GetIndex(eventSender)
 		If Not IsNumeric(txtGreyOuter(Index).Text) Then
@@ -534,7 +534,7 @@ Partial Friend Class ImageProcForm
 
        End Sub
 
-       Private Sub ResolutionOption_0_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+       Private Sub ResolutionOption_0_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ResolutionOption_0.CheckedChanged
 
            If Not IsInitialized Then Exit Sub
 
@@ -547,7 +547,7 @@ Partial Friend Class ImageProcForm
 
        End Sub
 
-       Private Sub ResolutionOption_1_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+       Private Sub ResolutionOption_1_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ResolutionOption_1.CheckedChanged
 
            If Not IsInitialized Then Exit Sub
 
@@ -568,7 +568,7 @@ Partial Friend Class ImageProcForm
 
        End Sub
 
-       Private Sub PDFColorToggle_0_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+       Private Sub PDFColorToggle_0_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles PDFColorToggle_0.CheckedChanged
 
            If Not IsInitialized Then Exit Sub
 
@@ -582,7 +582,7 @@ Partial Friend Class ImageProcForm
 
        End Sub
 
-       Private Sub PDFColorToggle_1_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+       Private Sub PDFColorToggle_1_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles PDFColorToggle_1.CheckedChanged
 
            'make sure nothing happens during program initialization
            If Not IsInitialized Then Exit Sub

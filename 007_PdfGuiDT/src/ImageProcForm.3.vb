@@ -149,21 +149,21 @@ Partial Friend Class ImageProcForm
     ''' A rejected key is dropped by setting Handled after a beep. The check sees the text before
     ''' the key goes in and the caret position where it would land.
     ''' </summary>
-    Private Sub BitonalResamplingBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub BitonalResamplingBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles BitonalResamplingBox.KeyPress
         If Not IsValidIntegerInput(e.KeyChar, BitonalResamplingBox.Text, BitonalResamplingBox.SelectionStart, False) Then
             Beep()
             e.Handled = True
         End If
     End Sub
 
-    Private Sub GreyResamplingBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub GreyResamplingBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles GreyResamplingBox.KeyPress
         If Not IsValidIntegerInput(e.KeyChar, GreyResamplingBox.Text, GreyResamplingBox.SelectionStart, False) Then
             Beep()
             e.Handled = True
         End If
     End Sub
 
-    Private Sub ColorResamplingBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub ColorResamplingBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ColorResamplingBox.KeyPress
         If Not IsValidIntegerInput(e.KeyChar, ColorResamplingBox.Text, ColorResamplingBox.SelectionStart, False) Then
             Beep()
             e.Handled = True
@@ -173,7 +173,7 @@ Partial Friend Class ImageProcForm
     ''' <summary>
     ''' The DPI combo takes whole numbers only, like the resampling boxes.
     ''' </summary>
-    Private Sub DpiCombo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub DpiCombo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DpiCombo.KeyPress
         If Not IsValidIntegerInput(e.KeyChar, DpiCombo.Text, DpiCombo.SelectionStart, False) Then
             Beep()
             e.Handled = True
@@ -347,7 +347,7 @@ Partial Friend Class ImageProcForm
         End If
     End Sub
 
-    Private Sub _txtColorOuter_3_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub _txtColorOuter_3_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles _txtColorOuter_3.KeyPress
         If Not IsValidFloatInput(e.KeyChar, _txtColorOuter_3.Text, _txtColorOuter_3.SelectionStart, False) Then
             Beep()
             e.Handled = True
@@ -368,14 +368,14 @@ Partial Friend Class ImageProcForm
         End If
     End Sub
 
-    Private Sub _txtColorInner_2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub _txtColorInner_2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles _txtColorInner_2.KeyPress
         If Not IsValidFloatInput(e.KeyChar, _txtColorInner_2.Text, _txtColorInner_2.SelectionStart, False) Then
             Beep()
             e.Handled = True
         End If
     End Sub
 
-    Private Sub _txtColorInner_3_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub _txtColorInner_3_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles _txtColorInner_3.KeyPress
         If Not IsValidFloatInput(e.KeyChar, _txtColorInner_3.Text, _txtColorInner_3.SelectionStart, False) Then
             Beep()
             e.Handled = True

@@ -11,9 +11,20 @@ Partial Friend Class JobChecklistForm
         IsInitialized = True
     End Sub
 
+    ''' <summary>Lists the panels of the job before this one, the file chooser with its source and destination.</summary>
     Public Overrides Sub Initialize()
+        Dim node As TreeNode
 
-
+        TreeView1.Nodes.Clear()
+        For Each panel As PdfCGuiPanel.PdfCGuiPanel In childForms
+            If panel Is Me Then Exit For
+            node = TreeView1.Nodes.Add(panel.lblHeading.Text)
+            If panel Is frmExplorer Then
+                node.Nodes.Add("Source: " & frmExplorer.txtSrcPath.Text)
+                node.Nodes.Add("Destination: " & frmExplorer.txtDestPath.Text)
+            End If
+        Next
+        TreeView1.ExpandAll()
     End Sub
     Public Overrides Sub ApplyOptions()
 

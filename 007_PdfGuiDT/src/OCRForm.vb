@@ -74,8 +74,10 @@ Friend Class OCRForm
         End If
 
         ' The tag makes cbOCRMode_SelectedIndexChanged return early. Loading the saved mode then
-        ' raises no conflict dialogs and leaves the language selection unchanged.
+        ' raises no conflict dialogs and leaves the language selection unchanged. The zones box is
+        ' loaded first, as its handler moves the mode to index 1 before the saved mode is shown.
         Me.cbOCRMode.Tag = "Initializing"
+        Me.chkUseOCRZones.CheckState = Bool2Check(OCROptions.zones.useZones)
         If OCROptions.turboOCR Then
             Me.cbOCRMode.SelectedIndex = 0
         Else
@@ -102,10 +104,9 @@ Friend Class OCRForm
             Me.txtLastPage.Text = CStr(OCROptions.lastPage)
         End If
 
-        Me.chkUseOCRZones.CheckState = Bool2Check(OCROptions.zones.useZones)
         Me.cbOutputFormat.SelectedIndex = OCROptions.exportFormat
 
-        If Me.cbOutputFormat.SelectedIndex = 0 Then
+        If OCROptions.exportTextFile Then
             Me.lblOutputFormat.Enabled = True
             Me.cbOutputFormat.Enabled = True
         Else

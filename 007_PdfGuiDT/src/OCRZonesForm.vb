@@ -258,12 +258,12 @@ Partial Friend Class OCRZonesForm
                 '*** save the current zone info
                 curZone = CType(OCROptions.zones.zoneList.Item(CShort(txtIndex.Text)), clsCVOcrZone)
 
-                ' The displayed bounds are stored before another zone replaces them in the text
-                ' boxes.
+                ' The displayed bounds and type are stored before another zone replaces them.
                 curZone.leftBound = CShort(txtLeft.Text)
                 curZone.rightBound = CShort(txtRight.Text)
                 curZone.topBound = CShort(txtTop.Text)
                 curZone.bottomBound = CShort(txtBottom.Text)
+                curZone.zoneType = Me.cbZoneType.SelectedIndex
 
                 '*** increment the zone index
                 txtIndex.Text = CStr(CShort(txtIndex.Text) + 1)
@@ -276,6 +276,7 @@ Partial Friend Class OCRZonesForm
                 txtRight.Text = CStr(curZone.rightBound)
                 txtTop.Text = CStr(curZone.topBound)
                 txtBottom.Text = CStr(curZone.bottomBound)
+                Me.cbZoneType.SelectedIndex = curZone.zoneType
 
             End If
         ElseIf e.NewValue < CDbl(txtIndex.Text) Then
@@ -289,6 +290,7 @@ Partial Friend Class OCRZonesForm
                 curZone.rightBound = CShort(txtRight.Text)
                 curZone.topBound = CShort(txtTop.Text)
                 curZone.bottomBound = CShort(txtBottom.Text)
+                curZone.zoneType = Me.cbZoneType.SelectedIndex
 
                 '*** decrement the zone index
                 txtIndex.Text = CStr(CShort(txtIndex.Text) - 1)
@@ -301,6 +303,7 @@ Partial Friend Class OCRZonesForm
                 txtRight.Text = CStr(curZone.rightBound)
                 txtTop.Text = CStr(curZone.topBound)
                 txtBottom.Text = CStr(curZone.bottomBound)
+                Me.cbZoneType.SelectedIndex = curZone.zoneType
 
             End If
         End If

@@ -68,9 +68,9 @@ Friend Class OutputOptionsForm
                 OutputSettings.acrobatVersion = cbAcrobatVersion.SelectedIndex + 3
             End If
             OutputSettings.PdfAType = PdfGUIConstants.PdfATypeSpecifier.PDFA_NONE
-            OutputSettings.PdfAColorProfiles.RGB = CType(cbRGBProfile.SelectedIndex, PdfGUIConstants.PdfA_RGBColorProfileSpecifier)
-            OutputSettings.PdfAColorProfiles.CMYK = PdfGUIConstants.PdfA_CMYKColorProfileSpecifier.PDFA_CMYKCOLORPROFILE_UNKNOWN
         End If
+        OutputSettings.PdfAColorProfiles.RGB = CType(cbRGBProfile.SelectedIndex, PdfGUIConstants.PdfA_RGBColorProfileSpecifier)
+        OutputSettings.PdfAColorProfiles.CMYK = PdfGUIConstants.PdfA_CMYKColorProfileSpecifier.PDFA_CMYKCOLORPROFILE_UNKNOWN
 
         OutputSettings.outputSize = CStr(cbPageSize.SelectedItem)
         If OutputSettings.outputSize = My.Resources.S_CUSTOM Then

@@ -263,9 +263,9 @@ Module PdfGUIConstants
    End Enum
 
    Public Enum AlignmentType
-      ALIGN_LEFT
-      ALIGN_CENTER
-      ALIGN_RIGHT
+      LEFT_JUSTIFIED
+      CENTER_JUSTIFIED
+      RIGHT_JUSTIFIED
    End Enum
 
    Public Enum UnitsSystemTypes

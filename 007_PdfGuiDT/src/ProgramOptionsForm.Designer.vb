@@ -30,6 +30,8 @@ Partial Friend Class ProgramOptionsForm
 		Me.btnCancel = New System.Windows.Forms.Button
 		Me.btnOK = New System.Windows.Forms.Button
 		Me.TabStrip1 = New System.Windows.Forms.TabControl
+		Me._TabStrip1_Tab1 = New System.Windows.Forms.TabPage
+		Me._TabStrip1_Tab2 = New System.Windows.Forms.TabPage
 		Me.picUserInterface = New System.Windows.Forms.Panel
 		Me.frColors = New System.Windows.Forms.GroupBox
 		Me.btnForeColor = New System.Windows.Forms.Button
@@ -180,9 +182,15 @@ Partial Friend Class ProgramOptionsForm
 		'
 		'TabStrip1
 		'
+		Me.TabStrip1.Controls.Add(Me._TabStrip1_Tab1)
+		Me.TabStrip1.Controls.Add(Me._TabStrip1_Tab2)
 		resources.ApplyResources(Me.TabStrip1, "TabStrip1")
 		Me.TabStrip1.Name = "TabStrip1"
 		Me.TabStrip1.SelectedIndex = 0
+		resources.ApplyResources(Me._TabStrip1_Tab1, "_TabStrip1_Tab1")
+		Me._TabStrip1_Tab1.Name = "_TabStrip1_Tab1"
+		resources.ApplyResources(Me._TabStrip1_Tab2, "_TabStrip1_Tab2")
+		Me._TabStrip1_Tab2.Name = "_TabStrip1_Tab2"
 		'
 		'picUserInterface
 		'
@@ -334,6 +342,8 @@ Partial Friend Class ProgramOptionsForm
     Public WithEvents btnCancel As System.Windows.Forms.Button
     Public WithEvents btnOK As System.Windows.Forms.Button
     Public WithEvents TabStrip1 As System.Windows.Forms.TabControl
+    Public WithEvents _TabStrip1_Tab1 As System.Windows.Forms.TabPage
+    Public WithEvents _TabStrip1_Tab2 As System.Windows.Forms.TabPage
     Public WithEvents btnForeColor As System.Windows.Forms.Button
     Public WithEvents btnBackColor As System.Windows.Forms.Button
     Public WithEvents List1 As System.Windows.Forms.ListBox

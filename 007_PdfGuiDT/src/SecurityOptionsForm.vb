@@ -134,10 +134,10 @@ Friend Class SecurityOptionsForm
 
         ' (Up through Acrobat Version 5)
         If OutputSettings.acrobatVersion = 0 Or OutputSettings.acrobatVersion > 4 Then
-            ' A version of 0 or above 4 adds the 5.0 entry and selects it, and ApplyOptions writes
-            ' revision 3 for it.
+            ' A version of 0 or above 4 adds the 5.0 entry and selects it unless revision 2 (the
+            ' 40-bit entry) was saved, and ApplyOptions writes revision 3 for it.
             cbCompatibility.Items.Add(String.Format(My.Resources.S_ACROBAT_VERSION_BASELINE, "5.0"))
-            cbCompatibility.SelectedIndex = 1
+            If SecurityOptions.outputFiles.revision <> 2 Then cbCompatibility.SelectedIndex = 1
         End If
         ' Force the combo changed state and check on permissions
         cbCompatibility_SelectedIndexChanged(cbCompatibility, New System.EventArgs())
@@ -218,9 +218,9 @@ Friend Class SecurityOptionsForm
                 cbExtraction.SelectedIndex = 0
             End If
 
-            ' Full modification is written as 2, 8, 16 and 64, but only 8 and 2 are tested here.
-            ' Bit 64 then sets the document assembly box.
-            If SecurityOptions.outputFiles.flags And 8 Then
+            ' Full modification is written as 2, 8, 16 and 64 (2 with 8 marks it); forms and
+            ' assembly sub-options as 16, 16 + 8, and 64 for document assembly.
+            If SecurityOptions.outputFiles.flags And (8 Or 16 Or 64) Then
                 If SecurityOptions.outputFiles.flags And 2 Then
                     cbModification.SelectedIndex = 2
 
@@ -244,6 +244,7 @@ Friend Class SecurityOptionsForm
                     Else
                         Me.optFormsEtc_0.Checked = True
                     End If
+                    chkDocAssembly.CheckState = Bool2Check(SecurityOptions.outputFiles.flags And 64)
                 End If
             Else
                 ' optFormsEtc_0 matches what cbModification_SelectedIndexChanged selects for index

@@ -84,7 +84,7 @@ Class StartupForm
 
         ' When the sender's text names the main form, the remembered startup mode is left
         ' unchanged.
-        If Not eventSender.ToString.Contains("PdfGUI.MDIMainForm") Then
+        If Not eventSender.ToString.Contains("PdfGuiDT.MDIMainForm") Then
 
             If chkDontAsk.CheckState = CheckState.Checked Then UISettings.startupGUIMode = StartupModeSpecifier.STARTMODE_QUICKRUN Else UISettings.startupGUIMode = StartupModeSpecifier.STARTMODE_CHOOSE
 

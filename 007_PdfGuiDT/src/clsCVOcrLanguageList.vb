@@ -16,8 +16,8 @@ Public Class clsCVOcrLanguageList
     End Sub
 
     ''' <summary>
-    ''' Replaces the collection and reloads it. If either data file is missing, the list is left
-    ''' empty.
+    ''' Replaces the collection and reloads it. If either data file is missing, the default
+    ''' languages are listed.
     ''' </summary>
     Public Sub Initialize()
         If langItems IsNot Nothing Then langItems.Clear()
@@ -119,7 +119,7 @@ Public Class clsCVOcrLanguageList
 
     ''' <summary>
     ''' Reads name and code pairs from ocrlang.dat until a name of "#". Only the presence of
-    ''' languages.inf is checked. Returns False with an empty list when either file is missing.
+    ''' languages.inf is checked. When either file is missing, the default languages are listed.
     ''' </summary>
     Public Function LoadAvailableLanguages() As Boolean
         ' Any read error jumps to the fallback below, and the entries read before the error
@@ -129,10 +129,10 @@ Public Class clsCVOcrLanguageList
         Dim strMultiCode As String
 
         langItems.Clear()
-        If Not File.Exists(Path.Combine(ProgramDir, "languages.inf")) Then Return False
+        If Not File.Exists(Path.Combine(ProgramDir, "languages.inf")) Then GoTo labelLoadError
 
         Dim strLangFileName As String = Path.Combine(ProgramDir, "ocrlang.dat")
-        If Not File.Exists(strLangFileName) Then Return False
+        If Not File.Exists(strLangFileName) Then GoTo labelLoadError
 
         Dim filenum As Short = CShort(FreeFile())
         Dim lang As DataStructures.cvOCRLanguage
@@ -209,7 +209,7 @@ labelLoadError:
                 langItems.Add(newlang, newlang.acronym)
             End If
         End If
-        ' True is returned after a read error as well as after a full read.
+        ' True is returned after a missing file or a read error as well as after a full read.
         Return True
 
     End Function

@@ -630,9 +630,9 @@ Namespace My.Resources
             End Get
         End Property
 
-        Friend ReadOnly Property S_CVISTA_LICENSE_ERROR() As String
+        Friend ReadOnly Property S_ELBEVAN_LICENSE_ERROR() As String
             Get
-                Return ResourceManager.GetString("S_CVISTA_LICENSE_ERROR", resourceCulture)
+                Return ResourceManager.GetString("S_ELBEVAN_LICENSE_ERROR", resourceCulture)
             End Get
         End Property
 

@@ -1,0 +1,235 @@
+' Stand-in for the VB6 compatibility library's control arrays (Microsoft.VisualBasic.Compatibility.VB6,
+' not available here): only the members and events the PdfGuiDT forms use.
+Imports System.ComponentModel
+Imports System.Windows.Forms
+
+Namespace Microsoft.VisualBasic.Compatibility.VB6
+
+    Public MustInherit Class BaseControlArray
+        Inherits Component
+        Implements ISupportInitialize
+
+        Protected ReadOnly items As New SortedDictionary(Of Short, Control)
+
+        Public Sub New()
+        End Sub
+
+        Public Sub New(ByVal container As IContainer)
+            If container IsNot Nothing Then container.Add(Me)
+        End Sub
+
+        Public Sub SetIndex(ByVal o As Control, ByVal Index As Short)
+            If items.ContainsKey(Index) Then Unhook(items(Index))
+            items(Index) = o
+            Hook(o)
+        End Sub
+
+        Public Function GetIndex(ByVal o As Object) As Short
+            For Each kv As KeyValuePair(Of Short, Control) In items
+                If kv.Value Is o Then Return kv.Key
+            Next
+            Return -1
+        End Function
+
+        Public ReadOnly Property Count() As Short
+            Get
+                Return CShort(items.Count)
+            End Get
+        End Property
+
+        Public Function UBound() As Short
+            If items.Count = 0 Then Return -1
+            Return items.Keys.Max()
+        End Function
+
+        Public Function LBound() As Short
+            If items.Count = 0 Then Return 0
+            Return items.Keys.Min()
+        End Function
+
+        Protected Function BaseItem(ByVal Index As Short) As Control
+            Return items(Index)
+        End Function
+
+        Protected MustOverride Sub Hook(ByVal o As Control)
+        Protected MustOverride Sub Unhook(ByVal o As Control)
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+    Public Class TextBoxArray
+        Inherits BaseControlArray
+        Public Event TextChanged As EventHandler
+        Public Event KeyPress As KeyPressEventHandler
+        Public Event Enter As EventHandler
+        Public Event Leave As EventHandler
+        Public Event Validating As CancelEventHandler
+
+        Public Sub New()
+        End Sub
+        Public Sub New(ByVal container As IContainer)
+            MyBase.New(container)
+        End Sub
+
+        Default Public ReadOnly Property Item(ByVal Index As Short) As TextBox
+            Get
+                Return CType(BaseItem(Index), TextBox)
+            End Get
+        End Property
+
+        Protected Overrides Sub Hook(ByVal o As Control)
+            AddHandler o.TextChanged, AddressOf OnTextChanged
+            AddHandler o.KeyPress, AddressOf OnKeyPress
+            AddHandler o.Enter, AddressOf OnEnter
+            AddHandler o.Leave, AddressOf OnLeave
+            AddHandler o.Validating, AddressOf OnValidating
+        End Sub
+        Protected Overrides Sub Unhook(ByVal o As Control)
+            RemoveHandler o.TextChanged, AddressOf OnTextChanged
+            RemoveHandler o.KeyPress, AddressOf OnKeyPress
+            RemoveHandler o.Enter, AddressOf OnEnter
+            RemoveHandler o.Leave, AddressOf OnLeave
+            RemoveHandler o.Validating, AddressOf OnValidating
+        End Sub
+        Private Sub OnTextChanged(ByVal sender As Object, ByVal e As EventArgs)
+            RaiseEvent TextChanged(sender, e)
+        End Sub
+        Private Sub OnKeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs)
+            RaiseEvent KeyPress(sender, e)
+        End Sub
+        Private Sub OnEnter(ByVal sender As Object, ByVal e As EventArgs)
+            RaiseEvent Enter(sender, e)
+        End Sub
+        Private Sub OnLeave(ByVal sender As Object, ByVal e As EventArgs)
+            RaiseEvent Leave(sender, e)
+        End Sub
+        Private Sub OnValidating(ByVal sender As Object, ByVal e As CancelEventArgs)
+            RaiseEvent Validating(sender, e)
+        End Sub
+    End Class
+
+    Public Class ButtonArray
+        Inherits BaseControlArray
+        Public Event Click As EventHandler
+
+        Public Sub New()
+        End Sub
+        Public Sub New(ByVal container As IContainer)
+            MyBase.New(container)
+        End Sub
+
+        Default Public ReadOnly Property Item(ByVal Index As Short) As Button
+            Get
+                Return CType(BaseItem(Index), Button)
+            End Get
+        End Property
+
+        Protected Overrides Sub Hook(ByVal o As Control)
+            AddHandler o.Click, AddressOf OnClick
+        End Sub
+        Protected Overrides Sub Unhook(ByVal o As Control)
+            RemoveHandler o.Click, AddressOf OnClick
+        End Sub
+        Private Sub OnClick(ByVal sender As Object, ByVal e As EventArgs)
+            RaiseEvent Click(sender, e)
+        End Sub
+    End Class
+
+    Public Class CheckBoxArray
+        Inherits BaseControlArray
+        Public Event Click As EventHandler
+        Public Event CheckStateChanged As EventHandler
+
+        Public Sub New()
+        End Sub
+        Public Sub New(ByVal container As IContainer)
+            MyBase.New(container)
+        End Sub
+
+        Default Public ReadOnly Property Item(ByVal Index As Short) As CheckBox
+            Get
+                Return CType(BaseItem(Index), CheckBox)
+            End Get
+        End Property
+
+        Protected Overrides Sub Hook(ByVal o As Control)
+            AddHandler o.Click, AddressOf OnClick
+            AddHandler CType(o, CheckBox).CheckStateChanged, AddressOf OnCheckStateChanged
+        End Sub
+        Protected Overrides Sub Unhook(ByVal o As Control)
+            RemoveHandler o.Click, AddressOf OnClick
+            RemoveHandler CType(o, CheckBox).CheckStateChanged, AddressOf OnCheckStateChanged
+        End Sub
+        Private Sub OnClick(ByVal sender As Object, ByVal e As EventArgs)
+            RaiseEvent Click(sender, e)
+        End Sub
+        Private Sub OnCheckStateChanged(ByVal sender As Object, ByVal e As EventArgs)
+            RaiseEvent CheckStateChanged(sender, e)
+        End Sub
+    End Class
+
+    Public Class RadioButtonArray
+        Inherits BaseControlArray
+        Public Event Click As EventHandler
+        Public Event CheckedChanged As EventHandler
+
+        Public Sub New()
+        End Sub
+        Public Sub New(ByVal container As IContainer)
+            MyBase.New(container)
+        End Sub
+
+        Default Public ReadOnly Property Item(ByVal Index As Short) As RadioButton
+            Get
+                Return CType(BaseItem(Index), RadioButton)
+            End Get
+        End Property
+
+        Protected Overrides Sub Hook(ByVal o As Control)
+            AddHandler o.Click, AddressOf OnClick
+            AddHandler CType(o, RadioButton).CheckedChanged, AddressOf OnCheckedChanged
+        End Sub
+        Protected Overrides Sub Unhook(ByVal o As Control)
+            RemoveHandler o.Click, AddressOf OnClick
+            RemoveHandler CType(o, RadioButton).CheckedChanged, AddressOf OnCheckedChanged
+        End Sub
+        Private Sub OnClick(ByVal sender As Object, ByVal e As EventArgs)
+            RaiseEvent Click(sender, e)
+        End Sub
+        Private Sub OnCheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+            RaiseEvent CheckedChanged(sender, e)
+        End Sub
+    End Class
+
+    Public Class LabelArray
+        Inherits BaseControlArray
+        Public Event Click As EventHandler
+
+        Public Sub New()
+        End Sub
+        Public Sub New(ByVal container As IContainer)
+            MyBase.New(container)
+        End Sub
+
+        Default Public ReadOnly Property Item(ByVal Index As Short) As Label
+            Get
+                Return CType(BaseItem(Index), Label)
+            End Get
+        End Property
+
+        Protected Overrides Sub Hook(ByVal o As Control)
+            AddHandler o.Click, AddressOf OnClick
+        End Sub
+        Protected Overrides Sub Unhook(ByVal o As Control)
+            RemoveHandler o.Click, AddressOf OnClick
+        End Sub
+        Private Sub OnClick(ByVal sender As Object, ByVal e As EventArgs)
+            RaiseEvent Click(sender, e)
+        End Sub
+    End Class
+
+End Namespace

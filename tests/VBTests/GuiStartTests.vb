@@ -1,0 +1,92 @@
+Imports System.Collections.Concurrent
+Imports System.Threading
+Imports System.Windows.Forms
+Imports PdfGuiDT
+Imports Xunit
+
+Public Class GuiStartTests
+    Shared Sub New()
+        Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "guistart-" & Process.GetCurrentProcess().Id)
+        IO.Directory.CreateDirectory(dir)
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", dir)
+    End Sub
+
+    Private Shared Sub EnsurePanels()
+        ' The walkthrough panels come from the job type's own code; a bare panel stands in where
+        ' that code is not there.
+        If childForms.Length = 0 Then childForms = New PdfCGuiPanel.PdfCGuiPanel() {New PdfCGuiPanel.PdfCGuiPanel With {.Name = "FirstPanel"}}
+    End Sub
+
+    <Fact>
+    Public Sub MainWindowShowsChooser_EachChoiceShowsItsPanel_RememberedModeStartsThere()
+        GuiThread.Run(
+            Sub()
+                IO.File.Delete(GUIOptionsFile())
+                GuiThread.WhenRunning(
+                    Sub()
+                        Assert.Same(frmStartup, fMainForm.childForm)
+                        Assert.True(frmStartup.Visible)
+                        Assert.Equal("Quick Run", frmStartup.btnQuickRun.Text)
+                        Assert.Equal("Full Options", frmStartup.btnFullOptions.Text)
+                        Assert.Equal(CheckState.Unchecked, frmStartup.chkDontAsk.CheckState)
+                        EnsurePanels()
+
+                        frmStartup.btnFullOptions.PerformClick()
+                        Assert.Same(childForms(0), fMainForm.childForm)
+                        Assert.True(childForms(0).Visible)
+                        Assert.False(frmStartup.Visible)
+                        Assert.True(fMainForm.picLeftMain.Visible)
+                        Assert.Equal(PdfGUIConstants.StartupModeSpecifier.STARTMODE_CHOOSE, UISettings.startupGUIMode)
+
+                        fMainForm.mnuFileNewJob.PerformClick()
+                        Assert.Same(frmStartup, fMainForm.childForm)
+                        Assert.True(frmStartup.Visible)
+
+                        frmStartup.chkDontAsk.Checked = True
+                        frmStartup.btnQuickRun.PerformClick()
+                        Assert.Same(frmQuickRun1, fMainForm.childForm)
+                        Assert.True(frmQuickRun1.Visible)
+                        Assert.Equal(0, fMainForm.cbJobType.SelectedIndex)
+                        Assert.Equal(PdfGUIConstants.StartupModeSpecifier.STARTMODE_QUICKRUN, UISettings.startupGUIMode)
+                    End Sub,
+                    Sub() fMainForm.Close(),
+                    AddressOf StartMainWindow)
+
+                ' Closing saved the options; the next start reads them and skips the chooser.
+                Assert.True(IO.File.Exists(GUIOptionsFile()))
+                UISettings.startupGUIMode = PdfGUIConstants.StartupModeSpecifier.STARTMODE_CHOOSE
+                frmQuickRun1 = Nothing
+                childForms = New PdfCGuiPanel.PdfCGuiPanel() {}
+                EnsurePanels()
+                GuiThread.WhenRunning(
+                    Sub()
+                        Assert.Equal(PdfGUIConstants.StartupModeSpecifier.STARTMODE_QUICKRUN, UISettings.startupGUIMode)
+                        Assert.Same(frmQuickRun1, fMainForm.childForm)
+                        Assert.False(frmStartup.Visible)
+                    End Sub,
+                    Sub() fMainForm.Close(),
+                    AddressOf StartMainWindow)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LicenceGateStopsTheStart()
+        GuiThread.Run(
+            Sub()
+                Dim hostId As String = ""
+                Dim message As String = ""
+                Dim passed As Boolean = True
+                GuiThread.WhenRunning(
+                    Sub()
+                        Dim frm As IDGrabberForm = Application.OpenForms.OfType(Of IDGrabberForm)().Single()
+                        hostId = frm.HostIDBox.Text
+                        message = frm.TopLabel.Text
+                    End Sub,
+                    Sub() Application.OpenForms.OfType(Of IDGrabberForm)().Single().ExitButton.PerformClick(),
+                    Sub() passed = LicenseIsValid())
+                Assert.False(passed)
+                Assert.NotEqual("", hostId)
+                Assert.Contains("License not found", message)
+            End Sub)
+    End Sub
+End Class

@@ -1,0 +1,215 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports PdfGuiDT
+Imports Xunit
+
+' PdfGuiDT's OCR panel and its zones and languages dialogs from just behind the licence gate: the
+' main window and settings as StartMainWindow sets them up, the panel hosted in the main window.
+<Collection("PdfGuiDT")>
+Public Class OcrTests
+    Implements IDisposable
+
+    Private ReadOnly dir As String = Path.Combine(Path.GetTempPath(), "ocr-" & Guid.NewGuid().ToString("N"))
+
+    Public Sub New()
+        If Environment.GetEnvironmentVariable("MONO_REGISTRY_PATH") Is Nothing Then
+            Environment.SetEnvironmentVariable("MONO_REGISTRY_PATH", Path.Combine(Path.GetTempPath(), "pdfgui-registry"))
+        End If
+        If Environment.GetEnvironmentVariable("XDG_CONFIG_HOME") Is Nothing Then
+            Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", dir)
+        End If
+        Directory.CreateDirectory(dir)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        MainModule.bEvalCopy = False
+        Directory.Delete(dir, True)
+    End Sub
+
+    ' Runs check in the started main window; the licence would grant the permissions given.
+    Private Sub InMainWindow(ByVal ocrAllowed As Boolean, ByVal check As Action)
+        GuiThread.Run(
+            Sub()
+                MainModule.ProgramDir = dir
+                GuiThread.WhenRunning(
+                    Sub()
+                        MainModule.FeaturePermissions.OCR_Enabled = ocrAllowed
+                        MainModule.FeaturePermissions.ICR_Enabled = ocrAllowed
+                        MainModule.FeaturePermissions.Barcode_Enabled = ocrAllowed
+                        check()
+                    End Sub,
+                    Sub() fMainForm.Close(),
+                    AddressOf StartMainWindow)
+            End Sub)
+    End Sub
+
+    Private Shared Function ShowPanel() As OCRForm
+        Dim ocr As New OCRForm
+        fMainForm.childForm = ocr
+        ocr.Show()
+        fMainForm.DoChildLayout()
+        Return ocr
+    End Function
+
+    <Fact>
+    Public Sub OcrSettings_SurviveLeavingAndReenteringThePanel()
+        Dim dict As String = Path.Combine(dir, "words.dic")
+        File.WriteAllText(dict, "recognition")
+        InMainWindow(True,
+            Sub()
+                Dim ocr As OCRForm = ShowPanel()
+                Assert.Equal(25D, ocr.udLineLength.Value)
+                Assert.Equal(120D, ocr.udTimeoutValue.Value)
+                Assert.Equal("English,French,German,Italian,Spanish", ocr.txtOCRLanguages.Text)
+                ocr.chkIncludeOCR.CheckState = CheckState.Checked
+                Assert.False(ocr.cbOutputFormat.Enabled)
+
+                ocr.chkIncludeICR.CheckState = CheckState.Checked
+                ocr.udConfidence.Value = 75
+                ocr.optPageRange_1.Checked = True
+                ocr.txtFirstPage.Text = "2"
+                ocr.txtLastPage.Text = "5"
+                ocr.cbAlternation.SelectedIndex = 1
+                ocr.chkUseOCRZones.CheckState = CheckState.Checked
+                Assert.True(ocr.btnDefineZones.Enabled)
+                ocr.cbOCRMode.SelectedIndex = 2
+                ocr.chkOutputText.CheckState = CheckState.Checked
+                Assert.True(ocr.cbOutputFormat.Enabled)
+                ocr.cbOutputFormat.SelectedIndex = 3
+                ocr.chkCheckOrientations.CheckState = CheckState.Checked
+                ocr.cbTextFormat.SelectedIndex = 1
+                ocr.udLineLength.Value = 40
+                ocr.udTimeoutValue.Value = 300
+                ocr.chkUseCustomDict.CheckState = CheckState.Checked
+                ocr.txtLangDictFile.Text = dict
+                Assert.True(ocr.CheckForm())
+                ocr.ApplyOptions()
+                ocr.Hide()
+
+                Assert.Equal(PdfGUIConstants.OcrModeSpecifier.OCRMODE_BALANCED, OCROptions.OCRType)
+                Assert.False(OCROptions.turboOCR)
+                Assert.Equal(75, OCROptions.confidence)
+                Assert.Equal(2S, OCROptions.firstPage)
+                Assert.Equal(5S, OCROptions.lastPage)
+                Assert.True(OCROptions.includeICR And OCROptions.zones.useZones And OCROptions.exportTextFile And OCROptions.checkSkew)
+                Assert.Equal(dict, OCROptions.userDictionaryPath)
+
+                Dim again As OCRForm = ShowPanel()
+                Assert.True(again.chkIncludeOCR.Checked And again.chkIncludeICR.Checked)
+                Assert.False(again.chkBarcodeRecognition.Checked)
+                Assert.Equal(2, again.cbOCRMode.SelectedIndex)
+                Assert.Equal(75D, again.udConfidence.Value)
+                Assert.True(again.optPageRange_1.Checked)
+                Assert.Equal("2", again.txtFirstPage.Text)
+                Assert.Equal("5", again.txtLastPage.Text)
+                Assert.Equal(1, again.cbAlternation.SelectedIndex)
+                Assert.True(again.chkUseOCRZones.Checked)
+                Assert.True(again.chkOutputText.Checked And again.cbOutputFormat.Enabled)
+                Assert.Equal(3, again.cbOutputFormat.SelectedIndex)
+                Assert.True(again.chkCheckOrientations.Checked)
+                Assert.False(again.chkTwoDimensionalOCR.Checked)
+                Assert.Equal(1, again.cbTextFormat.SelectedIndex)
+                Assert.Equal(40D, again.udLineLength.Value)
+                Assert.Equal(300D, again.udTimeoutValue.Value)
+                Assert.True(again.chkUseCustomDict.Checked)
+                Assert.Equal(dict, again.txtLangDictFile.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Zones_InsertScrollAndRemove_KeepEachZonesBoundsAndType()
+        InMainWindow(True,
+            Sub()
+                Dim zf As New OCRZonesForm
+                zf.Show()
+                Assert.False(zf.txtLeft.Enabled)
+                zf.btnInsertZone.PerformClick()
+                zf.txtLeft.Text = "10" : zf.txtTop.Text = "20" : zf.txtRight.Text = "200" : zf.txtBottom.Text = "90"
+                zf.cbZoneType.SelectedIndex = PdfGUIConstants.OCRZoneTypeSpecifier.ZONETYPE_BARCODE
+                zf.btnInsertZone.PerformClick()
+                Assert.Equal("2", zf.txtIndex.Text)
+                Assert.Equal("0", zf.txtLeft.Text)
+                zf.txtLeft.Text = "5" : zf.txtRight.Text = "50"
+                zf.cbZoneType.SelectedIndex = PdfGUIConstants.OCRZoneTypeSpecifier.ZONETYPE_ICR
+
+                ' Scrolling back shows zone 1 with its own type; OK then keeps both types.
+                GetType(ScrollBar).GetMethod("OnScroll", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(
+                    zf.IndexScrollBar, New Object() {New ScrollEventArgs(ScrollEventType.SmallDecrement, 1)})
+                Assert.Equal("1", zf.txtIndex.Text)
+                Assert.Equal("10", zf.txtLeft.Text)
+                Assert.Equal(CInt(PdfGUIConstants.OCRZoneTypeSpecifier.ZONETYPE_BARCODE), zf.cbZoneType.SelectedIndex)
+                zf.btnOK.PerformClick()
+
+                Dim z1 As clsCVOcrZone = OCROptions.zones.zoneList(1)
+                Dim z2 As clsCVOcrZone = OCROptions.zones.zoneList(2)
+                Assert.Equal(New Short() {10, 20, 200, 90}, New Short() {z1.leftBound, z1.topBound, z1.rightBound, z1.bottomBound})
+                Assert.Equal(PdfGUIConstants.OCRZoneTypeSpecifier.ZONETYPE_BARCODE, z1.zoneType)
+                Assert.Equal(New Short() {5, 0, 50, 0}, New Short() {z2.leftBound, z2.topBound, z2.rightBound, z2.bottomBound})
+                Assert.Equal(PdfGUIConstants.OCRZoneTypeSpecifier.ZONETYPE_ICR, z2.zoneType)
+
+                zf = New OCRZonesForm
+                zf.Show()
+                zf.btnRemoveZone.PerformClick()
+                Assert.Equal(1, OCROptions.zones.zoneList.Count)
+                Assert.Same(z2, OCROptions.zones.zoneList(1))
+                Assert.Equal("5", zf.txtLeft.Text)
+                zf.btnRemoveZone.PerformClick()
+                Assert.Equal(0, OCROptions.zones.zoneList.Count)
+                Assert.False(zf.txtLeft.Enabled Or zf.btnRemoveZone.Enabled)
+                zf.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Languages_ChosenInTheDialog_ShowOnThePanel_AutoModeKeepsOne()
+        InMainWindow(True,
+            Sub()
+                Dim lf As New OCRLanguagesForm
+                lf.Show()
+                Assert.True(lf.lblLanguagePackNotice.Visible)
+                Dim names As New List(Of String)
+                For Each lvi As ListViewItem In lf.lstLanguages.Items
+                    names.Add(lvi.Text)
+                    lvi.Checked = lvi.Text = "German" Or lvi.Text = "Italian"
+                Next
+                Assert.Equal(New String() {"English", "French", "German", "Italian", "Spanish"}, names.ToArray())
+                lf.btnOK.PerformClick()
+                Assert.Equal("GERM,ITAL", OCROptions.languages.GetSelectedAcronyms())
+
+                Dim ocr As OCRForm = ShowPanel()
+                Assert.Equal("German,Italian", ocr.txtOCRLanguages.Text)
+                ocr.chkIncludeOCR.CheckState = CheckState.Checked
+                ocr.cbOCRMode.SelectedIndex = 3
+                Assert.Equal("English", ocr.txtOCRLanguages.Text)
+            End Sub)
+
+        ' With the language pack, the list is the shipped ocrlang.dat, none chosen yet.
+        File.Copy(Path.Combine(Path.GetDirectoryName(New Uri(GetType(OCRForm).Assembly.CodeBase).LocalPath), "ocrlang.dat"), Path.Combine(dir, "ocrlang.dat"))
+        File.WriteAllText(Path.Combine(dir, "languages.inf"), "")
+        Dim list As New clsCVOcrLanguageList
+        Assert.Equal(5, list.GetLanguageList().Count)
+        Assert.Equal("SPAN", list.LookupAcronymByName("Spanish"))
+        Assert.Equal(0, list.NumSelectedLanguages())
+    End Sub
+
+    <Fact>
+    Public Sub OcrNotPermitted_GreysTheChoices_EvalCopyWithoutOcrShowsNotice()
+        InMainWindow(False,
+            Sub()
+                OCROptions.includeOCR = True
+                Dim ocr As OCRForm = ShowPanel()
+                Assert.False(ocr.chkIncludeOCR.Enabled Or ocr.chkIncludeICR.Enabled Or ocr.chkBarcodeRecognition.Enabled)
+                Assert.False(ocr.chkIncludeOCR.Checked)
+                ocr.ApplyOptions()
+                Assert.False(OCROptions.includeOCR)
+                Assert.True(ocr.picOptions.Visible)
+
+                MainModule.bEvalCopy = True
+                ocr.Initialize()
+                Assert.False(ocr.picOptions.Visible)
+                Assert.True(ocr.lblNotSupported.Visible)
+                Assert.Equal(PdfGuiDT.My.Resources.S_OCR_NOT_INSTALLED_NOTICE, ocr.lblNotSupported.Text)
+            End Sub)
+    End Sub
+End Class

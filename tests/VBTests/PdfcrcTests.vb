@@ -1,0 +1,159 @@
+Imports System.IO
+Imports BitMiracle.LibTiff.Classic
+Imports Microsoft.Win32
+Imports PdfSharp.Pdf
+Imports PdfSharp.Pdf.IO
+Imports RightClickCompress
+Imports Xunit
+
+' pdfcrc's jobs from just behind StatusForm_Load's licence gate: the globals are set as Load sets
+' them and the job runs on its own thread with a StatusForm as its status display.
+Public Class PdfcrcTests
+    Implements IDisposable
+
+    Private ReadOnly dir As String = Path.Combine(Path.GetTempPath(), "pdfcrc-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly regKey As String = "Software\SolneLin Technologies\PdfCompressor DeskTop\test-" & Guid.NewGuid().ToString("N")
+
+    Public Sub New()
+        If Environment.GetEnvironmentVariable("MONO_REGISTRY_PATH") Is Nothing Then
+            Environment.SetEnvironmentVariable("MONO_REGISTRY_PATH", Path.Combine(Path.GetTempPath(), "pdfcrc-registry"))
+        End If
+        Directory.CreateDirectory(dir)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Registry.LocalMachine.DeleteSubKeyTree(regKey, False)
+        Directory.Delete(dir, True)
+    End Sub
+
+    Private Function RunJob(ByVal input As String, ByVal op As OperationTypeSpecifier) As StatusForm
+        ' Showing the form would run StatusForm_Load and its gate; a handle is enough for Invoke.
+        Dim form As New StatusForm()
+        Dim handle As IntPtr = form.Handle
+        HelperFunctions.strInputFilename = input
+        HelperFunctions.operationType = op
+        HelperFunctions.strMainRegKey = regKey
+        HelperFunctions.iCurrentPage = 1
+        HelperFunctions.objMainForm = form
+        Dim job As Threading.Thread
+        If op = OperationTypeSpecifier.ACTION_COMPRESS Then
+            job = New Threading.Thread(AddressOf HelperFunctions.CompressFile)
+        Else
+            job = New Threading.Thread(AddressOf HelperFunctions.DecompressFile)
+        End If
+        job.Start()
+        While job.IsAlive
+            Windows.Forms.Application.DoEvents()
+        End While
+        Return form
+    End Function
+
+    Private Function MakeTiff(ByVal name As String, ByVal pages As Integer) As String
+        Dim file As String = Path.Combine(dir, name)
+        Using t As Tiff = Tiff.Open(file, "w")
+            For p As Integer = 0 To pages - 1
+                t.SetField(TiffTag.IMAGEWIDTH, 16)
+                t.SetField(TiffTag.IMAGELENGTH, 16)
+                t.SetField(TiffTag.SAMPLESPERPIXEL, 1)
+                t.SetField(TiffTag.BITSPERSAMPLE, 8)
+                t.SetField(TiffTag.PHOTOMETRIC, Photometric.MINISBLACK)
+                t.SetField(TiffTag.ROWSPERSTRIP, 16)
+                For y As Integer = 0 To 15
+                    t.WriteScanline(New Byte(15) {}, y)
+                Next
+                t.WriteDirectory()
+            Next
+        End Using
+        Return file
+    End Function
+
+    Private Function MakePdf(ByVal name As String, ByVal pages As Integer) As String
+        Dim file As String = Path.Combine(dir, name)
+        Using doc As New PdfDocument()
+            For p As Integer = 1 To pages
+                doc.AddPage()
+            Next
+            doc.Save(file)
+        End Using
+        Return file
+    End Function
+
+    Private Sub SetLast(ByVal name As String, ByVal value As String)
+        Using k As RegistryKey = Registry.LocalMachine.CreateSubKey(regKey)
+            k.SetValue(name, value)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Compress_TiffGoesToFreePdfNameWithItsPages()
+        Dim input As String = MakeTiff("scan.tif", 3)
+        File.WriteAllText(Path.Combine(dir, "scan.pdf"), "taken")
+        Using form As StatusForm = RunJob(input, OperationTypeSpecifier.ACTION_COMPRESS)
+            Assert.Equal("Completed", form.lblStatus.Text)
+            Assert.True(form.btnOK.Enabled)
+            Assert.Equal(3, form.ProgressBar1.Maximum)
+        End Using
+        Using doc As PdfDocument = PdfReader.Open(Path.Combine(dir, "scan_CV1.pdf"), PdfDocumentOpenMode.Import)
+            Assert.Equal(3, doc.PageCount)
+        End Using
+        Assert.Equal("taken", File.ReadAllText(Path.Combine(dir, "scan.pdf")))
+    End Sub
+
+    <Fact>
+    Public Sub Decompress_PdfGoesToTifByDefault()
+        Dim input As String = MakePdf("doc.pdf", 2)
+        Using form As StatusForm = RunJob(input, OperationTypeSpecifier.ACTION_DECOMPRESS)
+            Assert.Equal("Completed", form.lblStatus.Text)
+            Assert.Equal(form.ProgressBar1.Maximum, form.ProgressBar1.Value)
+        End Using
+        Using img As Drawing.Image = Drawing.Image.FromFile(Path.Combine(dir, "doc.tif"))
+            Assert.Equal(2, img.GetFrameCount(Drawing.Imaging.FrameDimension.Page))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Decompress_LastDecompFormatOverridesTif()
+        ' A one-page format takes the first page of a longer PDF; the engine's warning counts as done.
+        SetLast("LastDecompFormat", "png")
+        Dim input As String = MakePdf("doc.pdf", 2)
+        Using form As StatusForm = RunJob(input, OperationTypeSpecifier.ACTION_DECOMPRESS)
+            Assert.Equal("Completed", form.lblStatus.Text)
+        End Using
+        Assert.True(File.Exists(Path.Combine(dir, "doc.png")))
+        Assert.False(File.Exists(Path.Combine(dir, "doc.tif")))
+    End Sub
+
+    <Fact>
+    Public Sub BadInput_ShowsEngineErrorInRed()
+        Dim badPdf As String = Path.Combine(dir, "bad.pdf")
+        File.WriteAllText(badPdf, "%PDF-1.4 not really")
+        Using form As StatusForm = RunJob(badPdf, OperationTypeSpecifier.ACTION_DECOMPRESS)
+            Assert.Equal("ERROR: Input file is corrupted", form.lblStatus.Text)
+            Assert.Equal(Drawing.Color.Red, form.lblStatus.ForeColor)
+            Assert.True(form.btnOK.Enabled)
+        End Using
+        Dim badTif As String = Path.Combine(dir, "bad.tif")
+        File.WriteAllText(badTif, "not an image")
+        Using form As StatusForm = RunJob(badTif, OperationTypeSpecifier.ACTION_COMPRESS)
+            Assert.Equal("ERROR: Empty file", form.lblStatus.Text)
+            Assert.Equal(Drawing.Color.Red, form.lblStatus.ForeColor)
+        End Using
+        Assert.False(File.Exists(Path.Combine(dir, "bad_CV1.pdf")))
+    End Sub
+
+    <Fact>
+    Public Sub ChangeFileExtension_ReplacesLastExtensionAndFindsFreeName()
+        Dim name As String = Path.Combine(dir, "report.v2.docx")
+        Assert.True(HelperFunctions.ChangeFileExtension(name, ".pdf", False))
+        Assert.Equal(Path.Combine(dir, "report.v2.pdf"), name)
+        File.WriteAllText(name, "")
+        File.WriteAllText(Path.Combine(dir, "report.v2_CV1.pdf"), "")
+        Assert.True(HelperFunctions.ChangeFileExtension(name, "pdf", True))
+        Assert.Equal(Path.Combine(dir, "report.v2_CV2.pdf"), name)
+        Dim blank As String = " "
+        Assert.False(HelperFunctions.ChangeFileExtension(blank, "pdf", True))
+        Assert.Equal(" ", blank)
+        Dim tooLong As String = Path.Combine(dir, New String("a"c, 300) & ".tif")
+        Assert.False(HelperFunctions.ChangeFileExtension(tooLong, "pdf", False))
+    End Sub
+End Class
