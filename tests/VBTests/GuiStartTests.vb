@@ -66,6 +66,7 @@ Public Class GuiStartTests
                     End Sub,
                     Sub() fMainForm.Close(),
                     AddressOf StartMainWindow)
+                IO.File.Delete(GUIOptionsFile())
             End Sub)
     End Sub
 
