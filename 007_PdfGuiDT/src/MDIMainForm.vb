@@ -25,6 +25,8 @@ Public Class MDIMainForm
     Public WithEvents mnuOptionsProgram As New ToolStripMenuItem("&Program Options...")
     Public WithEvents mnuOptionsLogFiles As New ToolStripMenuItem("&Log Files...")
     Public WithEvents mnuOptionsFlags As New ToolStripMenuItem("&Command-Line Flags...")
+    Public WithEvents mnuOptionsFileTypes As New ToolStripMenuItem("&Input File Types...")
+    Public WithEvents mnuHelpContents As New ToolStripMenuItem("&Help Topics", Nothing, Nothing, Keys.F1)
     Public WithEvents ToolStrip1 As ToolStrip
     Public WithEvents lblJobType As ToolStripLabel
     ''' <summary>0 quick run, 1/2 batch compress/decompress, 3/4 watched folder compress/decompress.</summary>
@@ -75,7 +77,9 @@ Public Class MDIMainForm
         mnuFile.DropDownItems.Insert(mnuFile.DropDownItems.IndexOf(mnuFileNewJob) + 1, mnuFileProperties)
         mnuView.DropDownItems.Add(mnuViewLayout)
         mnuOptions.DropDownItems.AddRange(New ToolStripItem() {mnuOptionsProgram, mnuOptionsLogFiles, mnuOptionsFlags})
+        mnuOptions.DropDownItems.Add(mnuOptionsFileTypes)
         MenuStrip1.Items.Insert(MenuStrip1.Items.IndexOf(mnuHelp), mnuOptions)
+        mnuHelp.DropDownItems.Insert(0, mnuHelpContents)
         MenuStrip1.Name = "MenuStrip1"
         mnuViewWalkthrough.Enabled = False
 
@@ -186,6 +190,11 @@ Public Class MDIMainForm
         Me.Close()
     End Sub
 
+    ''' <summary>F1: the help page of the panel (and tab) shown.</summary>
+    Private Sub mnuHelpContents_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuHelpContents.Click
+        ShowPageHelp()
+    End Sub
+
     Private Sub mnuHelpAbout_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuHelpAbout.Click
         Dim frmAbout As New AboutForm
         frmAbout.ShowDialog(Me)
@@ -216,6 +225,12 @@ Public Class MDIMainForm
 
     Private Sub mnuOptionsLogFiles_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuOptionsLogFiles.Click
         Dim frm As New LogfileSettingsForm
+        frm.ShowDialog(Me)
+    End Sub
+
+    ''' <summary>The input file types a compression batch takes (CompressionFormats' selection).</summary>
+    Private Sub mnuOptionsFileTypes_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuOptionsFileTypes.Click
+        Dim frm As New CompFileFormatsForm
         frm.ShowDialog(Me)
     End Sub
 

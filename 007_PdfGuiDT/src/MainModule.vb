@@ -174,6 +174,8 @@ Friend Module MainModule
 
         ' the format options dialogs' quality box takes 1 to 99
         DecompressionOptions.JPEGQuality = 80
+        ' the decompression image panel reads -1 as "keep original resolution"
+        DecompressionOptions.rasterization.dpi = -1
 
         frmStartup = New StartupForm
         frmQuickRun1 = New QuickRunForm

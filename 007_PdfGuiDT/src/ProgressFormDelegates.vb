@@ -2,8 +2,9 @@ Imports ExplorerFormDT
 Imports CommonCode.CommonSupport
 
 ''' <summary>
-''' Each helper checks InvokeRequired and, off the UI thread, re-invokes itself through
-''' Control.Invoke, which blocks the worker until the UI thread has run it.
+''' Each helper checks the form's InvokeRequired (the job starts in Load, before the child
+''' controls' handles exist) and, off the UI thread, re-invokes itself through Control.Invoke,
+''' which blocks the worker until the UI thread has run it.
 ''' </summary>
 Module ProgressFormDelegates
 
@@ -25,7 +26,7 @@ Module ProgressFormDelegates
 #Region "Set Text In Output Window"
 
     Public Sub SetStatusText(ByVal text As String, ByVal bError As Boolean)
-        If frmProgress.lblStatus.InvokeRequired Then
+        If frmProgress.InvokeRequired Then
             Dim d As New SetTextCallback(AddressOf SetStatusText)
             frmProgress.Invoke(d, New Object() {text, bError})
         Else
@@ -55,7 +56,7 @@ Module ProgressFormDelegates
     End Sub
 
     Public Sub SetProgressBarMax(ByVal val As UInt32)
-        If frmProgress.ProgressBar1.InvokeRequired Then
+        If frmProgress.InvokeRequired Then
             Dim d As New SetProgressBarMaxCallback(AddressOf SetProgressBarMax)
             frmProgress.Invoke(d, New Object() {val})
         Else
@@ -66,7 +67,7 @@ Module ProgressFormDelegates
     End Sub
 
     Public Sub IncrementProgressBar(ByVal val As UInt32)
-        If frmProgress.ProgressBar1.InvokeRequired Then
+        If frmProgress.InvokeRequired Then
             Dim d As New IncrementProgressBarCallback(AddressOf IncrementProgressBar)
             frmProgress.Invoke(d, New Object() {val})
         Else
@@ -77,7 +78,7 @@ Module ProgressFormDelegates
     End Sub
 
     Public Sub ResetProgressBar()
-        If frmProgress.ProgressBar1.InvokeRequired Then
+        If frmProgress.InvokeRequired Then
             Dim d As New ResetProgressBarCallback(AddressOf ResetProgressBar)
             frmProgress.Invoke(d, New Object() {})
         Else
@@ -93,7 +94,7 @@ Module ProgressFormDelegates
     End Sub
 
     Public Sub HideProgressForm()
-        If frmProgress.ProgressBar1.InvokeRequired Then
+        If frmProgress.InvokeRequired Then
             Dim d As New HideProgressFormCallback(AddressOf HideProgressForm)
             frmProgress.Invoke(d, New Object() {})
         Else
@@ -104,7 +105,7 @@ Module ProgressFormDelegates
     End Sub
 
     Public Sub EnableProgressFormClose()
-        If frmProgress.ProgressBar1.InvokeRequired Then
+        If frmProgress.InvokeRequired Then
             Dim d As New EnableProgressFormCloseCallback(AddressOf EnableProgressFormClose)
             frmProgress.Invoke(d, New Object() {})
         Else
@@ -116,7 +117,7 @@ Module ProgressFormDelegates
     End Sub
 
     Public Sub FillProgressBar()
-        If frmProgress.ProgressBar1.InvokeRequired Then
+        If frmProgress.InvokeRequired Then
             Dim d As New FillProgressBarCallback(AddressOf FillProgressBar)
             frmProgress.Invoke(d, New Object() {})
         Else

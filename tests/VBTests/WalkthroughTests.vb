@@ -1,0 +1,263 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports BitMiracle.LibTiff.Classic
+Imports Microsoft.Win32
+Imports PdfGuiDT
+Imports PdfGuiDT.PdfGUIConstants
+Imports PdfSharp.Pdf
+Imports PdfSharp.Pdf.IO
+Imports Xunit
+
+' PdfGuiDT's full-options walkthrough from just behind the licence gate: StartMainWindow, Full
+' Options on the startup chooser, the job's panels by next/back and by their buttons, Run > Start.
+<Collection("PdfGuiDT")>
+Public Class WalkthroughTests
+    Implements IDisposable
+
+    Private ReadOnly dir As String = Path.Combine(Path.GetTempPath(), "walkthrough-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly regKey As String = "Software\SolneLin Technologies\PdfCompressor DeskTop\test-" & Guid.NewGuid().ToString("N")
+
+    Public Sub New()
+        If Environment.GetEnvironmentVariable("MONO_REGISTRY_PATH") Is Nothing Then
+            Environment.SetEnvironmentVariable("MONO_REGISTRY_PATH", Path.Combine(Path.GetTempPath(), "pdfgui-registry"))
+        End If
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", dir)
+        Directory.CreateDirectory(dir)
+        Registry.LocalMachine.CreateSubKey(regKey).Close()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Registry.LocalMachine.DeleteSubKeyTree(regKey, False)
+        Directory.Delete(dir, True)
+    End Sub
+
+    Private Function MakeTiff(ByVal name As String, ByVal pages As Integer) As String
+        Dim file As String = Path.Combine(dir, name)
+        Using t As Tiff = Tiff.Open(file, "w")
+            For p As Integer = 0 To pages - 1
+                t.SetField(TiffTag.IMAGEWIDTH, 16)
+                t.SetField(TiffTag.IMAGELENGTH, 16)
+                t.SetField(TiffTag.SAMPLESPERPIXEL, 1)
+                t.SetField(TiffTag.BITSPERSAMPLE, 8)
+                t.SetField(TiffTag.PHOTOMETRIC, Photometric.MINISBLACK)
+                t.SetField(TiffTag.ROWSPERSTRIP, 16)
+                For y As Integer = 0 To 15
+                    t.WriteScanline(New Byte(15) {}, y)
+                Next
+                t.WriteDirectory()
+            Next
+        End Using
+        Return file
+    End Function
+
+    ''' <summary>Starts the main window and presses Full Options for a compression job, then runs body.</summary>
+    Private Sub InWalkthrough(ByVal body As Action)
+        GuiThread.Run(
+            Sub()
+                GuiThread.WhenRunning(
+                    Sub()
+                        MainModule.szMainRegKey = regKey
+                        UISettings.operationType = OperationTypeSpecifier.ACTION_COMPRESS
+                        UISettings.jobType = JobTypeSpecifier.JT_BATCH_RUN
+                        frmStartup.btnFullOptions.PerformClick()
+                        body()
+                    End Sub,
+                    Sub()
+                        If frmProgress IsNot Nothing Then frmProgress.Dispose()
+                        fMainForm.Close()
+                        ' the settings are the program's globals: later tests start from defaults
+                        OutputSettings = New cvOutputOptions
+                        CompressionOptions = New cvCompressionInfo
+                        SecurityOptions = New cvSecurityInfo
+                        DecompressionOptions = New cvDecompressionInfo
+                    End Sub,
+                    AddressOf StartMainWindow)
+            End Sub)
+    End Sub
+
+    Private Sub AssertShows(ByVal i As Integer)
+        Assert.Equal(i, fMainForm.currentButton)
+        Assert.Same(childForms(i), fMainForm.childForm)
+        For j As Integer = 0 To childForms.Length - 1
+            Assert.Equal(i = j, childForms(j).Visible)
+        Next
+    End Sub
+
+    ''' <summary>Next to the last panel and Back to the first, then each panel by its button.</summary>
+    Private Sub WalkAllPanels()
+        Dim main As MDIMainForm = fMainForm
+        AssertShows(0)
+        Assert.False(main.btnBack.Enabled)
+        For i As Integer = 1 To main.maxButtonIndex
+            main.btnNext.PerformClick()
+            AssertShows(i)
+        Next
+        Assert.False(main.btnNext.Enabled)
+        For i As Integer = main.maxButtonIndex - 1 To 0 Step -1
+            main.btnBack.PerformClick()
+            AssertShows(i)
+        Next
+        For i As Integer = main.maxButtonIndex To 0 Step -1
+            main.WalkthroughButton(i).PerformClick()
+            AssertShows(i)
+        Next
+    End Sub
+
+    ''' <summary>Enters the panel by its sidebar button.</summary>
+    Private Sub GoTo_(ByVal panel As PdfCGuiPanel.PdfCGuiPanel)
+        fMainForm.WalkthroughButton(Array.IndexOf(childForms, panel)).PerformClick()
+        Assert.Same(panel, fMainForm.childForm)
+    End Sub
+
+    Private Function RunJob() As CompressionProgressForm
+        fMainForm.mnuRunStart.PerformClick()
+        Dim until As Date = Now.AddSeconds(60)
+        While Not frmProgress.btnOK.Enabled And Now < until
+            Application.DoEvents()
+        End While
+        OperationThread.Join()
+        Return frmProgress
+    End Function
+
+    <Fact>
+    Public Sub Compression_PanelsInOrder_SettingsKeptOnReentry_RunStartMakesThePdf()
+        Dim source As String = MakeTiff("scan.tif", 2)
+        InWalkthrough(
+            Sub()
+                Dim main As MDIMainForm = fMainForm
+                Assert.Equal(New String() {"ExplorerFormDT", "OutputOptionsForm", "ImageProcForm", "CompressionForm", "OCRForm", _
+                    "DocFeaturesForm", "AnnotationsForm", "SecurityOptionsForm", "JobChecklistForm"}, _
+                    childForms.Select(Function(p) p.Name).ToArray())
+                WalkAllPanels()
+                frmExplorer.txtSrcPath.Text = source
+
+                ' Options > Input File Types: the types ticked are the batch's file types
+                Dim t As New Timer With {.Interval = 300}
+                AddHandler t.Tick, Sub()
+                                       t.Stop()
+                                       Dim f As CompFileFormatsForm = Application.OpenForms.OfType(Of CompFileFormatsForm)().First()
+                                       f.FileTypeCheckBox(0).Checked = True
+                                       f.FileTypeCheckBox(8).Checked = True
+                                       f.btnOK.PerformClick()
+                                   End Sub
+                t.Start()
+                main.mnuOptionsFileTypes.PerformClick()
+                t.Dispose()
+
+                ' PDF/A keeps the colour profile chosen; then Acrobat 6 with JPEG 2000 on the compression panel
+                GoTo_(frmOutputOptions)
+                frmOutputOptions.cbAcrobatVersion.SelectedIndex = 6
+                frmOutputOptions.cbRGBProfile.SelectedIndex = 2
+                GoTo_(frmCompression)
+                Assert.Equal(1, frmCompression.cbColorFilter.Items.Count)
+                GoTo_(frmOutputOptions)
+                Assert.Equal(2, frmOutputOptions.cbRGBProfile.SelectedIndex)
+                frmOutputOptions.cbAcrobatVersion.SelectedIndex = 3
+                frmOutputOptions.udMargin.Value = 0.5D
+                GoTo_(frmCompression)
+                frmCompression.cbColorFilter.SelectedIndex = 1
+                frmCompression.udColorQuality.Value = 42
+                frmCompression.chkAutoSegmentation.Checked = True
+
+                GoTo_(frmDocFeatures)
+                frmDocFeatures.chkCustomInfo.Checked = True
+                frmDocFeatures.txtTitle.Text = "Report"
+
+                ' 40-bit encryption, and 128-bit with forms fill-in and document assembly
+                GoTo_(frmSecurity)
+                Dim sec As SecurityOptionsForm = frmSecurity
+                sec.chkEncrypt.CheckState = CheckState.Checked
+                sec.txtOwnerPasswd.Text = "owner"
+                sec.cbCompatibility.SelectedIndex = 0
+                sec.cbPrinting.SelectedIndex = 0
+                GoTo_(frmExplorer)
+                GoTo_(frmSecurity)
+                Assert.Equal(0, sec.cbCompatibility.SelectedIndex)
+                Assert.Equal(0, sec.cbPrinting.SelectedIndex)
+                Assert.Equal("owner", sec.txtOwnerPasswd.Text)
+                sec.cbCompatibility.SelectedIndex = 1
+                sec.cbModification.SelectedIndex = 1
+                sec.optFormsEtc_1.Checked = True
+                sec.chkDocAssembly.CheckState = CheckState.Checked
+                GoTo_(frmExplorer)
+
+                GoTo_(frmOutputOptions)
+                Assert.Equal(3, frmOutputOptions.cbAcrobatVersion.SelectedIndex)
+                Assert.Equal(0.5D, frmOutputOptions.udMargin.Value)
+                GoTo_(frmCompression)
+                Assert.Equal(1, frmCompression.cbColorFilter.SelectedIndex)
+                Assert.Equal(42D, frmCompression.udColorQuality.Value)
+                Assert.True(frmCompression.chkAutoSegmentation.Checked)
+                GoTo_(frmDocFeatures)
+                Assert.True(frmDocFeatures.chkCustomInfo.Checked)
+                Assert.Equal("Report", frmDocFeatures.txtTitle.Text)
+                GoTo_(frmSecurity)
+                Assert.Equal(1, sec.cbCompatibility.SelectedIndex)
+                Assert.Equal(1, sec.cbModification.SelectedIndex)
+                Assert.True(sec.optFormsEtc_1.Checked)
+                Assert.True(sec.chkDocAssembly.Checked)
+                Assert.Equal(0, frmExplorer.cbOutputFormat.SelectedIndex)
+                Assert.Equal(source, frmExplorer.txtSrcPath.Text)
+
+                GoTo_(frmJobChecklist)
+                Assert.Equal("Completed", RunJob().lblStatus.Text)
+                Assert.Equal("tif png", BatchCompressionSettings.filetypes)
+                Using doc As PdfDocument = PdfReader.Open(Path.Combine(dir, "scan.pdf"), PdfDocumentOpenMode.Import)
+                    Assert.Equal(2, doc.PageCount)
+                End Using
+                Using k As RegistryKey = Registry.LocalMachine.OpenSubKey(regKey)
+                    Dim opts As String = CStr(k.GetValue("LastCompOptions"))
+                    Assert.Contains("-m -c ON -acroversion 6", opts)
+                    Assert.Contains("-qualityc 42", opts)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Decompression_JobTypeSwitchesPanels_SettingsKeptOnReentry_RunStartMakesTheTiff()
+        Dim source As String = Path.Combine(dir, "doc.pdf")
+        Using doc As New PdfDocument()
+            doc.AddPage()
+            doc.AddPage()
+            doc.Save(source)
+        End Using
+        InWalkthrough(
+            Sub()
+                Dim main As MDIMainForm = fMainForm
+                main.cbJobType.SelectedIndex = 2
+                Assert.Equal(OperationTypeSpecifier.ACTION_DECOMPRESS, UISettings.operationType)
+                Assert.Equal(New String() {"ExplorerFormDT", "DecompImageProcForm", "DecompSecurityForm", "JobChecklistForm"}, _
+                    childForms.Select(Function(p) p.Name).ToArray())
+                Assert.Equal(4, main.picLeftMain.Controls.OfType(Of Button)().Count())
+                WalkAllPanels()
+                frmExplorer.txtSrcPath.Text = source
+                Assert.Equal(Path.Combine(dir, "doc.tif"), frmExplorer.txtDestPath.Text)
+
+                main.btnNext.PerformClick()
+                frmDecompImageProc.ResolutionOption_1.Checked = True
+                frmDecompImageProc.DpiCombo.Text = "150"
+                main.btnNext.PerformClick()
+                frmDecompSecurity.chkOwnerPwd.CheckState = CheckState.Checked
+                frmDecompSecurity.txtOwnerPwd.Text = "pw"
+                main.WalkthroughButton(0).PerformClick()
+                main.WalkthroughButton(1).PerformClick()
+                Assert.True(frmDecompImageProc.ResolutionOption_1.Checked)
+                Assert.Equal("150", frmDecompImageProc.DpiCombo.Text)
+                main.WalkthroughButton(2).PerformClick()
+                Assert.Equal("pw", frmDecompSecurity.txtOwnerPwd.Text)
+
+                Assert.Equal("Completed", RunJob().lblStatus.Text)
+                Using img As Drawing.Image = Drawing.Image.FromFile(Path.Combine(dir, "doc.tif"))
+                    Assert.Equal(2, img.GetFrameCount(Drawing.Imaging.FrameDimension.Page))
+                End Using
+
+                ' Quick Run in the job type list leaves the walkthrough
+                main.cbJobType.SelectedIndex = 0
+                Assert.Same(frmQuickRun1, main.childForm)
+                Assert.False(main.picLeftMain.Visible)
+                Assert.False(main.btnNext.Visible)
+                Assert.False(main.mnuRunStart.Enabled)
+            End Sub)
+    End Sub
+
+End Class
