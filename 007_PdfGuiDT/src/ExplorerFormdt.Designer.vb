@@ -122,7 +122,7 @@ Partial Class ExplorerFormDT
         '
         Me.btnSrcBrowse.Location = New System.Drawing.Point(433, 2)
         Me.btnSrcBrowse.Name = "btnSrcBrowse"
-        Me.btnSrcBrowse.Size = New System.Drawing.Size(71, 21)
+        Me.btnSrcBrowse.Size = New System.Drawing.Size(71, 22)
         Me.btnSrcBrowse.TabIndex = 2
         Me.btnSrcBrowse.Text = "Browse..."
         Me.btnSrcBrowse.UseVisualStyleBackColor = True
@@ -131,7 +131,7 @@ Partial Class ExplorerFormDT
         '
         Me.btnDestBrowse.Location = New System.Drawing.Point(433, 34)
         Me.btnDestBrowse.Name = "btnDestBrowse"
-        Me.btnDestBrowse.Size = New System.Drawing.Size(71, 21)
+        Me.btnDestBrowse.Size = New System.Drawing.Size(71, 22)
         Me.btnDestBrowse.TabIndex = 3
         Me.btnDestBrowse.Text = "Browse..."
         Me.btnDestBrowse.UseVisualStyleBackColor = True

@@ -942,6 +942,8 @@ L0:
         InitializeComponent()
 
         ' Add any initialization after the InitializeComponent() call.
+        ' The page box keeps its designed width where the toolstrip sizes it by its text (Mono).
+        txtCurrentPage.TextBox.MinimumSize = New Size(100, 0)
     End Sub
 
     Private Function GetThumbnailAbortHandler() As Boolean
