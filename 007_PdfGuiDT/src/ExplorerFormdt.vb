@@ -352,6 +352,8 @@ L0:
 
         ' picInner's height follows the mode, so lay the panel out again.
         picOuter_Resize(picOuter, EventArgs.Empty)
+        ' The destination proposed for the other job type is proposed again for this one.
+        If File.Exists(txtSrcPath.Text) Then SetDestFilename()
 
     End Sub
 

@@ -41,6 +41,8 @@ Friend Class QuickRunForm
         picOuter.Controls.Add(picInner)
 
         pnlExplorer.Dock = DockStyle.Fill
+        ' the file step fills the area below the step number
+        picOuter.Padding = New Padding(0, 26, 0, 0)
         pnlExplorer.Visible = False
         picOuter.Controls.Add(pnlExplorer)
 

@@ -232,6 +232,10 @@ Public Class WalkthroughTests
                 WalkAllPanels()
                 frmExplorer.txtSrcPath.Text = source
                 Assert.Equal(Path.Combine(dir, "doc.tif"), frmExplorer.txtDestPath.Text)
+                main.cbJobType.SelectedIndex = 1
+                Assert.Equal(".pdf", Path.GetExtension(frmExplorer.txtDestPath.Text))
+                main.cbJobType.SelectedIndex = 2
+                Assert.Equal(Path.Combine(dir, "doc.tif"), frmExplorer.txtDestPath.Text)
 
                 main.btnNext.PerformClick()
                 frmDecompImageProc.ResolutionOption_1.Checked = True
