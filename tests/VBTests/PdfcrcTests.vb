@@ -48,35 +48,6 @@ Public Class PdfcrcTests
         Return form
     End Function
 
-    Private Function MakeTiff(ByVal name As String, ByVal pages As Integer) As String
-        Dim file As String = Path.Combine(dir, name)
-        Using t As Tiff = Tiff.Open(file, "w")
-            For p As Integer = 0 To pages - 1
-                t.SetField(TiffTag.IMAGEWIDTH, 16)
-                t.SetField(TiffTag.IMAGELENGTH, 16)
-                t.SetField(TiffTag.SAMPLESPERPIXEL, 1)
-                t.SetField(TiffTag.BITSPERSAMPLE, 8)
-                t.SetField(TiffTag.PHOTOMETRIC, Photometric.MINISBLACK)
-                t.SetField(TiffTag.ROWSPERSTRIP, 16)
-                For y As Integer = 0 To 15
-                    t.WriteScanline(New Byte(15) {}, y)
-                Next
-                t.WriteDirectory()
-            Next
-        End Using
-        Return file
-    End Function
-
-    Private Function MakePdf(ByVal name As String, ByVal pages As Integer) As String
-        Dim file As String = Path.Combine(dir, name)
-        Using doc As New PdfDocument()
-            For p As Integer = 1 To pages
-                doc.AddPage()
-            Next
-            doc.Save(file)
-        End Using
-        Return file
-    End Function
 
     Private Sub SetLast(ByVal name As String, ByVal value As String)
         Using k As RegistryKey = Registry.LocalMachine.CreateSubKey(regKey)
@@ -86,7 +57,7 @@ Public Class PdfcrcTests
 
     <Fact>
     Public Sub Compress_TiffGoesToFreePdfNameWithItsPages()
-        Dim input As String = MakeTiff("scan.tif", 3)
+        Dim input As String = MakeTiff(dir, "scan.tif", 3)
         File.WriteAllText(Path.Combine(dir, "scan.pdf"), "taken")
         Using form As StatusForm = RunJob(input, OperationTypeSpecifier.ACTION_COMPRESS)
             Assert.Equal("Completed", form.lblStatus.Text)
@@ -101,7 +72,7 @@ Public Class PdfcrcTests
 
     <Fact>
     Public Sub Decompress_PdfGoesToTifByDefault()
-        Dim input As String = MakePdf("doc.pdf", 2)
+        Dim input As String = MakePdf(dir, "doc.pdf", 2)
         Using form As StatusForm = RunJob(input, OperationTypeSpecifier.ACTION_DECOMPRESS)
             Assert.Equal("Completed", form.lblStatus.Text)
             Assert.Equal(form.ProgressBar1.Maximum, form.ProgressBar1.Value)
@@ -115,7 +86,7 @@ Public Class PdfcrcTests
     Public Sub Decompress_LastDecompFormatOverridesTif()
         ' A one-page format takes the first page of a longer PDF; the engine's warning counts as done.
         SetLast("LastDecompFormat", "png")
-        Dim input As String = MakePdf("doc.pdf", 2)
+        Dim input As String = MakePdf(dir, "doc.pdf", 2)
         Using form As StatusForm = RunJob(input, OperationTypeSpecifier.ACTION_DECOMPRESS)
             Assert.Equal("Completed", form.lblStatus.Text)
         End Using

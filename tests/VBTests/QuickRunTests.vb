@@ -50,35 +50,6 @@ Public Class QuickRunTests
             End Sub)
     End Sub
 
-    Private Function MakeTiff(ByVal name As String, ByVal pages As Integer) As String
-        Dim file As String = Path.Combine(dir, name)
-        Using t As Tiff = Tiff.Open(file, "w")
-            For p As Integer = 0 To pages - 1
-                t.SetField(TiffTag.IMAGEWIDTH, 16)
-                t.SetField(TiffTag.IMAGELENGTH, 16)
-                t.SetField(TiffTag.SAMPLESPERPIXEL, 1)
-                t.SetField(TiffTag.BITSPERSAMPLE, 8)
-                t.SetField(TiffTag.PHOTOMETRIC, Photometric.MINISBLACK)
-                t.SetField(TiffTag.ROWSPERSTRIP, 16)
-                For y As Integer = 0 To 15
-                    t.WriteScanline(New Byte(15) {}, y)
-                Next
-                t.WriteDirectory()
-            Next
-        End Using
-        Return file
-    End Function
-
-    Private Function MakePdf(ByVal name As String, ByVal pages As Integer) As String
-        Dim file As String = Path.Combine(dir, name)
-        Using doc As New PdfDocument()
-            For p As Integer = 1 To pages
-                doc.AddPage()
-            Next
-            doc.Save(file)
-        End Using
-        Return file
-    End Function
 
     ' Step 1 (compress or decompress), then step 2 with the source file.
     Private Sub ChooseFile(ByVal decompress As Boolean, ByVal source As String)
@@ -105,7 +76,7 @@ Public Class QuickRunTests
     Public Sub QuickRun_CompressesTiffToPdfAndStoresItsOptions()
         InQuickRun(
             Sub()
-                ChooseFile(False, MakeTiff("scan.tif", 3))
+                ChooseFile(False, MakeTiff(dir, "scan.tif", 3))
                 Assert.Equal(Path.Combine(dir, "scan.pdf"), frmExplorer.txtDestPath.Text)
                 Dim prog As CompressionProgressForm = RunJob()
                 Assert.Equal("Completed", prog.lblStatus.Text)
@@ -124,7 +95,7 @@ Public Class QuickRunTests
     Public Sub QuickRun_DecompressesPdfToTiffAndToSplitJpegs()
         InQuickRun(
             Sub()
-                ChooseFile(True, MakePdf("doc.pdf", 3))
+                ChooseFile(True, MakePdf(dir, "doc.pdf", 3))
                 Assert.Equal(Path.Combine(dir, "doc.tif"), frmExplorer.txtDestPath.Text)
                 Assert.Equal("Completed", RunJob().lblStatus.Text)
                 Using img As Drawing.Image = Drawing.Image.FromFile(Path.Combine(dir, "doc.tif"))
@@ -154,7 +125,7 @@ Public Class QuickRunTests
                 frmQuickRun1.optDecompress.Checked = True
                 frmQuickRun1.btnNext.PerformClick()
                 frmExplorer.cbOutputFormat.SelectedIndex = 7
-                frmExplorer.txtSrcPath.Text = MakePdf("two.pdf", 2)
+                frmExplorer.txtSrcPath.Text = MakePdf(dir, "two.pdf", 2)
                 Assert.Equal(Path.Combine(dir, "two.png"), frmExplorer.txtDestPath.Text)
                 Assert.Equal("Completed", RunJob().lblStatus.Text)
                 Assert.True(File.Exists(Path.Combine(dir, "two_2.png")))
@@ -165,7 +136,7 @@ Public Class QuickRunTests
     Public Sub Preview_PagesThroughMultiPageFile()
         InQuickRun(
             Sub()
-                ChooseFile(False, MakeTiff("pages.tif", 3))
+                ChooseFile(False, MakeTiff(dir, "pages.tif", 3))
                 Assert.Equal("1 of 3", frmExplorer.txtCurrentPage.Text)
                 frmExplorer.btnNextPage.PerformClick()
                 Assert.Equal(2, frmExplorer.GetCurrentPage())

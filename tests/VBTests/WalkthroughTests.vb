@@ -31,25 +31,6 @@ Public Class WalkthroughTests
         Directory.Delete(dir, True)
     End Sub
 
-    Private Function MakeTiff(ByVal name As String, ByVal pages As Integer) As String
-        Dim file As String = Path.Combine(dir, name)
-        Using t As Tiff = Tiff.Open(file, "w")
-            For p As Integer = 0 To pages - 1
-                t.SetField(TiffTag.IMAGEWIDTH, 16)
-                t.SetField(TiffTag.IMAGELENGTH, 16)
-                t.SetField(TiffTag.SAMPLESPERPIXEL, 1)
-                t.SetField(TiffTag.BITSPERSAMPLE, 8)
-                t.SetField(TiffTag.PHOTOMETRIC, Photometric.MINISBLACK)
-                t.SetField(TiffTag.ROWSPERSTRIP, 16)
-                For y As Integer = 0 To 15
-                    t.WriteScanline(New Byte(15) {}, y)
-                Next
-                t.WriteDirectory()
-            Next
-        End Using
-        Return file
-    End Function
-
     ''' <summary>Starts the main window and presses Full Options for a compression job, then runs body.</summary>
     Private Sub InWalkthrough(ByVal body As Action)
         GuiThread.Run(
@@ -121,7 +102,7 @@ Public Class WalkthroughTests
 
     <Fact>
     Public Sub Compression_PanelsInOrder_SettingsKeptOnReentry_RunStartMakesThePdf()
-        Dim source As String = MakeTiff("scan.tif", 2)
+        Dim source As String = MakeTiff(dir, "scan.tif", 2)
         InWalkthrough(
             Sub()
                 Dim main As MDIMainForm = fMainForm
