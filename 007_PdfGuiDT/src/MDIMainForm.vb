@@ -26,7 +26,7 @@ Public Class MDIMainForm
     Public WithEvents mnuOptionsLogFiles As New ToolStripMenuItem("&Log Files...")
     Public WithEvents mnuOptionsFlags As New ToolStripMenuItem("&Command-Line Flags...")
     Public WithEvents mnuOptionsFileTypes As New ToolStripMenuItem("&Input File Types...")
-    Public WithEvents mnuHelpContents As New ToolStripMenuItem("&Help Topics", Nothing, Nothing, Keys.F1)
+    Public WithEvents mnuHelpContents As New ToolStripMenuItem("&Help Topics")
     Public WithEvents ToolStrip1 As ToolStrip
     Public WithEvents lblJobType As ToolStripLabel
     ''' <summary>0 quick run, 1/2 batch compress/decompress, 3/4 watched folder compress/decompress.</summary>
@@ -80,6 +80,8 @@ Public Class MDIMainForm
         mnuOptions.DropDownItems.Add(mnuOptionsFileTypes)
         MenuStrip1.Items.Insert(MenuStrip1.Items.IndexOf(mnuHelp), mnuOptions)
         mnuHelp.DropDownItems.Insert(0, mnuHelpContents)
+        mnuHelp.DropDown.PerformLayout() ' gives the items their parent; Mono registers a shortcut only then
+        mnuHelpContents.ShortcutKeys = Keys.F1
         MenuStrip1.Name = "MenuStrip1"
         mnuViewWalkthrough.Enabled = False
 

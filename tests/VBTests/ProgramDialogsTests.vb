@@ -1,0 +1,148 @@
+Imports System.IO
+Imports System.Linq
+Imports System.Windows.Forms
+Imports PdfGuiDT
+Imports Xunit
+
+' PdfGuiDT's program dialogs, opened from the main window's menus once StartMainWindow (just behind
+' the licence gate) runs.
+<Collection("PdfGuiDT")>
+Public Class ProgramDialogsTests
+    Implements IDisposable
+    Private ReadOnly dir As String = Path.Combine(Path.GetTempPath(), "progdlg-" & Guid.NewGuid().ToString("N"))
+
+    Public Sub New()
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Path.Combine(dir, "config"))
+        Directory.CreateDirectory(dir)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Directory.Delete(dir, True)
+    End Sub
+
+    ' Runs open (which returns when the dialog it shows is closed) and, once the dialog is up, use.
+    Private Shared Sub WithDialog(Of T As Form)(ByVal open As Action, ByVal use As Action(Of T))
+        WhenShown(Function(f) TypeOf f Is T, open, Sub(f) use(DirectCast(f, T)))
+    End Sub
+
+    Private Shared Sub WhenShown(ByVal match As Func(Of Form, Boolean), ByVal open As Action, ByVal use As Action(Of Form))
+        Dim err As Exception = Nothing
+        Dim tmr As New Timer With {.Interval = 100}
+        AddHandler tmr.Tick, Sub()
+                                 Dim f As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(match)
+                                 If f Is Nothing Then Return
+                                 tmr.Stop()
+                                 Try
+                                     use(f)
+                                 Catch ex As Exception
+                                     err = ex
+                                 End Try
+                                 If Not f.IsDisposed AndAlso f.Visible Then f.Close()
+                             End Sub
+        tmr.Start()
+        open()
+        tmr.Dispose()
+        If err IsNot Nothing Then Throw New Exception(err.ToString(), err)
+    End Sub
+
+    ' Clicks OK on the dialog and answers the message box it raises.
+    Private Shared Sub AnswerPrompt(ByVal ok As Button, ByVal answer As DialogResult)
+        WhenShown(Function(f) f.GetType().Name.Contains("MessageBox"), Sub() ok.PerformClick(),
+                  Sub(box) box.DialogResult = answer)
+    End Sub
+
+    Private Shared Sub InMainWindow(ByVal check As Action)
+        GuiThread.Run(Sub() GuiThread.WhenRunning(check, Sub() fMainForm.Close(), AddressOf StartMainWindow))
+    End Sub
+
+    <Fact>
+    Public Sub ProgramOptions_SurviveARestart_CancelKeepsThem()
+        GuiThread.Run(Sub() File.Delete(GUIOptionsFile()))
+        InMainWindow(
+            Sub()
+                WithDialog(Of ProgramOptionsForm)(Sub() fMainForm.mnuOptionsProgram.PerformClick(),
+                    Sub(f)
+                        Assert.Equal(CheckState.Checked, f.chkDocList.CheckState)
+                        f.chkDocList.Checked = False
+                        f.chkRuntimeSettings.Checked = False
+                        f.cbDefaultUnits.SelectedIndex = 1
+                        f.btnOK.PerformClick()
+                    End Sub)
+                WithDialog(Of ProgramOptionsForm)(Sub() fMainForm.mnuOptionsProgram.PerformClick(),
+                    Sub(f)
+                        f.chkCompression.Checked = False
+                        f.btnCancel.PerformClick()
+                    End Sub)
+                Assert.Equal(PdfGUIConstants.UnitsSystemTypes.UNITSYSTEM_METRIC, DefaultUnitSystem)
+            End Sub)
+        StickyOptions = New cvStickyOptions
+        InMainWindow(
+            Sub()
+                Assert.False(StickyOptions.saveDocList)
+                Assert.False(StickyOptions.saveLoggingOptions)
+                Assert.True(StickyOptions.saveCompressionOptions)
+                Assert.True(StickyOptions.saveAnnotations)
+                WithDialog(Of ProgramOptionsForm)(Sub() fMainForm.mnuOptionsProgram.PerformClick(),
+                    Sub(f)
+                        Assert.Equal(CheckState.Unchecked, f.chkDocList.CheckState)
+                        Assert.Equal(CheckState.Checked, f.chkSecurity.CheckState)
+                    End Sub)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CommandLineFlags_ReachTheOptionStrings()
+        InMainWindow(
+            Sub()
+                WithDialog(Of CommandLineFlagsForm)(Sub() fMainForm.mnuOptionsFlags.PerformClick(),
+                    Sub(f)
+                        f.txtCompressionFlags.Text = "-xyz 3"
+                        f.txtDecompressionFlags.Text = "-dpi 150"
+                        f.btnOK.PerformClick()
+                    End Sub)
+                Assert.EndsWith(" -xyz 3", JobFunctions.GetCompressionOptionString())
+                Assert.Equal("-dpi 150", JobFunctions.GetDecompressionOptionString())
+                WithDialog(Of CommandLineFlagsForm)(Sub() fMainForm.mnuOptionsFlags.PerformClick(),
+                    Sub(f)
+                        Assert.Equal("-xyz 3", f.txtCompressionFlags.Text)
+                        f.txtCompressionFlags.Text = ""
+                        f.btnCancel.PerformClick()
+                    End Sub)
+                Assert.Equal("-xyz 3", BatchCompressionSettings.customFlags)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FolderProperties_CreateAMissingDestinationFolder_OnlyWhenAsked()
+        Dim src As String = Path.Combine(dir, "in")
+        Dim dest As String = Path.Combine(dir, "out", "sub")
+        Directory.CreateDirectory(src)
+        Dim srcFile As String = Path.Combine(src, "a.tif")
+        File.WriteAllText(srcFile, "")
+        InMainWindow(
+            Sub()
+                UISettings.operationType = PdfGUIConstants.OperationTypeSpecifier.ACTION_COMPRESS
+                frmExplorer.txtSrcPath.Text = srcFile
+                WithDialog(Of FolderPropertiesForm)(Sub() fMainForm.mnuFileProperties.PerformClick(),
+                    Sub(f)
+                        Assert.Equal(PdfGuiDT.My.Resources.Resources.S_FILE_PROPERTIES, f.Text)
+                        f.txtDestPath.Text = Path.Combine(dest, "a.pdf")
+                        AnswerPrompt(f.btnOK, DialogResult.Cancel)
+                        Assert.True(f.Visible)
+                    End Sub)
+                Assert.False(Directory.Exists(dest))
+
+                frmExplorer.txtSrcPath.Text = src
+                WithDialog(Of FolderPropertiesForm)(Sub() fMainForm.mnuFileProperties.PerformClick(),
+                    Sub(f)
+                        Assert.Equal(PdfGuiDT.My.Resources.Resources.S_FOLDER_PROPERTIES, f.Text)
+                        f.txtDestPath.Text = dest
+                        AnswerPrompt(f.btnOK, DialogResult.OK)
+                        Assert.True(f.IsDisposed OrElse Not f.Visible)
+                    End Sub)
+                Assert.True(Directory.Exists(dest))
+                Assert.Equal(src, frmExplorer.txtSrcPath.Text)
+                Assert.Equal(dest, frmExplorer.txtDestPath.Text)
+            End Sub)
+    End Sub
+End Class
