@@ -1,7 +1,5 @@
 ' Stand-in for the VB6 compatibility library's control arrays (Microsoft.VisualBasic.Compatibility.VB6,
 ' not available here): only the members and events the PdfGuiDT forms use.
-Imports System.ComponentModel
-Imports System.Windows.Forms
 
 Namespace Microsoft.VisualBasic.Compatibility.VB6
 

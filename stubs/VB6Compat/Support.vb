@@ -1,7 +1,5 @@
 ' Stand-in for the VB6 compatibility library's Support functions (Microsoft.VisualBasic.Compatibility.VB6,
 ' not available here): only the functions the PdfGuiDT forms call.
-Imports System.Drawing
-Imports System.Windows.Forms
 
 Namespace Microsoft.VisualBasic.Compatibility.VB6
 

@@ -1,6 +1,5 @@
 Imports System.Collections.Concurrent
 Imports System.Threading
-Imports System.Windows.Forms
 Imports PdfGuiDT
 Imports Xunit
 

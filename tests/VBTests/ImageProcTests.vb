@@ -1,5 +1,4 @@
 Imports System.ComponentModel
-Imports System.Windows.Forms
 Imports PdfGuiDT
 Imports Xunit
 

@@ -1,6 +1,4 @@
 Imports System.IO
-Imports System.Linq
-Imports System.Windows.Forms
 Imports PdfGuiDT
 Imports Xunit
 

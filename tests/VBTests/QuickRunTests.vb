@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Windows.Forms
 Imports BitMiracle.LibTiff.Classic
 Imports Microsoft.Win32
 Imports PdfGuiDT
