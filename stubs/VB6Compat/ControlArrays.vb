@@ -49,8 +49,17 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
             Return items(Index)
         End Function
 
-        Protected MustOverride Sub Hook(ByVal o As Control)
-        Protected MustOverride Sub Unhook(ByVal o As Control)
+        Public Event Click As EventHandler
+
+        Protected Overridable Sub Hook(ByVal o As Control)
+            AddHandler o.Click, AddressOf OnClick
+        End Sub
+        Protected Overridable Sub Unhook(ByVal o As Control)
+            RemoveHandler o.Click, AddressOf OnClick
+        End Sub
+        Private Sub OnClick(ByVal sender As Object, ByVal e As EventArgs)
+            RaiseEvent Click(sender, e)
+        End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
@@ -112,7 +121,6 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
 
     Public Class ButtonArray
         Inherits BaseControlArray
-        Public Event Click As EventHandler
 
         Public Sub New()
         End Sub
@@ -125,21 +133,10 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
                 Return CType(BaseItem(Index), Button)
             End Get
         End Property
-
-        Protected Overrides Sub Hook(ByVal o As Control)
-            AddHandler o.Click, AddressOf OnClick
-        End Sub
-        Protected Overrides Sub Unhook(ByVal o As Control)
-            RemoveHandler o.Click, AddressOf OnClick
-        End Sub
-        Private Sub OnClick(ByVal sender As Object, ByVal e As EventArgs)
-            RaiseEvent Click(sender, e)
-        End Sub
     End Class
 
     Public Class CheckBoxArray
         Inherits BaseControlArray
-        Public Event Click As EventHandler
         Public Event CheckStateChanged As EventHandler
 
         Public Sub New()
@@ -155,15 +152,12 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
         End Property
 
         Protected Overrides Sub Hook(ByVal o As Control)
-            AddHandler o.Click, AddressOf OnClick
+            MyBase.Hook(o)
             AddHandler CType(o, CheckBox).CheckStateChanged, AddressOf OnCheckStateChanged
         End Sub
         Protected Overrides Sub Unhook(ByVal o As Control)
-            RemoveHandler o.Click, AddressOf OnClick
+            MyBase.Unhook(o)
             RemoveHandler CType(o, CheckBox).CheckStateChanged, AddressOf OnCheckStateChanged
-        End Sub
-        Private Sub OnClick(ByVal sender As Object, ByVal e As EventArgs)
-            RaiseEvent Click(sender, e)
         End Sub
         Private Sub OnCheckStateChanged(ByVal sender As Object, ByVal e As EventArgs)
             RaiseEvent CheckStateChanged(sender, e)
@@ -172,7 +166,6 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
 
     Public Class RadioButtonArray
         Inherits BaseControlArray
-        Public Event Click As EventHandler
         Public Event CheckedChanged As EventHandler
 
         Public Sub New()
@@ -188,15 +181,12 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
         End Property
 
         Protected Overrides Sub Hook(ByVal o As Control)
-            AddHandler o.Click, AddressOf OnClick
+            MyBase.Hook(o)
             AddHandler CType(o, RadioButton).CheckedChanged, AddressOf OnCheckedChanged
         End Sub
         Protected Overrides Sub Unhook(ByVal o As Control)
-            RemoveHandler o.Click, AddressOf OnClick
+            MyBase.Unhook(o)
             RemoveHandler CType(o, RadioButton).CheckedChanged, AddressOf OnCheckedChanged
-        End Sub
-        Private Sub OnClick(ByVal sender As Object, ByVal e As EventArgs)
-            RaiseEvent Click(sender, e)
         End Sub
         Private Sub OnCheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
             RaiseEvent CheckedChanged(sender, e)
@@ -205,7 +195,6 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
 
     Public Class LabelArray
         Inherits BaseControlArray
-        Public Event Click As EventHandler
 
         Public Sub New()
         End Sub
@@ -218,16 +207,6 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
                 Return CType(BaseItem(Index), Label)
             End Get
         End Property
-
-        Protected Overrides Sub Hook(ByVal o As Control)
-            AddHandler o.Click, AddressOf OnClick
-        End Sub
-        Protected Overrides Sub Unhook(ByVal o As Control)
-            RemoveHandler o.Click, AddressOf OnClick
-        End Sub
-        Private Sub OnClick(ByVal sender As Object, ByVal e As EventArgs)
-            RaiseEvent Click(sender, e)
-        End Sub
     End Class
 
 End Namespace
