@@ -7,23 +7,11 @@ Imports Xunit
 ' main window and settings as StartMainWindow sets them up, the panel hosted in the main window.
 <Collection("PdfGuiDT")>
 Public Class OcrTests
-    Implements IDisposable
+    Inherits TestFolder
 
-    Private ReadOnly dir As String = Path.Combine(Path.GetTempPath(), "ocr-" & Guid.NewGuid().ToString("N"))
-
-    Public Sub New()
-        If Environment.GetEnvironmentVariable("MONO_REGISTRY_PATH") Is Nothing Then
-            Environment.SetEnvironmentVariable("MONO_REGISTRY_PATH", Path.Combine(Path.GetTempPath(), "pdfgui-registry"))
-        End If
-        If Environment.GetEnvironmentVariable("XDG_CONFIG_HOME") Is Nothing Then
-            Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", dir)
-        End If
-        Directory.CreateDirectory(dir)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
+    Public Overrides Sub Dispose()
         MainModule.bEvalCopy = False
-        Directory.Delete(dir, True)
+        MyBase.Dispose()
     End Sub
 
     ' Runs check in the started main window; the licence would grant the permissions given.

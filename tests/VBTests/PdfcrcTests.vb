@@ -9,22 +9,7 @@ Imports Xunit
 ' pdfcrc's jobs from just behind StatusForm_Load's licence gate: the globals are set as Load sets
 ' them and the job runs on its own thread with a StatusForm as its status display.
 Public Class PdfcrcTests
-    Implements IDisposable
-
-    Private ReadOnly dir As String = Path.Combine(Path.GetTempPath(), "pdfcrc-" & Guid.NewGuid().ToString("N"))
-    Private ReadOnly regKey As String = "Software\SolneLin Technologies\PdfCompressor DeskTop\test-" & Guid.NewGuid().ToString("N")
-
-    Public Sub New()
-        If Environment.GetEnvironmentVariable("MONO_REGISTRY_PATH") Is Nothing Then
-            Environment.SetEnvironmentVariable("MONO_REGISTRY_PATH", Path.Combine(Path.GetTempPath(), "pdfcrc-registry"))
-        End If
-        Directory.CreateDirectory(dir)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Registry.LocalMachine.DeleteSubKeyTree(regKey, False)
-        Directory.Delete(dir, True)
-    End Sub
+    Inherits TestFolder
 
     Private Function RunJob(ByVal input As String, ByVal op As OperationTypeSpecifier) As StatusForm
         ' Showing the form would run StatusForm_Load and its gate; a handle is enough for Invoke.

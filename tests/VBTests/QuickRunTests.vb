@@ -10,24 +10,7 @@ Imports Xunit
 ' chooser, the four steps and the progress window.
 <Collection("PdfGuiDT")>
 Public Class QuickRunTests
-    Implements IDisposable
-
-    Private ReadOnly dir As String = Path.Combine(Path.GetTempPath(), "quickrun-" & Guid.NewGuid().ToString("N"))
-    Private ReadOnly regKey As String = "Software\SolneLin Technologies\PdfCompressor DeskTop\test-" & Guid.NewGuid().ToString("N")
-
-    Public Sub New()
-        If Environment.GetEnvironmentVariable("MONO_REGISTRY_PATH") Is Nothing Then
-            Environment.SetEnvironmentVariable("MONO_REGISTRY_PATH", Path.Combine(Path.GetTempPath(), "pdfgui-registry"))
-        End If
-        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", dir)
-        Directory.CreateDirectory(dir)
-        Registry.LocalMachine.CreateSubKey(regKey).Close()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Registry.LocalMachine.DeleteSubKeyTree(regKey, False)
-        Directory.Delete(dir, True)
-    End Sub
+    Inherits TestFolder
 
     ' Starts the main window, presses Quick Run on the chooser, then runs body.
     Private Sub InQuickRun(ByVal body As Action)

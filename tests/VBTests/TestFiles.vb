@@ -34,3 +34,25 @@ Friend Module TestFiles
         Return file
     End Function
 End Module
+
+''' <summary>A test's own scratch folder (also its user settings folder) and install key.</summary>
+Public MustInherit Class TestFolder
+    Implements IDisposable
+
+    Protected ReadOnly dir As String = Path.Combine(Path.GetTempPath(), "vbtests-" & Guid.NewGuid().ToString("N"))
+    Protected ReadOnly regKey As String = "Software\SolneLin Technologies\PdfCompressor DeskTop\test-" & Guid.NewGuid().ToString("N")
+
+    Public Sub New()
+        If Environment.GetEnvironmentVariable("MONO_REGISTRY_PATH") Is Nothing Then
+            Environment.SetEnvironmentVariable("MONO_REGISTRY_PATH", Path.Combine(Path.GetTempPath(), "vbtests-registry"))
+        End If
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", dir)
+        Directory.CreateDirectory(dir)
+        Microsoft.Win32.Registry.LocalMachine.CreateSubKey(regKey).Close()
+    End Sub
+
+    Public Overridable Sub Dispose() Implements IDisposable.Dispose
+        Microsoft.Win32.Registry.LocalMachine.DeleteSubKeyTree(regKey, False)
+        Directory.Delete(dir, True)
+    End Sub
+End Class

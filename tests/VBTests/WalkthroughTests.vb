@@ -11,24 +11,7 @@ Imports Xunit
 ' Options on the startup chooser, the job's panels by next/back and by their buttons, Run > Start.
 <Collection("PdfGuiDT")>
 Public Class WalkthroughTests
-    Implements IDisposable
-
-    Private ReadOnly dir As String = Path.Combine(Path.GetTempPath(), "walkthrough-" & Guid.NewGuid().ToString("N"))
-    Private ReadOnly regKey As String = "Software\SolneLin Technologies\PdfCompressor DeskTop\test-" & Guid.NewGuid().ToString("N")
-
-    Public Sub New()
-        If Environment.GetEnvironmentVariable("MONO_REGISTRY_PATH") Is Nothing Then
-            Environment.SetEnvironmentVariable("MONO_REGISTRY_PATH", Path.Combine(Path.GetTempPath(), "pdfgui-registry"))
-        End If
-        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", dir)
-        Directory.CreateDirectory(dir)
-        Registry.LocalMachine.CreateSubKey(regKey).Close()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Registry.LocalMachine.DeleteSubKeyTree(regKey, False)
-        Directory.Delete(dir, True)
-    End Sub
+    Inherits TestFolder
 
     ''' <summary>Starts the main window and presses Full Options for a compression job, then runs body.</summary>
     Private Sub InWalkthrough(ByVal body As Action)
