@@ -72,10 +72,6 @@ Partial Friend Class CompressionForm
         End With
     End Sub
 
-    Public Overrides Function CheckForm() As Boolean
-        Return True
-    End Function
-
     Private Sub SetEnabledStates()
         lblMRCQuality.Enabled = chkAutoSegmentation.Checked
         udMRCQuality.Enabled = chkAutoSegmentation.Checked

@@ -78,10 +78,6 @@ Partial Friend Class DocFeaturesForm
         End With
     End Sub
 
-    Public Overrides Function CheckForm() As Boolean
-        Return True
-    End Function
-
     Private Sub chkCustomInfo_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkCustomInfo.CheckedChanged
         If Not IsInitialized Then Exit Sub
         grpInfo.Enabled = chkCustomInfo.Checked

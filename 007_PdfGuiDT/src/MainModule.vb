@@ -56,7 +56,7 @@ Friend Module MainModule
     Public frmProgress As CompressionProgressForm
     ''' <summary>The walkthrough panels of the current job, in order, from 0.</summary>
     Public childForms() As PdfCGuiPanel.PdfCGuiPanel = New PdfCGuiPanel.PdfCGuiPanel() {}
-    ' Forms of the other panels and dialogs are declared here as they come into the build:
+    ' forms of the other panels and dialogs
     Public frmSecurity As SecurityOptionsForm
     Public frmOCRZones As OCRZonesForm
     Public frmTiffOptions As TiffOptionsForm

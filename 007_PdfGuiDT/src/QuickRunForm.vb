@@ -120,7 +120,6 @@ Friend Class QuickRunForm
     ''' <summary>Hosts frmExplorer, set for the chosen operation, in the step area.</summary>
     Private Sub ShowExplorer()
         Dim motif As PdfGUIConstants.OperationTypeSpecifier = UISettings.operationType
-        If frmExplorer Is Nothing Then frmExplorer = New ExplorerFormDT
         If frmExplorer.Parent IsNot pnlExplorer Then
             frmExplorer.TopLevel = False
             pnlExplorer.Controls.Add(frmExplorer)
