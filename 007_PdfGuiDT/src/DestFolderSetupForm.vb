@@ -61,6 +61,7 @@ Friend Class DestFolderSetupForm
             MsgBox(My.Resources.S_MUST_SPECIFY_PATH, MsgBoxStyle.Exclamation, My.Resources.S_INPUT_ERROR)
         Else
             ' The dialog stays open until one of these checks passes or Cancel is pressed.
+            Me.DialogResult = System.Windows.Forms.DialogResult.OK ' ends the modal loop under Mono too
             Me.Hide()
         End If
     End Sub
