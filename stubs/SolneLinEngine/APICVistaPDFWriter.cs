@@ -100,6 +100,11 @@ namespace SolneLin
             }
             st.OutName = name;
             st.Doc = new PdfDocument();
+            // Of the options only "-acroversion N" is read: Acrobat N writes PDF 1.(N-1).
+            string[] words = (Text(Option) ?? "").Split(new[] { ' ' }, StringSplitOptions.RemoveEmptyEntries);
+            int at = Array.IndexOf(words, "-acroversion"), acro;
+            if (at >= 0 && at + 1 < words.Length && int.TryParse(words[at + 1], out acro) && acro >= 3 && acro <= 8)
+                st.Doc.Version = 9 + acro;
             st.Pages = 0;
             st.FinalSize = 0;
             return true;

@@ -51,8 +51,21 @@ Public Class PdfcrcTests
         End Using
         Using doc As PdfDocument = PdfReader.Open(Path.Combine(dir, "scan_CV1.pdf"), PdfDocumentOpenMode.Import)
             Assert.Equal(3, doc.PageCount)
+            Assert.Equal(14, doc.Version)
         End Using
         Assert.Equal("taken", File.ReadAllText(Path.Combine(dir, "scan.pdf")))
+    End Sub
+
+    <Fact>
+    Public Sub Compress_LastCompOptionsOverrideTheDefaults()
+        SetLast("LastCompOptions", "-m -acroversion 7")
+        Dim input As String = MakeTiff(dir, "scan.tif", 1)
+        Using form As StatusForm = RunJob(input, OperationTypeSpecifier.ACTION_COMPRESS)
+            Assert.Equal("Completed", form.lblStatus.Text)
+        End Using
+        Using doc As PdfDocument = PdfReader.Open(Path.Combine(dir, "scan.pdf"), PdfDocumentOpenMode.Import)
+            Assert.Equal(16, doc.Version)
+        End Using
     End Sub
 
     <Fact>
