@@ -129,47 +129,30 @@ Partial Friend Class AnnotationsForm
 		txtLastWMPage.Enabled = optWMPageRange_1.Checked
 	End Sub
 
-	Private Sub txtFirstWMPage_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtFirstWMPage.KeyPress
-		If IsValidIntegerInput(e.KeyChar, txtFirstWMPage.Text, txtFirstWMPage.SelectionStart, False) = False Then
+	Private Sub txtWMPage_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtFirstWMPage.KeyPress, txtLastWMPage.KeyPress
+		Dim box As TextBox = CType(sender, TextBox)
+		If IsValidIntegerInput(e.KeyChar, box.Text, box.SelectionStart, False) = False Then
 			Beep()
 			e.Handled = True
 		End If
 	End Sub
 
-	Private Sub txtLastWMPage_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtLastWMPage.KeyPress
-		If IsValidIntegerInput(e.KeyChar, txtLastWMPage.Text, txtLastWMPage.SelectionStart, False) = False Then
+	' Same rule as the stamp page boxes: a page outside 1..32767 becomes the fallback.
+	Private Function CheckedPage(ByVal text As String, ByVal fallback As String) As String
+		If Not IsNumeric(text) OrElse Len(text) > 5 OrElse CInt(text) < 1 OrElse CInt(text) > 32767 Then
 			Beep()
-			e.Handled = True
+			text = fallback
 		End If
-	End Sub
+		Return CStr(CShort(Val(text)))
+	End Function
 
-	' Same rule as the stamp page boxes: a first page outside 1..32767 becomes 1.
 	Private Sub txtFirstWMPage_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFirstWMPage.LostFocus
-		If IsNumeric(txtFirstWMPage.Text) = False Or Len(txtFirstWMPage.Text) > 5 Then
-			Beep()
-			txtFirstWMPage.Text = 1
-		End If
-		Dim temp As Integer = CInt(txtFirstWMPage.Text)
-		If temp < 1 Or temp > 32767 Then
-			Beep()
-			temp = 1
-		End If
-		txtFirstWMPage.Text = CStr(CShort(temp))
+		txtFirstWMPage.Text = CheckedPage(txtFirstWMPage.Text, "1")
 	End Sub
 
 	' An invalid last page falls back to the first page.
 	Private Sub txtLastWMPage_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtLastWMPage.LostFocus
-		If IsNumeric(txtLastWMPage.Text) = False Or Len(txtLastWMPage.Text) > 5 Then
-			Beep()
-			txtLastWMPage.Text = txtFirstWMPage.Text
-		End If
-		Dim temp As Integer = CInt(txtLastWMPage.Text)
-		If temp < 1 Or temp > 32767 Then
-			Beep()
-			txtLastWMPage.Text = txtFirstWMPage.Text
-			temp = CInt(Val(txtFirstWMPage.Text))
-		End If
-		txtLastWMPage.Text = CStr(CShort(temp))
+		txtLastWMPage.Text = CheckedPage(txtLastWMPage.Text, txtFirstWMPage.Text)
 	End Sub
 
 	Private Sub lblNotSupported_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblNotSupported.Click

@@ -198,8 +198,7 @@ Public Class MDIMainForm
     End Sub
 
     Private Sub mnuHelpAbout_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuHelpAbout.Click
-        Dim frmAbout As New AboutForm
-        frmAbout.ShowDialog(Me)
+        Call New AboutForm().ShowDialog(Me)
     End Sub
 
     ''' <summary>Source and destination of the job, written back to the file chooser panel on OK.</summary>
@@ -221,24 +220,20 @@ Public Class MDIMainForm
     End Sub
 
     Private Sub mnuOptionsProgram_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuOptionsProgram.Click
-        Dim frm As New ProgramOptionsForm
-        frm.ShowDialog(Me)
+        Call New ProgramOptionsForm().ShowDialog(Me)
     End Sub
 
     Private Sub mnuOptionsLogFiles_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuOptionsLogFiles.Click
-        Dim frm As New LogfileSettingsForm
-        frm.ShowDialog(Me)
+        Call New LogfileSettingsForm().ShowDialog(Me)
     End Sub
 
     ''' <summary>The input file types a compression batch takes (CompressionFormats' selection).</summary>
     Private Sub mnuOptionsFileTypes_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuOptionsFileTypes.Click
-        Dim frm As New CompFileFormatsForm
-        frm.ShowDialog(Me)
+        Call New CompFileFormatsForm().ShowDialog(Me)
     End Sub
 
     Private Sub mnuOptionsFlags_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuOptionsFlags.Click
-        Dim frm As New CommandLineFlagsForm
-        frm.ShowDialog(Me)
+        Call New CommandLineFlagsForm().ShowDialog(Me)
     End Sub
 
     ''' <summary>The layout figures window reads the walkthrough buttons, so it opens once they exist.</summary>
