@@ -10,6 +10,21 @@ namespace PdfCompressorContextMenu.PdfCompressorContextMenu
 {
 	
 	[TargetExtensionAttribute(".tif", true)]
+	[TargetExtensionAttribute(".tiff", true)]
+	[TargetExtensionAttribute(".jpg", true)]
+	[TargetExtensionAttribute(".jpeg", true)]
+	[TargetExtensionAttribute(".bmp", true)]
+	[TargetExtensionAttribute(".gif", true)]
+	[TargetExtensionAttribute(".jp2", true)]
+	[TargetExtensionAttribute(".j2k", true)]
+	[TargetExtensionAttribute(".jpc", true)]
+	[TargetExtensionAttribute(".png", true)]
+	[TargetExtensionAttribute(".tga", true)]
+	[TargetExtensionAttribute(".wmf", true)]
+	[TargetExtensionAttribute(".pcx", true)]
+	[TargetExtensionAttribute(".ico", true)]
+	[TargetExtensionAttribute(".pnm", true)]
+	[TargetExtensionAttribute(".pdf", true)]
 	[GuidAttribute("0E202AE7-1782-4d70-B9E1-735335B1289F")]
 	[ComVisibleAttribute(true)]
 	public class PdfCompressorContextMenu : ContextMenuExtension

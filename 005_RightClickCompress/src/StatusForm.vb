@@ -82,7 +82,7 @@ Public Partial Class StatusForm
                                           "Software\SolneLin Technologies\PdfCompressor DeskTop", _
                                           "CurrentVersion")     ' Retrieve value from registry (HKEY_LOCAL_MACHINE)
         If tempPath = "" Then ' If unable to find it, get out
-            Exit Sub    ' Exit if problems with startup
+            End    ' Exit if problems with startup
         Else    ' did find software - set path of main registry key (to multi-subkey structure)
             strMainRegKey = "Software\SolneLin Technologies\PdfCompressor DeskTop\" & tempPath
         End If ' length of path is not zero?  Did find software?

@@ -155,7 +155,6 @@ Partial Class EvalExpirationForm
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.BackColor = System.Drawing.SystemColors.Control
         Me.ClientSize = New System.Drawing.Size(314, 340)
-        Me.ControlBox = False
         Me.Controls.Add(Me.LinkLabel1)
         Me.Controls.Add(Me.OKButton)
         Me.Controls.Add(Me.Label2)
@@ -175,6 +174,7 @@ Partial Class EvalExpirationForm
         Me.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.Text = "Evaluation Copy Expired!"
+        Me.ControlBox = False
         CType(Me.Image2, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()

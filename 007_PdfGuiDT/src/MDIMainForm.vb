@@ -88,7 +88,7 @@ Public Class MDIMainForm
         cbJobType.Name = "cbJobType"
         cbJobType.DropDownStyle = ComboBoxStyle.DropDownList
         cbJobType.Size = New Size(220, 23)
-        cbJobType.Items.AddRange(New Object() {"Quick Run", "Batch Compression", "Batch Decompression", _
+        cbJobType.Items.AddRange(New Object() {My.Resources.S_QUICK_RUN_SPECIALIZED_HEADER, "Batch Compression", "Batch Decompression", _
             "Watched Folder Compression", "Watched Folder Decompression"})
         ToolStrip1.Items.AddRange(New ToolStripItem() {lblJobType, cbJobType})
         ToolStrip1.Name = "ToolStrip1"

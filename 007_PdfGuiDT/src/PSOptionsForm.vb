@@ -18,13 +18,14 @@ Friend Class PSOptionsForm
 
     Private Sub frmPSOptions_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 
+        cbPSLevel.Items.Clear()
         cbPSLevel.Items.Add("1")
         cbPSLevel.Items.Add("2")
         cbPSLevel.Items.Add("3")
 
         chkRemoveFonts.CheckState = Bool2Check(BatchDecompressionSettings.psOptions.removeFonts)
 
-        ' Must follow the three Items.Add calls; index 0..2 maps to level 1..3, and a stored level
+        ' Must follow the Items calls; index 0..2 maps to level 1..3, and a stored level
         ' above 3 throws.
         cbPSLevel.SelectedIndex = BatchDecompressionSettings.psOptions.PSLevel - 1
 

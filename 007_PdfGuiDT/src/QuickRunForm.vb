@@ -58,7 +58,7 @@ Friend Class QuickRunForm
         Me.Controls.Add(pnlButtons)
 
         Me.Name = "QuickRunForm"
-        Me.Text = "Quick Run"
+        Me.Text = My.Resources.S_QUICK_RUN_SPECIALIZED_HEADER
         IsInitialized = True
     End Sub
 
@@ -83,7 +83,7 @@ Friend Class QuickRunForm
     ''' <summary>Shows the controls, heading and buttons of one step.</summary>
     Public Sub ShowStep(ByVal iStep As Integer)
         currentStep = iStep
-        lblStepNumber.Text = "Step " & iStep & " of 4"
+        lblStepNumber.Text = String.Format(My.Resources.S_STEP_M_OF_N, iStep, 4)
         optCompress.Visible = (iStep = 1)
         optDecompress.Visible = (iStep = 1)
         lblInfo.Visible = (iStep > 2)
@@ -95,7 +95,7 @@ Friend Class QuickRunForm
         Dim bDecompress As Boolean = (UISettings.operationType = PdfGUIConstants.OperationTypeSpecifier.ACTION_DECOMPRESS)
         Select Case iStep
             Case 1
-                lblHeading.Text = "Quick Run"
+                lblHeading.Text = My.Resources.S_QUICK_RUN_SPECIALIZED_HEADER
                 lblExplanation.Text = "Choose whether to compress a document into a PDF file or to decompress a PDF file into images."
             Case 2
                 ShowExplorer()
@@ -104,7 +104,7 @@ Friend Class QuickRunForm
                 If bDecompress Then
                     lblExplanation.Text = "The PDF file is decompressed with the format options chosen in the previous step."
                     lblInfo.Text = "Output format: " & DecompressionFormats.Formats(frmExplorer.cbOutputFormat.SelectedIndex + 1).displayName & vbCrLf & _
-                        "Split into one file a page: " & IIf(BatchDecompressionSettings.splitOutput, "yes", "no")
+                        "Split into one file a page: " & IIf(BatchDecompressionSettings.splitOutput, My.Resources.S_YES, My.Resources.S_NO)
                 Else
                     lblExplanation.Text = "The document is compressed with the current compression settings."
                     lblInfo.Text = "Options: " & GetCompressionOptionString()
@@ -145,7 +145,7 @@ Friend Class QuickRunForm
         If currentStep = 3 Then
             ' the explorer keeps the file and format chosen before
             currentStep = 2
-            lblStepNumber.Text = "Step 2 of 4"
+            lblStepNumber.Text = String.Format(My.Resources.S_STEP_M_OF_N, 2, 4)
             lblInfo.Visible = False
             pnlExplorer.Visible = True
             pnlExplorer.BringToFront()

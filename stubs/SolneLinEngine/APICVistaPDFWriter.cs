@@ -199,16 +199,18 @@ namespace SolneLin
         }
 
         // Saves the output (to the file, or to memory when Open had no name) and records its size.
-        // PDFsharp cannot save a document without pages: that gives EMPTY_FILE and no output.
+        // PDFsharp cannot save a document without pages: that gives no output and EMPTY_FILE, or
+        // the error of the last call when one is pending (an input that could not be added).
         private static unsafe bool C_APICVistaPDFWriterCBV(APICVistaPDFWriter* p)
         {
+            int pending = State(p).Error;
             WriterState st = Begin(p, true);
             if (st == null) return false;
             PdfDocument doc = st.Doc;
             st.Doc = null;
             if (st.Pages == 0)
             {
-                st.Error = Engine.EMPTY_FILE;
+                st.Error = pending != Engine.NO_ERROR ? pending : Engine.EMPTY_FILE;
                 return false;
             }
             try

@@ -144,7 +144,7 @@ namespace SolneLin
                 if (Page < 1 || Page > FrameCount(image)) { Error = BAD_PARAM; return null; }
                 if (Page > 1) image.SelectActiveFrame(FrameDimension.Page, Page - 1);
                 Bitmap page = new Bitmap(image);
-                page.SetResolution(Dpi(image.HorizontalResolution), Dpi(image.VerticalResolution));
+                page.SetResolution(Dpi(image, image.HorizontalResolution), Dpi(image, image.VerticalResolution));
                 return page;
             }
         }
@@ -152,6 +152,13 @@ namespace SolneLin
         public static float Dpi(float resolution)
         {
             return resolution > 1 ? resolution : 72;
+        }
+
+        // An image's resolution in dpi; a TIFF's ResolutionUnit (0x0128) of 3 gives it per centimetre.
+        public static float Dpi(Image image, float resolution)
+        {
+            bool cm = Array.IndexOf(image.PropertyIdList, 0x0128) >= 0 && image.GetPropertyItem(0x0128).Value[0] == 3;
+            return Dpi(cm ? resolution * 2.54f : resolution);
         }
 
         // Adds one PDF page that the image fills. JPEG data is embedded as it is, other images as PNG.
@@ -181,8 +188,8 @@ namespace SolneLin
                 stream.Position = 0;
             }
             PdfPage page = doc.AddPage();
-            page.Width = XUnit.FromPoint(image.Width * 72.0 / Dpi(image.HorizontalResolution));
-            page.Height = XUnit.FromPoint(image.Height * 72.0 / Dpi(image.VerticalResolution));
+            page.Width = XUnit.FromPoint(image.Width * 72.0 / Dpi(image, image.HorizontalResolution));
+            page.Height = XUnit.FromPoint(image.Height * 72.0 / Dpi(image, image.VerticalResolution));
             using (XImage ximage = XImage.FromStream(stream))
             using (XGraphics gfx = XGraphics.FromPdfPage(page))
                 gfx.DrawImage(ximage, 0, 0, page.Width.Point, page.Height.Point);

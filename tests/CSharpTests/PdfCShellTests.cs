@@ -105,16 +105,18 @@ public class PdfCShellTests
     }
 
     [Fact]
-    public void RegisterAddsTheHandlerForTifAndUnRegisterRemovesIt()
+    public void RegisterAddsTheHandlerForTifAndPdfAndUnRegisterRemovesIt()
     {
-        string handler = @".tif\shellex\ContextMenuHandlers\" + typeof(Extension).FullName;
+        string[] handlers = { @".tif\shellex\ContextMenuHandlers\" + typeof(Extension).FullName, @".pdf\shellex\ContextMenuHandlers\" + typeof(Extension).FullName };
         Extension.Register(typeof(object));
-        using (RegistryKey key = Registry.ClassesRoot.OpenSubKey(handler))
-            Assert.Equal("{0E202AE7-1782-4D70-B9E1-735335B1289F}", key.GetValue(""));
+        foreach (string handler in handlers)
+            using (RegistryKey key = Registry.ClassesRoot.OpenSubKey(handler))
+                Assert.Equal("{0E202AE7-1782-4D70-B9E1-735335B1289F}", key.GetValue(""));
         using (RegistryKey key = Registry.ClassesRoot.OpenSubKey(@"CLSID\{0E202AE7-1782-4D70-B9E1-735335B1289F}"))
             Assert.Equal(typeof(Extension).FullName, key.GetValue(""));
         Extension.UnRegister(typeof(object));
-        Assert.Null(Registry.ClassesRoot.OpenSubKey(handler));
+        foreach (string handler in handlers)
+            Assert.Null(Registry.ClassesRoot.OpenSubKey(handler));
         Assert.Null(Registry.ClassesRoot.OpenSubKey(@"CLSID\{0E202AE7-1782-4D70-B9E1-735335B1289F}"));
     }
 }

@@ -104,7 +104,7 @@ Public Class PdfcrcTests
         Dim badTif As String = Path.Combine(dir, "bad.tif")
         File.WriteAllText(badTif, "not an image")
         Using form As StatusForm = RunJob(badTif, OperationTypeSpecifier.ACTION_COMPRESS)
-            Assert.Equal("ERROR: Empty file", form.lblStatus.Text)
+            Assert.Equal("ERROR: Input file has an unknown format", form.lblStatus.Text)
             Assert.Equal(Drawing.Color.Red, form.lblStatus.ForeColor)
         End Using
         Assert.False(File.Exists(Path.Combine(dir, "bad_CV1.pdf")))
