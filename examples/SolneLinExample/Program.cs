@@ -12,6 +12,7 @@ static class Program
     static int Main(string[] args)
     {
         string dir = args.Length > 0 ? args[0] : ".";
+        Directory.CreateDirectory(dir);
         string tif = Path.Combine(dir, "input.tif"), jpg = Path.Combine(dir, "input.jpg");
         string pdf = Path.Combine(dir, "output.pdf"), outTif = Path.Combine(dir, "output.tif");
         MakeTiff(tif, 3);
