@@ -9,9 +9,6 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
 
         Protected ReadOnly items As New SortedDictionary(Of Short, Control)
 
-        Public Sub New()
-        End Sub
-
         Public Sub New(ByVal container As IContainer)
             If container IsNot Nothing Then container.Add(Me)
         End Sub
@@ -40,25 +37,13 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
             Return items.Keys.Max()
         End Function
 
-        Public Function LBound() As Short
-            If items.Count = 0 Then Return 0
-            Return items.Keys.Min()
-        End Function
-
         Protected Function BaseItem(ByVal Index As Short) As Control
             Return items(Index)
         End Function
 
-        Public Event Click As EventHandler
-
         Protected Overridable Sub Hook(ByVal o As Control)
-            AddHandler o.Click, AddressOf OnClick
         End Sub
         Protected Overridable Sub Unhook(ByVal o As Control)
-            RemoveHandler o.Click, AddressOf OnClick
-        End Sub
-        Private Sub OnClick(ByVal sender As Object, ByVal e As EventArgs)
-            RaiseEvent Click(sender, e)
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
@@ -70,14 +55,8 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
 
     Public Class TextBoxArray
         Inherits BaseControlArray
-        Public Event TextChanged As EventHandler
-        Public Event KeyPress As KeyPressEventHandler
-        Public Event Enter As EventHandler
-        Public Event Leave As EventHandler
         Public Event Validating As CancelEventHandler
 
-        Public Sub New()
-        End Sub
         Public Sub New(ByVal container As IContainer)
             MyBase.New(container)
         End Sub
@@ -89,30 +68,10 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
         End Property
 
         Protected Overrides Sub Hook(ByVal o As Control)
-            AddHandler o.TextChanged, AddressOf OnTextChanged
-            AddHandler o.KeyPress, AddressOf OnKeyPress
-            AddHandler o.Enter, AddressOf OnEnter
-            AddHandler o.Leave, AddressOf OnLeave
             AddHandler o.Validating, AddressOf OnValidating
         End Sub
         Protected Overrides Sub Unhook(ByVal o As Control)
-            RemoveHandler o.TextChanged, AddressOf OnTextChanged
-            RemoveHandler o.KeyPress, AddressOf OnKeyPress
-            RemoveHandler o.Enter, AddressOf OnEnter
-            RemoveHandler o.Leave, AddressOf OnLeave
             RemoveHandler o.Validating, AddressOf OnValidating
-        End Sub
-        Private Sub OnTextChanged(ByVal sender As Object, ByVal e As EventArgs)
-            RaiseEvent TextChanged(sender, e)
-        End Sub
-        Private Sub OnKeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs)
-            RaiseEvent KeyPress(sender, e)
-        End Sub
-        Private Sub OnEnter(ByVal sender As Object, ByVal e As EventArgs)
-            RaiseEvent Enter(sender, e)
-        End Sub
-        Private Sub OnLeave(ByVal sender As Object, ByVal e As EventArgs)
-            RaiseEvent Leave(sender, e)
         End Sub
         Private Sub OnValidating(ByVal sender As Object, ByVal e As CancelEventArgs)
             RaiseEvent Validating(sender, e)
@@ -122,8 +81,6 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
     Public Class ButtonArray
         Inherits BaseControlArray
 
-        Public Sub New()
-        End Sub
         Public Sub New(ByVal container As IContainer)
             MyBase.New(container)
         End Sub
@@ -137,10 +94,7 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
 
     Public Class CheckBoxArray
         Inherits BaseControlArray
-        Public Event CheckStateChanged As EventHandler
 
-        Public Sub New()
-        End Sub
         Public Sub New(ByVal container As IContainer)
             MyBase.New(container)
         End Sub
@@ -150,26 +104,12 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
                 Return CType(BaseItem(Index), CheckBox)
             End Get
         End Property
-
-        Protected Overrides Sub Hook(ByVal o As Control)
-            MyBase.Hook(o)
-            AddHandler CType(o, CheckBox).CheckStateChanged, AddressOf OnCheckStateChanged
-        End Sub
-        Protected Overrides Sub Unhook(ByVal o As Control)
-            MyBase.Unhook(o)
-            RemoveHandler CType(o, CheckBox).CheckStateChanged, AddressOf OnCheckStateChanged
-        End Sub
-        Private Sub OnCheckStateChanged(ByVal sender As Object, ByVal e As EventArgs)
-            RaiseEvent CheckStateChanged(sender, e)
-        End Sub
     End Class
 
     Public Class RadioButtonArray
         Inherits BaseControlArray
         Public Event CheckedChanged As EventHandler
 
-        Public Sub New()
-        End Sub
         Public Sub New(ByVal container As IContainer)
             MyBase.New(container)
         End Sub
@@ -181,11 +121,9 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
         End Property
 
         Protected Overrides Sub Hook(ByVal o As Control)
-            MyBase.Hook(o)
             AddHandler CType(o, RadioButton).CheckedChanged, AddressOf OnCheckedChanged
         End Sub
         Protected Overrides Sub Unhook(ByVal o As Control)
-            MyBase.Unhook(o)
             RemoveHandler CType(o, RadioButton).CheckedChanged, AddressOf OnCheckedChanged
         End Sub
         Private Sub OnCheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
@@ -196,8 +134,6 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
     Public Class LabelArray
         Inherits BaseControlArray
 
-        Public Sub New()
-        End Sub
         Public Sub New(ByVal container As IContainer)
             MyBase.New(container)
         End Sub

@@ -27,10 +27,6 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
             Return LB.GetItemText(LB.Items(Index))
         End Function
 
-        Public Function GetItemString(ByVal LB As ListBox, ByVal Index As Integer) As String
-            Return LB.GetItemText(LB.Items(Index))
-        End Function
-
         Private Sub ReadDpi()
             If dpiX > 0 Then Exit Sub
             Try
@@ -47,11 +43,6 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
         Public Function TwipsToPixelsX(ByVal X As Double) As Double
             ReadDpi()
             Return X * dpiX / 1440
-        End Function
-
-        Public Function TwipsToPixelsY(ByVal Y As Double) As Double
-            ReadDpi()
-            Return Y * dpiY / 1440
         End Function
 
         Public Function PixelsToTwipsX(ByVal X As Double) As Double
