@@ -10,12 +10,6 @@ Public Class GuiStartTests
         Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", dir)
     End Sub
 
-    Private Shared Sub EnsurePanels()
-        ' The walkthrough panels come from the job type's own code; a bare panel stands in where
-        ' that code is not there.
-        If childForms.Length = 0 Then childForms = New PdfCGuiPanel.PdfCGuiPanel() {New PdfCGuiPanel.PdfCGuiPanel With {.Name = "FirstPanel"}}
-    End Sub
-
     <Fact>
     Public Sub MainWindowShowsChooser_EachChoiceShowsItsPanel_RememberedModeStartsThere()
         GuiThread.Run(
@@ -28,11 +22,12 @@ Public Class GuiStartTests
                         Assert.Equal("Quick Run", frmStartup.btnQuickRun.Text)
                         Assert.Equal("Full Options", frmStartup.btnFullOptions.Text)
                         Assert.Equal(CheckState.Unchecked, frmStartup.chkDontAsk.CheckState)
-                        EnsurePanels()
 
+                        ' Full Options: the walkthrough the program builds, at its first panel
                         frmStartup.btnFullOptions.PerformClick()
-                        Assert.Same(childForms(0), fMainForm.childForm)
-                        Assert.True(childForms(0).Visible)
+                        Assert.Same(frmExplorer, childForms(0))
+                        Assert.Same(frmExplorer, fMainForm.childForm)
+                        Assert.True(frmExplorer.Visible)
                         Assert.False(frmStartup.Visible)
                         Assert.True(fMainForm.picLeftMain.Visible)
                         Assert.Equal(PdfGUIConstants.StartupModeSpecifier.STARTMODE_CHOOSE, UISettings.startupGUIMode)
@@ -55,8 +50,6 @@ Public Class GuiStartTests
                 Assert.True(IO.File.Exists(GUIOptionsFile()))
                 UISettings.startupGUIMode = PdfGUIConstants.StartupModeSpecifier.STARTMODE_CHOOSE
                 frmQuickRun1 = Nothing
-                childForms = New PdfCGuiPanel.PdfCGuiPanel() {}
-                EnsurePanels()
                 GuiThread.WhenRunning(
                     Sub()
                         Assert.Equal(PdfGUIConstants.StartupModeSpecifier.STARTMODE_QUICKRUN, UISettings.startupGUIMode)

@@ -1,5 +1,7 @@
 Imports System.Collections.Concurrent
 Imports System.Threading
+Imports PdfGuiDT
+Imports Xunit
 
 ' Test classes run one after another: WinForms under Mono does not stand forms on parallel threads.
 <Assembly: Xunit.CollectionBehavior(DisableTestParallelization:=True)>
@@ -54,5 +56,49 @@ Friend Module GuiThread
         start()
         t.Dispose()
         If err IsNot Nothing Then Throw New Exception(err.ToString(), err)
+    End Sub
+End Module
+
+''' <summary>The program's compression walkthrough, its panels entered and left as the main window does.</summary>
+Friend Module Walkthrough
+    ''' <summary>
+    ''' Starts the main window (StartMainWindow), runs prepare on the settings it loaded, presses
+    ''' Full Options for a batch compression, runs check, then closes the window.
+    ''' </summary>
+    Sub InCompressionWalkthrough(ByVal programDir As String, ByVal prepare As Action, ByVal check As Action)
+        GuiThread.Run(
+            Sub()
+                MainModule.ProgramDir = programDir
+                GuiThread.WhenRunning(
+                    Sub()
+                        UISettings.operationType = PdfGUIConstants.OperationTypeSpecifier.ACTION_COMPRESS
+                        UISettings.jobType = PdfGUIConstants.JobTypeSpecifier.JT_BATCH_RUN
+                        prepare()
+                        frmStartup.btnFullOptions.PerformClick()
+                        check()
+                    End Sub,
+                    Sub() fMainForm.Close(),
+                    AddressOf StartMainWindow)
+            End Sub)
+    End Sub
+
+    ''' <summary>Enters the panel by its sidebar button (Initialize on entering).</summary>
+    Function EnterPanel(Of T As PdfCGuiPanel.PdfCGuiPanel)(ByVal panel As T) As T
+        fMainForm.WalkthroughButton(Array.IndexOf(childForms, panel)).PerformClick()
+        Assert.Same(panel, fMainForm.childForm)
+        Return panel
+    End Function
+
+    ''' <summary>Leaves the panel by Next (CheckForm, then ApplyOptions).</summary>
+    Sub LeavePanel(ByVal panel As PdfCGuiPanel.PdfCGuiPanel)
+        Assert.Same(panel, fMainForm.childForm)
+        fMainForm.btnNext.PerformClick()
+        Assert.NotSame(panel, fMainForm.childForm)
+    End Sub
+
+    ''' <summary>Clicks the box as a user does: Mono raises CheckStateChanged only then.</summary>
+    Sub Click(ByVal box As CheckBox)
+        Assert.True(box.Enabled, box.Name)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, New Object() {EventArgs.Empty})
     End Sub
 End Module

@@ -2,33 +2,31 @@ Imports System.ComponentModel
 Imports PdfGuiDT
 Imports Xunit
 
-' The image processing panel from just behind the licence gate, hosted as the main window hosts it:
-' settings made on each tab survive ApplyOptions/Initialize, the auto-threshold rule, crop box checks.
+' PdfGuiDT's image processing panel from just behind the licence gate, hosted in the main window and
+' entered through the compression walkthrough: settings made on each tab survive leaving and
+' re-entering the panel, the auto-threshold rule, crop box checks.
 <Collection("PdfGuiDT")>
 Public Class ImageProcTests
+    Inherits TestFolder
 
-    Private Shared Function OpenPanel(ByRef host As Form) As ImageProcForm
-        host = New Form
-        Dim f As New ImageProcForm
-        host.Controls.Add(f)
-        f.Show()
-        host.Show()
-        Return f
-    End Function
+    ' Runs check on the program's own panel, entered after prepare has set the program's options.
+    Private Sub InPanel(ByVal prepare As Action, ByVal check As Action(Of ImageProcForm))
+        InCompressionWalkthrough(dir, prepare, Sub() check(EnterPanel(frmImageProc)))
+    End Sub
 
     <Fact>
     Public Sub SettingsOnEachTabSurviveApplyAndInitialize()
-        GuiThread.Run(
+        InPanel(
             Sub()
                 UISettings.warnOnMRCAutoThreshold = False
                 CImageProcessingOptions = New cvImageProcessingInfo
                 OCROptions.rasterize = False
-                Dim host As Form = Nothing
-                Dim f As ImageProcForm = OpenPanel(host)
+            End Sub,
+            Sub(f)
                 ' preprocessing
                 f.DespeckleCheckBox.Checked = True
                 f.cbBitonalSmoothing.SelectedIndex = 3
-                f.GreyResampCheckBox.Checked = True
+                Click(f.GreyResampCheckBox)
                 f.GreyResampCombo.SelectedIndex = 0
                 f.GreyCutoffCombo.SelectedIndex = 1
                 f.GreyResamplingBox.Text = "150"
@@ -59,8 +57,7 @@ Public Class ImageProcTests
                 ' inversion
                 f.cbInvertOption.SelectedIndex = 2
                 f.cbInversionAlternation.SelectedIndex = 2
-                f.ApplyOptions()
-                host.Dispose()
+                LeavePanel(f)
 
                 With CImageProcessingOptions
                     Assert.True(.useBitonalDespeckling)
@@ -90,7 +87,7 @@ Public Class ImageProcTests
                 End With
 
                 ' re-entering the panel shows the same choices
-                f = OpenPanel(host)
+                EnterPanel(f)
                 Assert.True(f.DespeckleCheckBox.Checked)
                 Assert.Equal(3, f.cbBitonalSmoothing.SelectedIndex)
                 Assert.Equal("150", f.GreyResamplingBox.Text)
@@ -111,21 +108,19 @@ Public Class ImageProcTests
                 Assert.Equal(2, f.cbColorDeskewInterpMode.SelectedIndex)
                 Assert.Equal(2, f.cbInvertOption.SelectedIndex)
                 Assert.True(f.optInversionPageRange_0.Checked)
-                host.Dispose()
             End Sub)
     End Sub
 
     <Fact>
     Public Sub AutoThresholdSyncsGreyAndColourAndTurnsOnMrc()
-        GuiThread.Run(
+        InPanel(
             Sub()
                 UISettings.warnOnMRCAutoThreshold = False
                 CompressionOptions.useMRC = False
-                frmCompression = New CompressionForm
                 CImageProcessingOptions = New cvImageProcessingInfo
                 CImageProcessingOptions.colorRemapping = PdfGUIConstants.ColorspaceRemappingType.REMAP_BITONAL_AUTO_THRESHOLD
-                Dim host As Form = Nothing
-                Dim f As ImageProcForm = OpenPanel(host)
+            End Sub,
+            Sub(f)
                 ' loading a stored auto threshold stays quiet
                 Assert.Equal(1, f.cbColorRemapType.SelectedIndex)
                 Assert.Equal(0, f.cbGreyRemapType.SelectedIndex)
@@ -141,20 +136,18 @@ Public Class ImageProcTests
                 f.cbColorRemapType.SelectedIndex = 2
                 Assert.Equal(2, f.cbGreyRemapType.SelectedIndex)
                 Assert.True(f.udGreyscaleThreshold.Enabled)
-                host.Dispose()
             End Sub)
     End Sub
 
     <Fact>
     Public Sub AutoThresholdNoticeCanBeSuppressed()
-        GuiThread.Run(
+        InPanel(
             Sub()
                 UISettings.warnOnMRCAutoThreshold = True
                 CompressionOptions.useMRC = True
-                frmCompression = New CompressionForm
                 CImageProcessingOptions = New cvImageProcessingInfo
-                Dim host As Form = Nothing
-                Dim f As ImageProcForm = OpenPanel(host)
+            End Sub,
+            Sub(f)
                 Dim shown As String = Nothing
                 Dim t As New System.Windows.Forms.Timer With {.Interval = 200}
                 AddHandler t.Tick, Sub()
@@ -174,16 +167,15 @@ Public Class ImageProcTests
                 t.Dispose()
                 Assert.Equal(PdfGuiDT.My.Resources.S_AUTO_THRESHOLD_SHORT_NOTICE, shown)
                 Assert.False(UISettings.warnOnMRCAutoThreshold)
-                host.Dispose()
             End Sub)
     End Sub
 
     <Fact>
     Public Sub CropBoxRefusesNonNumberAndFormatsNumber()
-        GuiThread.Run(
+        InPanel(
             Sub()
-                Dim host As Form = Nothing
-                Dim f As ImageProcForm = OpenPanel(host)
+            End Sub,
+            Sub(f)
                 Dim validate = GetType(Control).GetMethod("OnValidating", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                 f._txtGreyOuter_1.Text = "abc"
                 validate.Invoke(f._txtGreyOuter_1, New Object() {New CancelEventArgs})
@@ -191,7 +183,6 @@ Public Class ImageProcTests
                 f._txtColorInner_3.Text = "1.256"
                 validate.Invoke(f._txtColorInner_3, New Object() {New CancelEventArgs})
                 Assert.Equal("1.26", f._txtColorInner_3.Text)
-                host.Dispose()
             End Sub)
     End Sub
 

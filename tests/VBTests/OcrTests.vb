@@ -4,7 +4,8 @@ Imports PdfGuiDT
 Imports Xunit
 
 ' PdfGuiDT's OCR panel and its zones and languages dialogs from just behind the licence gate: the
-' main window and settings as StartMainWindow sets them up, the panel hosted in the main window.
+' main window and settings as StartMainWindow sets them up, the panel entered through the compression
+' walkthrough and the dialogs opened from its buttons.
 <Collection("PdfGuiDT")>
 Public Class OcrTests
     Inherits TestFolder
@@ -14,28 +15,21 @@ Public Class OcrTests
         MyBase.Dispose()
     End Sub
 
-    ' Runs check in the started main window; the licence would grant the permissions given.
+    ' Runs check in the compression walkthrough; the licence would grant the permissions given.
     Private Sub InMainWindow(ByVal ocrAllowed As Boolean, ByVal check As Action)
-        GuiThread.Run(
+        InCompressionWalkthrough(dir,
             Sub()
-                MainModule.ProgramDir = dir
-                GuiThread.WhenRunning(
-                    Sub()
-                        MainModule.FeaturePermissions.OCR_Enabled = ocrAllowed
-                        MainModule.FeaturePermissions.ICR_Enabled = ocrAllowed
-                        MainModule.FeaturePermissions.Barcode_Enabled = ocrAllowed
-                        check()
-                    End Sub,
-                    Sub() fMainForm.Close(),
-                    AddressOf StartMainWindow)
-            End Sub)
+                MainModule.FeaturePermissions.OCR_Enabled = ocrAllowed
+                MainModule.FeaturePermissions.ICR_Enabled = ocrAllowed
+                MainModule.FeaturePermissions.Barcode_Enabled = ocrAllowed
+            End Sub,
+            check)
     End Sub
 
-    Private Shared Function ShowPanel() As OCRForm
-        Dim ocr As New OCRForm
-        fMainForm.childForm = ocr
-        ocr.Show()
-        fMainForm.DoChildLayout()
+    ' The program's own OCR panel with OCR ticked, as the zones and languages buttons need it.
+    Private Shared Function EnterWithOcr() As OCRForm
+        Dim ocr As OCRForm = EnterPanel(frmOCR)
+        Click(ocr.chkIncludeOCR)
         Return ocr
     End Function
 
@@ -45,34 +39,33 @@ Public Class OcrTests
         File.WriteAllText(dict, "recognition")
         InMainWindow(True,
             Sub()
-                Dim ocr As OCRForm = ShowPanel()
+                Dim ocr As OCRForm = EnterPanel(frmOCR)
                 Assert.Equal(25D, ocr.udLineLength.Value)
                 Assert.Equal(120D, ocr.udTimeoutValue.Value)
                 Assert.Equal("English,French,German,Italian,Spanish", ocr.txtOCRLanguages.Text)
-                ocr.chkIncludeOCR.CheckState = CheckState.Checked
+                Click(ocr.chkIncludeOCR)
                 Assert.False(ocr.cbOutputFormat.Enabled)
 
-                ocr.chkIncludeICR.CheckState = CheckState.Checked
+                Click(ocr.chkIncludeICR)
                 ocr.udConfidence.Value = 75
                 ocr.optPageRange_1.Checked = True
                 ocr.txtFirstPage.Text = "2"
                 ocr.txtLastPage.Text = "5"
                 ocr.cbAlternation.SelectedIndex = 1
-                ocr.chkUseOCRZones.CheckState = CheckState.Checked
+                Click(ocr.chkUseOCRZones)
                 Assert.True(ocr.btnDefineZones.Enabled)
                 ocr.cbOCRMode.SelectedIndex = 2
-                ocr.chkOutputText.CheckState = CheckState.Checked
+                Click(ocr.chkOutputText)
                 Assert.True(ocr.cbOutputFormat.Enabled)
                 ocr.cbOutputFormat.SelectedIndex = 3
-                ocr.chkCheckOrientations.CheckState = CheckState.Checked
+                Click(ocr.chkCheckOrientations)
                 ocr.cbTextFormat.SelectedIndex = 1
                 ocr.udLineLength.Value = 40
                 ocr.udTimeoutValue.Value = 300
-                ocr.chkUseCustomDict.CheckState = CheckState.Checked
+                Click(ocr.chkUseCustomDict)
                 ocr.txtLangDictFile.Text = dict
                 Assert.True(ocr.CheckForm())
-                ocr.ApplyOptions()
-                ocr.Hide()
+                LeavePanel(ocr)
 
                 Assert.Equal(PdfGUIConstants.OcrModeSpecifier.OCRMODE_BALANCED, OCROptions.OCRType)
                 Assert.False(OCROptions.turboOCR)
@@ -82,7 +75,7 @@ Public Class OcrTests
                 Assert.True(OCROptions.includeICR And OCROptions.zones.useZones And OCROptions.exportTextFile And OCROptions.checkSkew)
                 Assert.Equal(dict, OCROptions.userDictionaryPath)
 
-                Dim again As OCRForm = ShowPanel()
+                Dim again As OCRForm = EnterPanel(frmOCR)
                 Assert.True(again.chkIncludeOCR.Checked And again.chkIncludeICR.Checked)
                 Assert.False(again.chkBarcodeRecognition.Checked)
                 Assert.Equal(2, again.cbOCRMode.SelectedIndex)
@@ -108,8 +101,11 @@ Public Class OcrTests
     Public Sub Zones_InsertScrollAndRemove_KeepEachZonesBoundsAndType()
         InMainWindow(True,
             Sub()
-                Dim zf As New OCRZonesForm
-                zf.Show()
+                Dim ocr As OCRForm = EnterWithOcr()
+                Click(ocr.chkUseOCRZones)
+                ocr.btnDefineZones.PerformClick()
+                Dim zf As OCRZonesForm = frmOCRZones
+                Assert.True(zf.Visible)
                 Assert.False(zf.txtLeft.Enabled)
                 zf.btnInsertZone.PerformClick()
                 zf.txtLeft.Text = "10" : zf.txtTop.Text = "20" : zf.txtRight.Text = "200" : zf.txtBottom.Text = "90"
@@ -135,8 +131,9 @@ Public Class OcrTests
                 Assert.Equal(New Short() {5, 0, 50, 0}, New Short() {z2.leftBound, z2.topBound, z2.rightBound, z2.bottomBound})
                 Assert.Equal(PdfGUIConstants.OCRZoneTypeSpecifier.ZONETYPE_ICR, z2.zoneType)
 
-                zf = New OCRZonesForm
-                zf.Show()
+                ocr.btnDefineZones.PerformClick()
+                Assert.NotSame(zf, frmOCRZones)
+                zf = frmOCRZones
                 zf.btnRemoveZone.PerformClick()
                 Assert.Equal(1, OCROptions.zones.zoneList.Count)
                 Assert.Same(z2, OCROptions.zones.zoneList(1))
@@ -152,21 +149,28 @@ Public Class OcrTests
     Public Sub Languages_ChosenInTheDialog_ShowOnThePanel_AutoModeKeepsOne()
         InMainWindow(True,
             Sub()
-                Dim lf As New OCRLanguagesForm
-                lf.Show()
-                Assert.True(lf.lblLanguagePackNotice.Visible)
+                Dim ocr As OCRForm = EnterWithOcr()
+                Dim notice As Boolean = False
                 Dim names As New List(Of String)
-                For Each lvi As ListViewItem In lf.lstLanguages.Items
-                    names.Add(lvi.Text)
-                    lvi.Checked = lvi.Text = "German" Or lvi.Text = "Italian"
-                Next
+                Dim t As New Timer With {.Interval = 200}
+                AddHandler t.Tick, Sub()
+                                       t.Stop()
+                                       Dim lf As OCRLanguagesForm = Application.OpenForms.OfType(Of OCRLanguagesForm)().First()
+                                       notice = lf.lblLanguagePackNotice.Visible
+                                       For Each lvi As ListViewItem In lf.lstLanguages.Items
+                                           names.Add(lvi.Text)
+                                           lvi.Checked = lvi.Text = "German" Or lvi.Text = "Italian"
+                                       Next
+                                       lf.btnOK.PerformClick()
+                                   End Sub
+                t.Start()
+                ocr.btnAddLanguages.PerformClick()
+                t.Dispose()
+                Assert.True(notice)
                 Assert.Equal(New String() {"English", "French", "German", "Italian", "Spanish"}, names.ToArray())
-                lf.btnOK.PerformClick()
                 Assert.Equal("GERM,ITAL", OCROptions.languages.GetSelectedAcronyms())
-
-                Dim ocr As OCRForm = ShowPanel()
                 Assert.Equal("German,Italian", ocr.txtOCRLanguages.Text)
-                ocr.chkIncludeOCR.CheckState = CheckState.Checked
+
                 ocr.cbOCRMode.SelectedIndex = 3
                 Assert.Equal("English", ocr.txtOCRLanguages.Text)
             End Sub)
@@ -185,15 +189,15 @@ Public Class OcrTests
         InMainWindow(False,
             Sub()
                 OCROptions.includeOCR = True
-                Dim ocr As OCRForm = ShowPanel()
+                Dim ocr As OCRForm = EnterPanel(frmOCR)
                 Assert.False(ocr.chkIncludeOCR.Enabled Or ocr.chkIncludeICR.Enabled Or ocr.chkBarcodeRecognition.Enabled)
                 Assert.False(ocr.chkIncludeOCR.Checked)
-                ocr.ApplyOptions()
-                Assert.False(OCROptions.includeOCR)
                 Assert.True(ocr.picOptions.Visible)
+                LeavePanel(ocr)
+                Assert.False(OCROptions.includeOCR)
 
                 MainModule.bEvalCopy = True
-                ocr.Initialize()
+                EnterPanel(ocr)
                 Assert.False(ocr.picOptions.Visible)
                 Assert.True(ocr.lblNotSupported.Visible)
                 Assert.Equal(PdfGuiDT.My.Resources.S_OCR_NOT_INSTALLED_NOTICE, ocr.lblNotSupported.Text)
