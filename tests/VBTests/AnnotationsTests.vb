@@ -16,35 +16,19 @@ Public Class AnnotationsTests
 
     ' Runs check in the started main window, in the compression walkthrough.
     Private Sub InMainWindow(ByVal check As Action)
-        GuiThread.Run(
-            Sub()
-                MainModule.ProgramDir = dir
-                GuiThread.WhenRunning(
-                    Sub()
-                        Watermark = Nothing
-                        UISettings.operationType = PdfGUIConstants.OperationTypeSpecifier.ACTION_COMPRESS
-                        UISettings.jobType = PdfGUIConstants.JobTypeSpecifier.JT_BATCH_RUN
-                        frmStartup.btnFullOptions.PerformClick()
-                        check()
-                    End Sub,
-                    Sub() fMainForm.Close(),
-                    AddressOf StartMainWindow)
-            End Sub)
+        InCompressionWalkthrough(dir, Sub() Watermark = Nothing, check)
     End Sub
 
     ' Enters the panel through the walkthrough (Initialize on entering) and shows the tab.
     Private Shared Function EnterPanel(ByVal tab As Integer) As AnnotationsForm
-        fMainForm.GoToPanel(Array.IndexOf(childForms, frmAnnotations))
-        Assert.Same(frmAnnotations, fMainForm.childForm)
-        frmAnnotations.TabControl1.SelectedIndex = tab
+        Walkthrough.EnterPanel(frmAnnotations).TabControl1.SelectedIndex = tab
         Application.DoEvents()
         Return frmAnnotations
     End Function
 
     ' Leaves the panel for the next one (CheckForm, then ApplyOptions).
     Private Shared Sub LeavePanel()
-        fMainForm.GoToPanel(Array.IndexOf(childForms, frmAnnotations) + 1)
-        Assert.NotSame(frmAnnotations, fMainForm.childForm)
+        Walkthrough.LeavePanel(frmAnnotations)
     End Sub
 
     Private Shared Sub Raise(ByVal c As Control, ByVal method As String, ByVal args As EventArgs)
