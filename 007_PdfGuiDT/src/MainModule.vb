@@ -169,6 +169,9 @@ Friend Module MainModule
             DefaultUnitSystem = PdfGUIConstants.UnitsSystemTypes.UNITSYSTEM_ENGLISH
         End If
 
+        ' a value config.xml does not hold keeps its default; the file chooser takes the document list
+        frmExplorer = New ExplorerFormDT
+        SetGuiOptionDefaults()
         LoadGUIOptions(GUIOptionsFile())
         bSettingsLoaded = True
 
@@ -179,7 +182,6 @@ Friend Module MainModule
 
         frmStartup = New StartupForm
         frmQuickRun1 = New QuickRunForm
-        frmExplorer = New ExplorerFormDT
         ' the walkthrough panels; MDIMainForm.BuildWalkthrough puts a job's panels in order
         frmOutputOptions = New OutputOptionsForm
         frmImageProc = New ImageProcForm

@@ -16,6 +16,55 @@ Partial Module SettingsParserModule
         tagnod = tagnod.Nodes.Add(valtext)
     End Sub
 
+    ''' <summary>
+    ''' Adds a group holding each value as AddXMLTreeObject writes it, under the space-separated
+    ''' names in turn; GetXMLTreeGroup reads them back by the same names.
+    ''' </summary>
+    Private Sub AddXMLTreeGroup(ByVal tagname As String, ByVal names As String, ByRef NodeList As TreeNodeCollection, ByRef curnod As TreeNode, ByVal ParamArray values() As Object)
+        Dim i As Short
+        BeginXMLTreeGroup(tagname, NodeList, curnod)
+        For i = 0 To UBound(values)
+            AddXMLTreeObject(Split(names)(i), values(i), NodeList, curnod)
+        Next
+        EndXMLTreeGroup(tagname, NodeList, curnod)
+    End Sub
+
+    ''' <summary>
+    ''' Adds obj under tagname: a number, enum, Boolean or string as one value; the OCR language
+    ''' list as its selected codes; a Collection as one group per item, named after the item's
+    ''' class; a Hashtable as one value per key; any other structure or class as a group of its
+    ''' public fields or properties, leaving out those that are Nothing.
+    ''' </summary>
+    Private Sub AddXMLTreeObject(ByVal tagname As String, ByVal obj As Object, ByRef NodeList As TreeNodeCollection, ByRef curnod As TreeNode)
+        If Type.GetTypeCode(obj.GetType()) <> TypeCode.Object Then
+            AddXMLTreeValue(tagname, CStr(obj), NodeList, curnod)
+            Exit Sub
+        End If
+        BeginXMLTreeGroup(tagname, NodeList, curnod)
+        If TypeOf obj Is clsCVOcrLanguageList Then
+            AddXMLTreeValue("selected", obj.GetSelectedAcronyms(), NodeList, curnod)
+        ElseIf TypeOf obj Is Collection Then
+            For Each item As Object In obj
+                AddXMLTreeObject(item.GetType().FullName, item, NodeList, curnod)
+            Next
+        ElseIf TypeOf obj Is Hashtable Then
+            For Each entry As DictionaryEntry In obj
+                AddXMLTreeValue(entry.Key, entry.Value, NodeList, curnod)
+            Next
+        Else
+            For Each member As Object In XMLTreeMembers(obj.GetType())
+                If Not member.GetValue(obj) Is Nothing Then AddXMLTreeObject(member.Name, member.GetValue(obj), NodeList, curnod)
+            Next
+        End If
+        EndXMLTreeGroup(tagname, NodeList, curnod)
+    End Sub
+
+    ''' <summary>The members AddXMLTreeObject writes: a structure's public fields, a class's public properties.</summary>
+    Private Function XMLTreeMembers(ByVal t As Type) As Reflection.MemberInfo()
+        If t.IsValueType Then Return t.GetFields(Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+        Return t.GetProperties(Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+    End Function
+
     Private Function EndXMLTreeGroup(ByRef tagname As String, ByRef NodeList As TreeNodeCollection, ByRef curnod As TreeNode) As Boolean
         ' A group closes only when its name matches the current node; otherwise the cursor stays
         ' put and False is returned.

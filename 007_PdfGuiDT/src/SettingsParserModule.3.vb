@@ -149,6 +149,60 @@ Partial Module SettingsParserModule
 
     End Function
 
+    ''' <summary>
+    ''' Reads the group tagname under parnt as AddXMLTreeGroup wrote it, the child under the i-th
+    ''' of the space-separated names into values(i), and returns True. False when the group is
+    ''' absent or a value in it cannot be read; values then holds copies only, so the caller
+    ''' keeps its settings.
+    ''' </summary>
+    Private Function GetXMLTreeGroup(ByVal tagname As String, ByVal names As String, ByRef tree As TreeNodeCollection, ByVal parnt As TreeNode, ByVal values() As Object) As Boolean
+        Dim grpnod As TreeNode = ChooseTreeChild(tagname, tree, parnt)
+        Dim i As Short
+        If grpnod Is Nothing Then Return False
+        Try
+            For i = 0 To UBound(values)
+                values(i) = GetXMLTreeObject(values(i).GetType(), values(i), tree, ChooseTreeChild(Split(names)(i), tree, grpnod))
+            Next
+        Catch
+            Return False
+        End Try
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Reads curnod, as AddXMLTreeObject wrote it, into obj of type t and returns the result: a
+    ''' value converted, a new list or table, a structure as a filled copy. Members absent from
+    ''' the file keep obj's values; a value that cannot be read throws.
+    ''' </summary>
+    Private Function GetXMLTreeObject(ByVal t As Type, ByVal obj As Object, ByRef tree As TreeNodeCollection, ByVal curnod As TreeNode) As Object
+        Dim tmpnod As TreeNode
+        If Type.GetTypeCode(t) <> TypeCode.Object Then
+            Return CTypeDynamic(curnod.FirstNode.Text, t)
+        ElseIf t Is GetType(clsCVOcrLanguageList) Then
+            obj = New clsCVOcrLanguageList
+            obj.DeselectAll()
+            For Each code As String In Split(GetTreeValue("selected", tree, curnod), ",")
+                If code <> "" Then obj.SelectLanguage(code)
+            Next
+        ElseIf t Is GetType(Collection) Then
+            obj = New Collection
+            For Each tmpnod In curnod.Nodes
+                obj.Add(GetXMLTreeObject(Type.GetType(tmpnod.Text), Activator.CreateInstance(Type.GetType(tmpnod.Text)), tree, tmpnod))
+            Next
+        ElseIf t Is GetType(Hashtable) Then
+            obj = New Hashtable
+            For Each tmpnod In curnod.Nodes
+                obj(tmpnod.Text) = tmpnod.FirstNode.Text
+            Next
+        Else
+            For Each member As Object In XMLTreeMembers(t)
+                tmpnod = ChooseTreeChild(member.Name, tree, curnod)
+                If Not tmpnod Is Nothing Then member.SetValue(obj, GetXMLTreeObject(If(TypeOf member Is Reflection.FieldInfo, member.FieldType, member.PropertyType), member.GetValue(obj), tree, tmpnod))
+            Next
+        End If
+        Return obj
+    End Function
+
     Public Sub SaveGUIOptions(ByRef fname As String)
         On Error GoTo Err_SaveJobProperties
         Dim fout As System.IO.StreamWriter
@@ -215,6 +269,16 @@ Partial Module SettingsParserModule
 
         ' end program node
         tmpStr = "program" : EndXMLTreeGroup(tmpStr, tvTemp, cur_node)
+
+        ' settings kept from job to job: one group for each ticked box
+        If StickyOptions.saveCompressionOptions Then AddXMLTreeGroup("compression", "options imageprocessing output ocr", tvTemp, cur_node, CompressionOptions, CImageProcessingOptions, OutputSettings, OCROptions)
+        If StickyOptions.saveDocFeatures Then AddXMLTreeGroup("docfeatures", "features", tvTemp, cur_node, DocumentFeatures)
+        If StickyOptions.saveAnnotations Then AddXMLTreeGroup("annotations", "headers footers stamps watermark", tvTemp, cur_node, HeaderAnnotations, FooterAnnotations, StampItems, Watermark)
+        If StickyOptions.saveSecuritySettings Then AddXMLTreeGroup("security", "options", tvTemp, cur_node, SecurityOptions)
+        If StickyOptions.saveDocList Then AddXMLTreeGroup("doclist", "source destination", tvTemp, cur_node, frmExplorer.txtSrcPath.Text, frmExplorer.txtDestPath.Text)
+        If StickyOptions.saveLoggingOptions Then AddXMLTreeGroup("logging", "logfiles", tvTemp, cur_node, LogFiles)
+        If StickyOptions.saveUIOptions Then AddXMLTreeGroup("uisettings", "mrcautothreshold units", tvTemp, cur_node, UISettings.warnOnMRCAutoThreshold, DefaultUnitSystem)
+
         ' end config node
         tmpStr = "config" : EndXMLTreeGroup(tmpStr, tvTemp, cur_node)
 
@@ -244,6 +308,7 @@ Err_SaveJobProperties:
         Dim node_startup As TreeNode
         Dim node_filesizes As TreeNode
         Dim tmpStr As String
+        Dim values() As Object
 
         ' A missing file is not an error: defaults are applied and nothing is deleted.
         If Not FileIO.FileSystem.FileExists(fname) Then
@@ -328,6 +393,22 @@ Err_SaveJobProperties:
             If node_startup.Text <> "config" Then
                 GoTo Err_LoadJobProperties
             End If
+
+            ' settings kept from job to job, the groups SaveGUIOptions wrote for the ticked boxes
+            values = {CompressionOptions, CImageProcessingOptions, OutputSettings, OCROptions}
+            If GetXMLTreeGroup("compression", "options imageprocessing output ocr", fMainForm.tvConfigSettings.Nodes, node_startup, values) Then CompressionOptions = values(0) : CImageProcessingOptions = values(1) : OutputSettings = values(2) : OCROptions = values(3)
+            values = {DocumentFeatures}
+            If GetXMLTreeGroup("docfeatures", "features", fMainForm.tvConfigSettings.Nodes, node_startup, values) Then DocumentFeatures = values(0)
+            values = {HeaderAnnotations, FooterAnnotations, StampItems, Watermark}
+            If GetXMLTreeGroup("annotations", "headers footers stamps watermark", fMainForm.tvConfigSettings.Nodes, node_startup, values) Then HeaderAnnotations = values(0) : FooterAnnotations = values(1) : StampItems = values(2) : Watermark = values(3)
+            values = {SecurityOptions}
+            If GetXMLTreeGroup("security", "options", fMainForm.tvConfigSettings.Nodes, node_startup, values) Then SecurityOptions = values(0)
+            values = {frmExplorer.txtSrcPath.Text, frmExplorer.txtDestPath.Text}
+            If GetXMLTreeGroup("doclist", "source destination", fMainForm.tvConfigSettings.Nodes, node_startup, values) Then frmExplorer.txtSrcPath.Text = values(0) : frmExplorer.txtDestPath.Text = values(1)
+            values = {LogFiles}
+            If GetXMLTreeGroup("logging", "logfiles", fMainForm.tvConfigSettings.Nodes, node_startup, values) Then LogFiles = values(0)
+            values = {UISettings.warnOnMRCAutoThreshold, DefaultUnitSystem}
+            If GetXMLTreeGroup("uisettings", "mrcautothreshold units", fMainForm.tvConfigSettings.Nodes, node_startup, values) Then UISettings.warnOnMRCAutoThreshold = values(0) : DefaultUnitSystem = values(1)
 
         End With
 
