@@ -1,0 +1,143 @@
+Imports System.IO
+Imports System.Text.RegularExpressions
+Imports PdfGuiDT
+Imports Xunit
+
+' PdfGuiDT's settings kept between runs: at exit config.xml gets a group for each box ticked in
+' Options > Program Options, and the next start (just behind the licence gate) reads them back.
+<Collection("PdfGuiDT")>
+Public Class SavedSettingsTests
+    Inherits TestFolder
+
+    ' One run of the program: the main window with the compression walkthrough, body, then exit.
+    Private Shared Sub RunProgram(ByVal body As Action)
+        GuiThread.Run(Sub() GuiThread.WhenRunning(
+            Sub()
+                UISettings.operationType = PdfGUIConstants.OperationTypeSpecifier.ACTION_COMPRESS
+                frmStartup.btnFullOptions.PerformClick()
+                body()
+            End Sub,
+            Sub()
+                fMainForm.Close()
+                ' the settings are the program's globals: the next run starts from defaults
+                CompressionOptions = New cvCompressionInfo
+                DocumentFeatures = New cvDocumentFeatures
+                SecurityOptions = New cvSecurityInfo
+                LogFiles = New cvLogFileSettings
+                UISettings = New cvUISettings
+            End Sub,
+            AddressOf StartMainWindow))
+    End Sub
+
+    ' Opens the dialog from its menu item and, once it shows, runs use (which closes it).
+    Private Shared Sub InDialog(Of T As Form)(ByVal item As ToolStripMenuItem, ByVal use As Action(Of T))
+        Dim tmr As New Timer With {.Interval = 100}
+        AddHandler tmr.Tick, Sub()
+                                 If Application.OpenForms.OfType(Of T)().Any() Then tmr.Stop() : use(Application.OpenForms.OfType(Of T)().First())
+                             End Sub
+        tmr.Start()
+        item.PerformClick()
+        tmr.Dispose()
+    End Sub
+
+    Private Shared Sub EnterPanel(ByVal panel As PdfCGuiPanel.PdfCGuiPanel)
+        fMainForm.GoToPanel(Array.IndexOf(childForms, panel))
+    End Sub
+
+    <Fact>
+    Public Sub TickedGroups_ComeBackAtTheNextStart()
+        Dim source As String = MakeTiff(dir, "scan.tif", 1)
+        Dim units As PdfGUIConstants.UnitsSystemTypes
+        RunProgram(
+            Sub()
+                InDialog(Of ProgramOptionsForm)(fMainForm.mnuOptionsProgram,
+                    Sub(f)
+                        f.cbDefaultUnits.SelectedIndex = 1 - f.cbDefaultUnits.SelectedIndex
+                        f.btnOK.PerformClick()
+                    End Sub)
+                units = DefaultUnitSystem
+                InDialog(Of LogfileSettingsForm)(fMainForm.mnuOptionsLogFiles,
+                    Sub(f)
+                        f.chkBatchErrorLog.Checked = True
+                        f.txtBatchErrorFile.Text = Path.Combine(dir, "err.log")
+                        f.btnOK.PerformClick()
+                    End Sub)
+                frmExplorer.txtSrcPath.Text = source
+                EnterPanel(frmCompression)
+                frmCompression.udColorQuality.Value = 42
+                EnterPanel(frmDocFeatures)
+                frmDocFeatures.txtTitle.Text = "Report"
+                frmDocFeatures.TabStrip1.SelectedIndex = 2
+                frmDocFeatures.txtKey.Text = "Dept"
+                frmDocFeatures.txtValue.Text = "Sales"
+                frmDocFeatures.btnAddKey.PerformClick()
+                EnterPanel(frmAnnotations)
+                frmAnnotations.TabControl1.SelectedIndex = 2
+                frmAnnotations.txtStampFilename.Text = "a.jpg"
+                frmAnnotations.btnAddStamp.PerformClick()
+                EnterPanel(frmSecurity)
+                frmSecurity.chkEncrypt.CheckState = CheckState.Checked
+                frmSecurity.txtOwnerPasswd.Text = "owner"
+                EnterPanel(frmJobChecklist)
+            End Sub)
+        RunProgram(
+            Sub()
+                Assert.Equal(units, DefaultUnitSystem)
+                Assert.Equal(Path.Combine(dir, "err.log"), LogFiles.BatchErrors.filename)
+                Assert.Equal(source, frmExplorer.txtSrcPath.Text)
+                EnterPanel(frmCompression)
+                Assert.Equal(42D, frmCompression.udColorQuality.Value)
+                EnterPanel(frmDocFeatures)
+                Assert.Equal("Report", frmDocFeatures.txtTitle.Text)
+                Assert.Equal("Sales", frmDocFeatures.lvMetadata.Items(0).SubItems(1).Text)
+                EnterPanel(frmAnnotations)
+                Assert.Equal("a.jpg", frmAnnotations.StampListView.Items(0).Text)
+                EnterPanel(frmSecurity)
+                Assert.Equal("owner", frmSecurity.txtOwnerPasswd.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ClearedBoxOrUnreadableGroup_KeepsDefaults_TheRestLoads_NoSaveWithoutAutoSave()
+        Dim quality As Decimal
+        RunProgram(
+            Sub()
+                InDialog(Of ProgramOptionsForm)(fMainForm.mnuOptionsProgram,
+                    Sub(f)
+                        f.chkCompression.Checked = False
+                        f.chkUISettings.Checked = False
+                        f.btnOK.PerformClick()
+                    End Sub)
+                EnterPanel(frmCompression)
+                quality = frmCompression.udColorQuality.Value
+                frmCompression.udColorQuality.Value = 42
+                EnterPanel(frmDocFeatures)
+                frmDocFeatures.txtTitle.Text = "Report"
+                EnterPanel(frmSecurity)
+                frmSecurity.chkEncrypt.CheckState = CheckState.Checked
+                frmSecurity.txtOwnerPasswd.Text = "owner"
+                EnterPanel(frmJobChecklist)
+            End Sub)
+        ' a number in the security group that cannot be read
+        File.WriteAllText(GUIOptionsFile(), Regex.Replace(File.ReadAllText(GUIOptionsFile()), "<revision>\d+<", "<revision>x<"))
+        Dim saved As String = File.ReadAllText(GUIOptionsFile())
+        RunProgram(
+            Sub()
+                Assert.True(UISettings.warnOnMRCAutoThreshold)
+                EnterPanel(frmCompression)
+                Assert.Equal(quality, frmCompression.udColorQuality.Value)
+                EnterPanel(frmSecurity)
+                Assert.Equal("", frmSecurity.txtOwnerPasswd.Text)
+                EnterPanel(frmDocFeatures)
+                Assert.Equal("Report", frmDocFeatures.txtTitle.Text)
+                frmDocFeatures.txtTitle.Text = "Other"
+                InDialog(Of ProgramOptionsForm)(fMainForm.mnuOptionsProgram,
+                    Sub(f)
+                        f.chkAutoSave.Checked = False
+                        f.btnOK.PerformClick()
+                    End Sub)
+                EnterPanel(frmJobChecklist)
+            End Sub)
+        Assert.Equal(saved, File.ReadAllText(GUIOptionsFile()))
+    End Sub
+End Class
