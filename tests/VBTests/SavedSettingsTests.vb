@@ -40,10 +40,6 @@ Public Class SavedSettingsTests
         tmr.Dispose()
     End Sub
 
-    Private Shared Sub EnterPanel(ByVal panel As PdfCGuiPanel.PdfCGuiPanel)
-        fMainForm.GoToPanel(Array.IndexOf(childForms, panel))
-    End Sub
-
     <Fact>
     Public Sub TickedGroups_ComeBackAtTheNextStart()
         Dim source As String = MakeTiff(dir, "scan.tif", 1)
