@@ -15,6 +15,13 @@ Public Class CompressionProgressForm
         ' Closing, including through btnOK, is cancelled until bAllowClose is set to True.
         If bAllowClose = False Then
             e.Cancel = True
+        ElseIf FolderWatcher IsNot Nothing Then
+            ' closing ends a watched-folder job
+            If MsgBox(My.Resources.S_KILL_PROCESS_Q, MsgBoxStyle.Question Or MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+                StopWatching()
+            Else
+                e.Cancel = True
+            End If
         End If
     End Sub
 
@@ -36,7 +43,9 @@ Public Class CompressionProgressForm
         lblFilename.Text = frmExplorer.txtSrcPath.Text
         lblStatus.Text = String.Format("Page {0} of {1}", 1, frmExplorer.GetNPages())
 
-        If (UISettings.operationType = PdfGUIConstants.OperationTypeSpecifier.ACTION_DECOMPRESS) Then
+        If System.IO.Directory.Exists(Trim(frmExplorer.txtSrcPath.Text)) Then
+            OperationThread = New Thread(AddressOf RunFolderJob)
+        ElseIf (UISettings.operationType = PdfGUIConstants.OperationTypeSpecifier.ACTION_DECOMPRESS) Then
             OperationThread = New Thread(AddressOf DecompressFile)
         Else
             OperationThread = New Thread(AddressOf CompressFile)

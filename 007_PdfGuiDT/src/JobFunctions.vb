@@ -5,8 +5,8 @@ Imports System.IO
 Imports SolneLin
 
 ''' <summary>
-''' The job the progress window starts on OperationThread: frmExplorer's source into its
-''' destination, reported through the helpers of ProgressFormDelegates.
+''' The job the progress window starts on OperationThread: frmExplorer's source (a file or a
+''' folder) into its destination, reported through the helpers of ProgressFormDelegates.
 ''' </summary>
 Module JobFunctions
 
@@ -81,34 +81,42 @@ Module JobFunctions
         EnableProgressFormClose()
     End Sub
 
+    ''' <summary>"Completed", or the error in red; either way the progress window may close.</summary>
+    Private Sub EndJob(ByVal sError As String)
+        If sError <> "" Then
+            EndWithError(sError)
+        Else
+            SetStatusText("Completed", False)
+            EnableProgressFormClose()
+        End If
+    End Sub
+
     ''' <summary>Compresses frmExplorer's source into its destination PDF.</summary>
     Sub CompressFile()
         Dim strInputFilename As String = Trim(frmExplorer.txtSrcPath.Text)
-        Dim outputName As String = Trim(frmExplorer.txtDestPath.Text)
-        Dim iNumPages As Integer
 
         If Not File.Exists(strInputFilename) Then
             EndWithError("Specified input file does not exist.")
             Exit Sub
         End If
 
+        EndJob(CompressOne(strInputFilename, Trim(frmExplorer.txtDestPath.Text)))
+    End Sub
+
+    ''' <summary>Compresses one file into a PDF, showing its pages; the engine's error, or "".</summary>
+    Private Function CompressOne(ByVal strInputFilename As String, ByVal outputName As String) As String
+        Dim iNumPages As Integer
+        Dim sError As String
         Dim tCompOptions As String = GetCompressionOptionString()
 
         Dim compressor As APICVistaPDFWriterNET = Nothing
         If Not CreateAPIWriterObject(compressor) Then
-            If compressor Is Nothing Then
-                EndWithError("Could not initialize compression engine")
-            Else
-                EndWithError(compressor.GetErrorString(compressor.GetLastError()))
-            End If
-            Exit Sub
+            If compressor Is Nothing Then Return "Could not initialize compression engine"
+            Return compressor.GetErrorString(compressor.GetLastError())
         End If
 
         compressor.Open(outputName, tCompOptions)
-        If compressor.GetLastError() <> 0 Then
-            EndWithError(compressor.GetErrorString(compressor.GetLastError()))
-            Exit Sub
-        End If
+        If compressor.GetLastError() <> 0 Then Return compressor.GetErrorString(compressor.GetLastError())
 
         iNumPages = compressor.NumInputPages(strInputFilename)
 
@@ -118,16 +126,13 @@ Module JobFunctions
 
         compressor.AddFile(strInputFilename, tCompOptions)
         If compressor.GetLastError() <> 0 Then
-            EndWithError(compressor.GetErrorString(compressor.GetLastError()))
+            sError = compressor.GetErrorString(compressor.GetLastError())
             compressor.Close()
-            Exit Sub
+            Return sError
         End If
 
         compressor.Close()
-        If compressor.GetLastError() <> ERROR_NONE Then
-            EndWithError(compressor.GetErrorString(compressor.GetLastError()))
-            Exit Sub
-        End If
+        If compressor.GetLastError() <> ERROR_NONE Then Return compressor.GetErrorString(compressor.GetLastError())
 
         ' pdfcrc compresses with the options last used here
         If LCase(Path.GetExtension(strInputFilename)) = ".pdf" Then
@@ -137,19 +142,14 @@ Module JobFunctions
         End If
 
         FillProgressBar()
-        SetStatusText("Completed", False)
-        EnableProgressFormClose()
-    End Sub
+        Return ""
+    End Function
 
-    ''' <summary>
-    ''' Decompresses frmExplorer's source PDF into the chosen format: one destination file, or
-    ''' with split one file a page named after the destination ("doc_1.jpg", "doc_2.jpg", ...).
-    ''' </summary>
+    ''' <summary>Decompresses frmExplorer's source PDF into the chosen format.</summary>
     Sub DecompressFile()
         Dim strInputFilename As String = Trim(frmExplorer.txtSrcPath.Text)
         Dim outputName As String = Trim(frmExplorer.txtDestPath.Text)
         Dim strExtension As String = BatchDecompressionSettings.filetypes
-        Dim iNumPages As Integer
 
         If Not File.Exists(strInputFilename) Then
             EndWithError("Specified input file does not exist.")
@@ -157,22 +157,27 @@ Module JobFunctions
         End If
         If strExtension = "" Then strExtension = LCase(Path.GetExtension(outputName).TrimStart("."c))
 
+        EndJob(DecompressOne(strInputFilename, outputName, strExtension))
+    End Sub
+
+    ''' <summary>
+    ''' Decompresses one PDF into one file of the format, or with split one file a page named after
+    ''' the destination ("doc_1.jpg", "doc_2.jpg", ...); the engine's error, or "".
+    ''' </summary>
+    Private Function DecompressOne(ByVal strInputFilename As String, ByVal outputName As String, ByVal strExtension As String) As String
+        Dim iNumPages As Integer
+        Dim sError As String
         Dim tCompOptions As String = GetDecompressionOptionString()
 
         Dim decompressor As APICVistaPDFReaderNET = CreateAPIReaderObject()
         If decompressor Is Nothing Then
-            EndWithError("Could not initialize compression engine")
-            Exit Sub
+            Return "Could not initialize compression engine"
         ElseIf decompressor.GetLastError() <> ERROR_NONE Then
-            EndWithError(decompressor.GetErrorString(decompressor.GetLastError()))
-            Exit Sub
+            Return decompressor.GetErrorString(decompressor.GetLastError())
         End If
 
         decompressor.Open(strInputFilename, tCompOptions)
-        If decompressor.GetLastError() <> ERROR_NONE Then
-            EndWithError(decompressor.GetErrorString(decompressor.GetLastError()))
-            Exit Sub
-        End If
+        If decompressor.GetLastError() <> ERROR_NONE Then Return decompressor.GetErrorString(decompressor.GetLastError())
 
         iNumPages = decompressor.NumPages()
 
@@ -187,9 +192,9 @@ Module JobFunctions
                 decompressor.GoToPage(i)
                 decompressor.SavePageToFile(pageBase & "_" & i & "." & strExtension, tCompOptions)
                 If decompressor.GetLastError() <> ERROR_NONE Then
-                    EndWithError(decompressor.GetErrorString(decompressor.GetLastError()))
+                    sError = decompressor.GetErrorString(decompressor.GetLastError())
                     decompressor.Close()
-                    Exit Sub
+                    Return sError
                 End If
                 IncrementProgressBar(1)
             Next
@@ -198,9 +203,9 @@ Module JobFunctions
             ' A one-page format gets only the first page of a longer PDF: a warning, not an error.
             If decompressor.GetLastError() <> ERROR_NONE And Not _
                (decompressor.GetLastError() = 4 And iNumPages > 1 And Not (strExtension = "pdf" Or strExtension = "tif")) Then
-                EndWithError(decompressor.GetErrorString(decompressor.GetLastError()))
+                sError = decompressor.GetErrorString(decompressor.GetLastError())
                 decompressor.Close()
-                Exit Sub
+                Return sError
             End If
         End If
 
@@ -211,8 +216,140 @@ Module JobFunctions
         SetKeyValue(HKEY_LOCAL_MACHINE, szMainRegKey, "LastDecompOptions", tCompOptions, REG_SZ)
 
         FillProgressBar()
-        SetStatusText("Completed", False)
-        EnableProgressFormClose()
+        Return ""
+    End Function
+
+    ' ----- folder jobs -----
+
+    ''' <summary>The source folder of a running watched-folder job; Nothing when none runs.</summary>
+    Public FolderWatcher As FileSystemWatcher
+    Private folderDest As String
+    Private folderExt As String
+
+    ''' <summary>
+    ''' A folder source: each file of the job's types directly in the folder goes to the destination
+    ''' folder under its own name with the output extension (a free name unless clobber is set). A
+    ''' watched-folder job then goes on with each new file until its progress window is closed.
+    ''' </summary>
+    Sub RunFolderJob()
+        Dim srcDir As String = Trim(frmExplorer.txtSrcPath.Text)
+        Dim bWatched As Boolean = (UISettings.jobType = PdfGUIConstants.JobTypeSpecifier.JT_WATCHED_FOLDER)
+        Dim settings As cvBatchRunSettings = JobSettings()
+        Dim sError As String = ""
+        Dim nFiles As Integer = 0
+
+        folderDest = Trim(frmExplorer.txtDestPath.Text)
+        folderExt = "pdf"
+        If UISettings.operationType = PdfGUIConstants.OperationTypeSpecifier.ACTION_DECOMPRESS Then
+            folderExt = settings.filetypes
+            If folderExt = "" Then folderExt = DecompressionFormats.Formats(frmExplorer.cbOutputFormat.SelectedIndex + 1).extension
+        End If
+
+        ' a log with append off starts anew with the job
+        If bWatched Then
+            If LogFiles.WatchedFolder.useLog And Not LogFiles.WatchedFolder.append Then File.WriteAllText(LogFiles.WatchedFolder.filename, "")
+        Else
+            If LogFiles.BatchErrors.useLog And Not LogFiles.BatchErrors.append Then File.WriteAllText(LogFiles.BatchErrors.filename, "")
+            If LogFiles.BatchAuditing.useLog And Not LogFiles.BatchAuditing.append Then File.WriteAllText(LogFiles.BatchAuditing.filename, "")
+        End If
+
+        For Each sFile As String In Directory.GetFiles(srcDir)
+            If IsJobFile(sFile) Then
+                nFiles += 1
+                Dim sFileError As String = RunFolderFile(sFile, bWatched)
+                If sFileError <> "" Then sError = sFileError
+            End If
+        Next
+
+        Dim sEnd As String = "Completed"
+        If bWatched Then
+            FolderWatcher = New FileSystemWatcher(srcDir)
+            ' each new file is handled on the progress window's thread, one at a time
+            FolderWatcher.SynchronizingObject = frmProgress
+            AddHandler FolderWatcher.Created, AddressOf FolderWatcher_Created
+            FolderWatcher.EnableRaisingEvents = True
+            sEnd = "Watching " & srcDir
+        ElseIf nFiles = 0 Then
+            sEnd = IIf(settings.filetypes = "", My.Resources.S_NO_FORMATS_SELECTED, My.Resources.S_NOTHING_TO_PROCESS)
+        End If
+        If sError <> "" Then
+            EndWithError(sError)
+        Else
+            SetStatusText(sEnd, False)
+            EnableProgressFormClose()
+        End If
+    End Sub
+
+    ''' <summary>The batch settings of the job's operation.</summary>
+    Private Function JobSettings() As cvBatchRunSettings
+        If UISettings.operationType = PdfGUIConstants.OperationTypeSpecifier.ACTION_DECOMPRESS Then Return BatchDecompressionSettings
+        Return BatchCompressionSettings
+    End Function
+
+    ''' <summary>
+    ''' A compression takes the job's file types, each with its other spellings (".tiff"); a
+    ''' decompression takes each PDF.
+    ''' </summary>
+    Private Function IsJobFile(ByVal sFile As String) As Boolean
+        Dim ext As String = LCase(Path.GetExtension(sFile).TrimStart("."c))
+        If UISettings.operationType = PdfGUIConstants.OperationTypeSpecifier.ACTION_DECOMPRESS Then Return ext = "pdf"
+        For Each fmt As clsCVFileFormat In CompressionFormats.Formats
+            If Array.IndexOf(Split(JobSettings().filetypes), fmt.extension) >= 0 And _
+               (fmt.extension = ext Or Array.IndexOf(Split(fmt.altExtensions), ext) >= 0) Then Return True
+        Next
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' One file of a folder job into the destination folder, shown and logged: a watched folder's
+    ''' log takes every file, else the batch error log each error and the audit log each result.
+    ''' Returns the error ("name: text"), or "".
+    ''' </summary>
+    Private Function RunFolderFile(ByVal sFile As String, ByVal bWatched As Boolean) As String
+        Dim outputName As String = Path.Combine(folderDest, Path.GetFileName(sFile))
+        Dim sError As String
+
+        ChangeFileExtension(outputName, folderExt, Not JobSettings().clobber)
+        SetProgressFileName(sFile)
+        If UISettings.operationType = PdfGUIConstants.OperationTypeSpecifier.ACTION_DECOMPRESS Then
+            sError = DecompressOne(sFile, outputName, folderExt)
+        Else
+            sError = CompressOne(sFile, outputName)
+        End If
+
+        If bWatched Then
+            WriteLog(LogFiles.WatchedFolder.useLog, LogFiles.WatchedFolder.filename, sFile, IIf(sError = "", outputName, "ERROR: " & sError))
+        ElseIf sError <> "" Then
+            WriteLog(LogFiles.BatchErrors.useLog, LogFiles.BatchErrors.filename, sFile, sError)
+        Else
+            WriteLog(LogFiles.BatchAuditing.useLog, LogFiles.BatchAuditing.filename, sFile, outputName, LogFiles.BatchAuditing.clientCode)
+        End If
+        If sError <> "" Then Return Path.GetFileName(sFile) & ": " & sError
+        Return ""
+    End Function
+
+    ''' <summary>Adds a line to a log in use: date and time, then the fields, tab-separated.</summary>
+    Private Sub WriteLog(ByVal bUse As Boolean, ByVal filename As String, ByVal ParamArray fields() As String)
+        If Not bUse Then Exit Sub
+        File.AppendAllText(filename, Format(Now, "yyyy-MM-dd HH:mm:ss") & vbTab & Join(fields, vbTab) & vbNewLine)
+    End Sub
+
+    ''' <summary>A new file in a watched folder, once its copy has ended (its size stays).</summary>
+    Private Sub FolderWatcher_Created(ByVal sender As Object, ByVal e As FileSystemEventArgs)
+        Dim size As Long = -1
+
+        If Not IsJobFile(e.FullPath) Then Exit Sub
+        Do While size <> New FileInfo(e.FullPath).Length
+            size = New FileInfo(e.FullPath).Length
+            Threading.Thread.Sleep(500)
+        Loop
+        EndJob(RunFolderFile(e.FullPath, True))
+    End Sub
+
+    ''' <summary>Ends a watched-folder job.</summary>
+    Sub StopWatching()
+        FolderWatcher.Dispose()
+        FolderWatcher = Nothing
     End Sub
 
 End Module

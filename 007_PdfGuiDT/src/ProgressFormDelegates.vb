@@ -18,6 +18,7 @@ Module ProgressFormDelegates
     Delegate Sub EnableProgressFormCloseCallback()
     Delegate Sub FillProgressBarCallback()
     Delegate Sub SetTextCallback([text] As [String], ByVal bError As Boolean)
+    Delegate Sub SetFileNameCallback(ByVal text As String)
 
     Delegate Function SetViewerPageCallback(ByVal val As UInt32, ByVal bHiRes As Boolean) As Boolean
 
@@ -39,6 +40,16 @@ Module ProgressFormDelegates
                 frmProgress.lblStatus.Text = [text]
                 frmProgress.lblStatus.ForeColor = System.Drawing.Color.Black
             End If
+        End If
+    End Sub
+
+    ''' <summary>The file a folder job works on.</summary>
+    Public Sub SetProgressFileName(ByVal text As String)
+        If frmProgress.InvokeRequired Then
+            Dim d As New SetFileNameCallback(AddressOf SetProgressFileName)
+            frmProgress.Invoke(d, New Object() {text})
+        Else
+            frmProgress.lblFilename.Text = text
         End If
     End Sub
 
