@@ -1,0 +1,195 @@
+Imports System.IO
+Imports PdfGuiDT
+Imports PdfGuiDT.PdfGUIConstants
+Imports Xunit
+
+' PdfGuiDT's folder jobs from just behind the licence gate: a folder as the source of Quick Run
+' and of Run > Start, the input file types, the log files and the watched folder.
+<Collection("PdfGuiDT")>
+Public Class FolderJobTests
+    Inherits TestFolder
+
+    Private ReadOnly src As String = Path.Combine(dir, "in")
+    Private ReadOnly dest As String = Path.Combine(dir, "out")
+
+    Public Sub New()
+        Directory.CreateDirectory(src)
+        Directory.CreateDirectory(dest)
+    End Sub
+
+    Private Sub InMainWindow(ByVal body As Action)
+        GuiThread.Run(
+            Sub()
+                GuiThread.WhenRunning(
+                    Sub()
+                        MainModule.szMainRegKey = regKey
+                        UISettings.operationType = OperationTypeSpecifier.ACTION_COMPRESS
+                        UISettings.jobType = JobTypeSpecifier.JT_BATCH_RUN
+                        body()
+                    End Sub,
+                    Sub()
+                        If frmProgress IsNot Nothing Then frmProgress.Dispose()
+                        fMainForm.Close()
+                        LogFiles = New cvLogFileSettings
+                    End Sub,
+                    AddressOf StartMainWindow)
+            End Sub)
+    End Sub
+
+    ' Runs open (which returns when the window it shows closes) and acts in that window once shown.
+    Private Shared Sub InWindow(ByVal match As Func(Of Form, Boolean), ByVal open As Action, ByVal use As Action(Of Form))
+        Dim tmr As New Timer With {.Interval = 100}
+        AddHandler tmr.Tick, Sub()
+                                 Dim f As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(match)
+                                 If f Is Nothing Then Return
+                                 tmr.Stop()
+                                 use(f)
+                             End Sub
+        tmr.Start()
+        open()
+        tmr.Dispose()
+    End Sub
+
+    ' Options > Input File Types with TIFF and JPEG ticked
+    Private Shared Sub ChooseTiffAndJpeg()
+        InWindow(Function(f) TypeOf f Is CompFileFormatsForm, Sub() fMainForm.mnuOptionsFileTypes.PerformClick(),
+            Sub(f)
+                Dim types As CompFileFormatsForm = f
+                For i As Integer = 0 To types.FileTypeCheckBox.Count - 1
+                    types.FileTypeCheckBox(i).Checked = (i = 0 Or i = 2)
+                Next
+                types.btnOK.PerformClick()
+            End Sub)
+    End Sub
+
+    ' Run > Start on the walkthrough of the job type, from src into dest
+    Private Function StartJob(ByVal jobType As Integer) As CompressionProgressForm
+        frmStartup.btnFullOptions.PerformClick()
+        fMainForm.cbJobType.SelectedIndex = jobType
+        frmExplorer.txtSrcPath.Text = src
+        frmExplorer.txtDestPath.Text = dest
+        fMainForm.mnuRunStart.PerformClick()
+        Return WaitForJob()
+    End Function
+
+    Private Function WaitForJob() As CompressionProgressForm
+        Dim until As Date = Now.AddSeconds(60)
+        While Not frmProgress.btnOK.Enabled And Now < until
+            Application.DoEvents()
+        End While
+        OperationThread.Join()
+        Return frmProgress
+    End Function
+
+    Private Function MakeImage(ByVal name As String, ByVal format As Drawing.Imaging.ImageFormat) As String
+        Using bmp As New Bitmap(16, 16)
+            bmp.Save(Path.Combine(src, name), format)
+        End Using
+        Return Path.Combine(src, name)
+    End Function
+
+    <Fact>
+    Public Sub QuickRun_FolderSource_DecompressesEachPdfIntoTheDestination_EmptyFolderSaysSo()
+        MakePdf(src, "a.pdf", 2)
+        MakePdf(src, "b.pdf", 1)
+        File.WriteAllText(Path.Combine(src, "notes.txt"), "")
+        File.WriteAllText(Path.Combine(dest, "b.tif"), "old")
+        InMainWindow(
+            Sub()
+                frmStartup.btnQuickRun.PerformClick()
+                frmQuickRun1.optDecompress.Checked = True
+                frmQuickRun1.btnNext.PerformClick()
+                frmExplorer.txtSrcPath.Text = src
+                frmExplorer.txtDestPath.Text = dest
+                frmQuickRun1.btnNext.PerformClick()
+                frmQuickRun1.btnNext.PerformClick()
+                frmQuickRun1.btnRun.PerformClick()
+                Assert.Equal("Completed", WaitForJob().lblStatus.Text)
+                Assert.Equal(New String() {"a.tif", "b.tif"}, Directory.GetFiles(dest).Select(AddressOf Path.GetFileName).OrderBy(Function(n) n).ToArray())
+                For Each n As String In {"a", "b"}
+                    Using img As Image = Image.FromFile(Path.Combine(dest, n & ".tif"))
+                        Assert.Equal(If(n = "a", 2, 1), img.GetFrameCount(Drawing.Imaging.FrameDimension.Page))
+                    End Using
+                Next
+
+                frmExplorer.txtSrcPath.Text = dest
+                frmQuickRun1.btnRun.PerformClick()
+                Assert.Equal(PdfGuiDT.My.Resources.Resources.S_NOTHING_TO_PROCESS, WaitForJob().lblStatus.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RunStart_FolderBatch_TakesOnlyTheChosenInputFileTypes()
+        MakeTiff(src, "scan.tif", 2)
+        MakeImage("photo.jpg", Drawing.Imaging.ImageFormat.Jpeg)
+        MakeImage("logo.png", Drawing.Imaging.ImageFormat.Png)
+        InMainWindow(
+            Sub()
+                ChooseTiffAndJpeg()
+                Assert.Equal("Completed", StartJob(1).lblStatus.Text)
+                Assert.Equal(New String() {"photo.pdf", "scan.pdf"}, Directory.GetFiles(dest).Select(AddressOf Path.GetFileName).OrderBy(Function(n) n).ToArray())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LogFiles_BatchErrorsAndAuditedFiles_StartAnewWithoutAppend()
+        Dim errLog As String = Path.Combine(dir, "err.log")
+        Dim auditLog As String = Path.Combine(dir, "audit.log")
+        File.WriteAllText(errLog, "older job" & vbNewLine)
+        MakeTiff(src, "good.tif", 1)
+        File.WriteAllText(Path.Combine(src, "bad.tif"), "not an image")
+        InMainWindow(
+            Sub()
+                ChooseTiffAndJpeg()
+                InWindow(Function(f) TypeOf f Is LogfileSettingsForm, Sub() fMainForm.mnuOptionsLogFiles.PerformClick(),
+                    Sub(f)
+                        Dim logs As LogfileSettingsForm = f
+                        logs.chkBatchErrorLog.Checked = True
+                        logs.txtBatchErrorFile.Text = errLog
+                        logs.chkAuditLog.Checked = True
+                        logs.txtAuditLogFile.Text = auditLog
+                        logs.txtAuditClientCode.Text = "ACME"
+                        logs.chkAppend.Checked = False
+                        logs.btnOK.PerformClick()
+                    End Sub)
+                Dim prog As CompressionProgressForm = StartJob(1)
+                Assert.StartsWith("ERROR: bad.tif: ", prog.lblStatus.Text)
+                Assert.Equal(Color.Red, prog.lblStatus.ForeColor)
+            End Sub)
+        Dim errLine As String() = File.ReadAllLines(errLog).Single().Split(vbTab)
+        Assert.Equal(Path.Combine(src, "bad.tif"), errLine(1))
+        Assert.Equal(New String() {Path.Combine(src, "good.tif"), Path.Combine(dest, "good.pdf"), "ACME"},
+                     File.ReadAllLines(auditLog).Single().Split(vbTab).Skip(1).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub WatchedFolder_CompressesAFileCopiedInLater_UntilItsWindowIsClosed()
+        Dim wfLog As String = Path.Combine(dir, "wf.log")
+        MakeTiff(src, "first.tif", 1)
+        Dim later As String = MakeTiff(dir, "later.tif", 1)
+        InMainWindow(
+            Sub()
+                ChooseTiffAndJpeg()
+                LogFiles.WatchedFolder.useLog = True
+                LogFiles.WatchedFolder.filename = wfLog
+                Dim prog As CompressionProgressForm = StartJob(3)
+                Assert.Equal("Watching " & src, prog.lblStatus.Text)
+                Assert.True(File.Exists(Path.Combine(dest, "first.pdf")))
+
+                File.Copy(later, Path.Combine(src, "later.tif"))
+                Dim until As Date = Now.AddSeconds(30)
+                While Not File.Exists(Path.Combine(dest, "later.pdf")) And Now < until
+                    Application.DoEvents()
+                End While
+                Assert.Equal("Completed", prog.lblStatus.Text)
+                Assert.Equal(2, File.ReadAllLines(wfLog).Length)
+
+                ' closing asks whether to stop the job
+                InWindow(Function(f) f.GetType().Name.Contains("MessageBox"), Sub() prog.btnOK.PerformClick(),
+                         Sub(box) box.DialogResult = DialogResult.Yes)
+                Assert.Null(JobFunctions.FolderWatcher)
+                Assert.False(prog.Visible)
+            End Sub)
+    End Sub
+
+End Class
