@@ -72,15 +72,6 @@ Public Class FolderJobTests
         Return WaitForJob()
     End Function
 
-    Private Function WaitForJob() As CompressionProgressForm
-        Dim until As Date = Now.AddSeconds(60)
-        While Not frmProgress.btnOK.Enabled And Now < until
-            Application.DoEvents()
-        End While
-        OperationThread.Join()
-        Return frmProgress
-    End Function
-
     Private Function MakeImage(ByVal name As String, ByVal format As Drawing.Imaging.ImageFormat) As String
         Using bmp As New Bitmap(16, 16)
             bmp.Save(Path.Combine(src, name), format)

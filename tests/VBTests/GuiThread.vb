@@ -96,6 +96,16 @@ Friend Module Walkthrough
         Assert.NotSame(panel, fMainForm.childForm)
     End Sub
 
+    ''' <summary>The progress window of the job just started, once it may close (the job has ended).</summary>
+    Function WaitForJob() As CompressionProgressForm
+        Dim until As Date = Now.AddSeconds(60)
+        While Not frmProgress.btnOK.Enabled And Now < until
+            Application.DoEvents()
+        End While
+        OperationThread.Join()
+        Return frmProgress
+    End Function
+
     ''' <summary>Clicks the box as a user does: Mono raises CheckStateChanged only then.</summary>
     Sub Click(ByVal box As CheckBox)
         Assert.True(box.Enabled, box.Name)

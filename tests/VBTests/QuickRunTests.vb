@@ -46,12 +46,7 @@ Public Class QuickRunTests
         frmQuickRun1.btnNext.PerformClick()
         Assert.Equal(4, frmQuickRun1.currentStep)
         frmQuickRun1.btnRun.PerformClick()
-        Dim until As Date = Now.AddSeconds(60)
-        While Not frmProgress.btnOK.Enabled And Now < until
-            Application.DoEvents()
-        End While
-        OperationThread.Join()
-        Return frmProgress
+        Return WaitForJob()
     End Function
 
     <Fact>

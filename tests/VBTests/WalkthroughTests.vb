@@ -74,12 +74,7 @@ Public Class WalkthroughTests
 
     Private Function RunJob() As CompressionProgressForm
         fMainForm.mnuRunStart.PerformClick()
-        Dim until As Date = Now.AddSeconds(60)
-        While Not frmProgress.btnOK.Enabled And Now < until
-            Application.DoEvents()
-        End While
-        OperationThread.Join()
-        Return frmProgress
+        Return WaitForJob()
     End Function
 
     <Fact>
