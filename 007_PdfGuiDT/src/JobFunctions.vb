@@ -81,12 +81,12 @@ Module JobFunctions
         EnableProgressFormClose()
     End Sub
 
-    ''' <summary>"Completed", or the error in red; either way the progress window may close.</summary>
-    Private Sub EndJob(ByVal sError As String)
+    ''' <summary>sEnd ("Completed"), or the error in red; either way the progress window may close.</summary>
+    Private Sub EndJob(ByVal sError As String, Optional ByVal sEnd As String = "Completed")
         If sError <> "" Then
             EndWithError(sError)
         Else
-            SetStatusText("Completed", False)
+            SetStatusText(sEnd, False)
             EnableProgressFormClose()
         End If
     End Sub
@@ -272,12 +272,7 @@ Module JobFunctions
         ElseIf nFiles = 0 Then
             sEnd = IIf(settings.filetypes = "", My.Resources.S_NO_FORMATS_SELECTED, My.Resources.S_NOTHING_TO_PROCESS)
         End If
-        If sError <> "" Then
-            EndWithError(sError)
-        Else
-            SetStatusText(sEnd, False)
-            EnableProgressFormClose()
-        End If
+        EndJob(sError, sEnd)
     End Sub
 
     ''' <summary>The batch settings of the job's operation.</summary>
@@ -343,8 +338,7 @@ Module JobFunctions
             size = New FileInfo(e.FullPath).Length
             Threading.Thread.Sleep(500)
         Loop
-        Dim sError As String = RunFolderFile(e.FullPath, True)
-        If sError <> "" Then EndWithError(sError) Else SetStatusText("Watching " & FolderWatcher.Path, False)
+        EndJob(RunFolderFile(e.FullPath, True), "Watching " & FolderWatcher.Path)
     End Sub
 
     ''' <summary>Ends a watched-folder job.</summary>
