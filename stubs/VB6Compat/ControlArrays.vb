@@ -3,7 +3,7 @@
 
 Namespace Microsoft.VisualBasic.Compatibility.VB6
 
-    Public MustInherit Class BaseControlArray
+    Public MustInherit Class BaseControlArray(Of T As Control)
         Inherits Component
         Implements ISupportInitialize
 
@@ -37,9 +37,11 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
             Return items.Keys.Max()
         End Function
 
-        Protected Function BaseItem(ByVal Index As Short) As Control
-            Return items(Index)
-        End Function
+        Default Public ReadOnly Property Item(ByVal Index As Short) As T
+            Get
+                Return CType(items(Index), T)
+            End Get
+        End Property
 
         Protected Overridable Sub Hook(ByVal o As Control)
         End Sub
@@ -54,18 +56,12 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
     End Class
 
     Public Class TextBoxArray
-        Inherits BaseControlArray
+        Inherits BaseControlArray(Of TextBox)
         Public Event Validating As CancelEventHandler
 
         Public Sub New(ByVal container As IContainer)
             MyBase.New(container)
         End Sub
-
-        Default Public ReadOnly Property Item(ByVal Index As Short) As TextBox
-            Get
-                Return CType(BaseItem(Index), TextBox)
-            End Get
-        End Property
 
         Protected Overrides Sub Hook(ByVal o As Control)
             AddHandler o.Validating, AddressOf OnValidating
@@ -79,46 +75,28 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
     End Class
 
     Public Class ButtonArray
-        Inherits BaseControlArray
+        Inherits BaseControlArray(Of Button)
 
         Public Sub New(ByVal container As IContainer)
             MyBase.New(container)
         End Sub
-
-        Default Public ReadOnly Property Item(ByVal Index As Short) As Button
-            Get
-                Return CType(BaseItem(Index), Button)
-            End Get
-        End Property
     End Class
 
     Public Class CheckBoxArray
-        Inherits BaseControlArray
+        Inherits BaseControlArray(Of CheckBox)
 
         Public Sub New(ByVal container As IContainer)
             MyBase.New(container)
         End Sub
-
-        Default Public ReadOnly Property Item(ByVal Index As Short) As CheckBox
-            Get
-                Return CType(BaseItem(Index), CheckBox)
-            End Get
-        End Property
     End Class
 
     Public Class RadioButtonArray
-        Inherits BaseControlArray
+        Inherits BaseControlArray(Of RadioButton)
         Public Event CheckedChanged As EventHandler
 
         Public Sub New(ByVal container As IContainer)
             MyBase.New(container)
         End Sub
-
-        Default Public ReadOnly Property Item(ByVal Index As Short) As RadioButton
-            Get
-                Return CType(BaseItem(Index), RadioButton)
-            End Get
-        End Property
 
         Protected Overrides Sub Hook(ByVal o As Control)
             AddHandler CType(o, RadioButton).CheckedChanged, AddressOf OnCheckedChanged
@@ -132,17 +110,11 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
     End Class
 
     Public Class LabelArray
-        Inherits BaseControlArray
+        Inherits BaseControlArray(Of Label)
 
         Public Sub New(ByVal container As IContainer)
             MyBase.New(container)
         End Sub
-
-        Default Public ReadOnly Property Item(ByVal Index As Short) As Label
-            Get
-                Return CType(BaseItem(Index), Label)
-            End Get
-        End Property
     End Class
 
 End Namespace
