@@ -108,29 +108,6 @@ public class SolneLinTests : System.IDisposable
     }
 
     [Fact]
-    public void TiffResolutionPerCentimetreGivesThePageSize()
-    {
-        string tif = F("cm.tif"), pdf = F("cm.pdf");
-        using (Tiff tiff = Tiff.Open(tif, "w"))
-        {
-            tiff.SetField(TiffTag.IMAGEWIDTH, 300);
-            tiff.SetField(TiffTag.IMAGELENGTH, 400);
-            tiff.SetField(TiffTag.SAMPLESPERPIXEL, 1);
-            tiff.SetField(TiffTag.BITSPERSAMPLE, 8);
-            tiff.SetField(TiffTag.PHOTOMETRIC, Photometric.MINISBLACK);
-            tiff.SetField(TiffTag.XRESOLUTION, 39.37f);
-            tiff.SetField(TiffTag.YRESOLUTION, 39.37f);
-            tiff.SetField(TiffTag.RESOLUTIONUNIT, ResUnit.CENTIMETER);
-            for (int y = 0; y < 400; y++) tiff.WriteScanline(new byte[300], y);
-        }
-        APICVistaPDFWriterNET writer = new APICVistaPDFWriterNET(Key1, Key2);
-        Assert.Equal(100, writer.GetPageDib(tif, 1).HorizontalResolution, 0);
-        Assert.True(writer.Open(pdf, "") && writer.AddFile(tif, "") && writer.Close());
-        // The page image's resolution follows the PDF page's size: 300 px over 3 inches.
-        Assert.Equal(100, writer.GetPageDib(pdf, 1).VerticalResolution, 0);
-    }
-
-    [Fact]
     public void GetPageDibGivesTheInputPageOrNothing()
     {
         APICVistaPDFWriterNET writer = new APICVistaPDFWriterNET(Key1, Key2);

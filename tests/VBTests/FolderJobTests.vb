@@ -18,43 +18,19 @@ Public Class FolderJobTests
     End Sub
 
     Private Sub InMainWindow(ByVal body As Action)
-        GuiThread.Run(
+        GuiThread.InMainWindow(
             Sub()
-                GuiThread.WhenRunning(
-                    Sub()
-                        MainModule.szMainRegKey = regKey
-                        UISettings.operationType = OperationTypeSpecifier.ACTION_COMPRESS
-                        UISettings.jobType = JobTypeSpecifier.JT_BATCH_RUN
-                        body()
-                    End Sub,
-                    Sub()
-                        If frmProgress IsNot Nothing Then frmProgress.Dispose()
-                        fMainForm.Close()
-                        LogFiles = New cvLogFileSettings
-                    End Sub,
-                    AddressOf StartMainWindow)
+                MainModule.szMainRegKey = regKey
+                UISettings.operationType = OperationTypeSpecifier.ACTION_COMPRESS
+                UISettings.jobType = JobTypeSpecifier.JT_BATCH_RUN
+                body()
             End Sub)
-    End Sub
-
-    ' Runs open (which returns when the window it shows closes) and acts in that window once shown.
-    Private Shared Sub InWindow(ByVal match As Func(Of Form, Boolean), ByVal open As Action, ByVal use As Action(Of Form))
-        Dim tmr As New Timer With {.Interval = 100}
-        AddHandler tmr.Tick, Sub()
-                                 Dim f As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(match)
-                                 If f Is Nothing Then Return
-                                 tmr.Stop()
-                                 use(f)
-                             End Sub
-        tmr.Start()
-        open()
-        tmr.Dispose()
     End Sub
 
     ' Options > Input File Types with TIFF and JPEG ticked
     Private Shared Sub ChooseTiffAndJpeg()
-        InWindow(Function(f) TypeOf f Is CompFileFormatsForm, Sub() fMainForm.mnuOptionsFileTypes.PerformClick(),
-            Sub(f)
-                Dim types As CompFileFormatsForm = f
+        WithDialog(Of CompFileFormatsForm)(AddressOf fMainForm.mnuOptionsFileTypes.PerformClick,
+            Sub(types)
                 For i As Integer = 0 To types.FileTypeCheckBox.Count - 1
                     types.FileTypeCheckBox(i).Checked = (i = 0 Or i = 2)
                 Next
@@ -132,9 +108,8 @@ Public Class FolderJobTests
         InMainWindow(
             Sub()
                 ChooseTiffAndJpeg()
-                InWindow(Function(f) TypeOf f Is LogfileSettingsForm, Sub() fMainForm.mnuOptionsLogFiles.PerformClick(),
-                    Sub(f)
-                        Dim logs As LogfileSettingsForm = f
+                WithDialog(Of LogfileSettingsForm)(AddressOf fMainForm.mnuOptionsLogFiles.PerformClick,
+                    Sub(logs)
                         logs.chkBatchErrorLog.Checked = True
                         logs.txtBatchErrorFile.Text = errLog
                         logs.chkAuditLog.Checked = True
@@ -176,8 +151,7 @@ Public Class FolderJobTests
                 Assert.Equal(2, File.ReadAllLines(wfLog).Length)
 
                 ' closing asks whether to stop the job
-                InWindow(Function(f) f.GetType().Name.Contains("MessageBox"), Sub() prog.btnOK.PerformClick(),
-                         Sub(box) box.DialogResult = DialogResult.Yes)
+                AnswerPrompt(prog.btnOK, DialogResult.Yes)
                 Assert.Null(JobFunctions.FolderWatcher)
                 Assert.False(prog.Visible)
             End Sub)

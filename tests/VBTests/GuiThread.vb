@@ -57,6 +57,57 @@ Friend Module GuiThread
         t.Dispose()
         If err IsNot Nothing Then Throw New Exception(err.ToString(), err)
     End Sub
+
+    ''' <summary>
+    ''' Starts the main window (StartMainWindow), runs body once it runs, then closes the progress and
+    ''' main windows; the settings are the program's globals, so the next run starts from defaults.
+    ''' </summary>
+    Sub InMainWindow(ByVal body As Action)
+        Run(Sub() WhenRunning(body,
+            Sub()
+                If frmProgress IsNot Nothing Then frmProgress.Dispose()
+                fMainForm.Close()
+                OutputSettings = New cvOutputOptions
+                CompressionOptions = New cvCompressionInfo
+                DecompressionOptions = New cvDecompressionInfo
+                DocumentFeatures = New cvDocumentFeatures
+                SecurityOptions = New cvSecurityInfo
+                LogFiles = New cvLogFileSettings
+                UISettings = New cvUISettings
+            End Sub,
+            AddressOf StartMainWindow))
+    End Sub
+
+    ''' <summary>Runs open (which returns when the window it shows closes) and, once a window that matches is up, use.</summary>
+    Sub WhenShown(ByVal match As Func(Of Form, Boolean), ByVal open As Action, ByVal use As Action(Of Form))
+        Dim err As Exception = Nothing
+        Dim tmr As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler tmr.Tick, Sub()
+                                 Dim f As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(match)
+                                 If f Is Nothing Then Return
+                                 tmr.Stop()
+                                 Try
+                                     use(f)
+                                 Catch ex As Exception
+                                     err = ex
+                                 End Try
+                                 If Not f.IsDisposed AndAlso f.Visible Then f.Close()
+                             End Sub
+        tmr.Start()
+        open()
+        tmr.Dispose()
+        If err IsNot Nothing Then Throw New Exception(err.ToString(), err)
+    End Sub
+
+    Sub WithDialog(Of T As Form)(ByVal open As Action, ByVal use As Action(Of T))
+        WhenShown(Function(f) TypeOf f Is T, open, Sub(f) use(DirectCast(f, T)))
+    End Sub
+
+    ''' <summary>Clicks the button and answers the message box it raises.</summary>
+    Sub AnswerPrompt(ByVal button As Button, ByVal answer As DialogResult)
+        WhenShown(Function(f) f.GetType().Name.Contains("MessageBox"), Sub() button.PerformClick(),
+                  Sub(box) box.DialogResult = answer)
+    End Sub
 End Module
 
 ''' <summary>The program's compression walkthrough, its panels entered and left as the main window does.</summary>
@@ -66,19 +117,14 @@ Friend Module Walkthrough
     ''' Full Options for a batch compression, runs check, then closes the window.
     ''' </summary>
     Sub InCompressionWalkthrough(ByVal programDir As String, ByVal prepare As Action, ByVal check As Action)
-        GuiThread.Run(
+        MainModule.ProgramDir = programDir
+        InMainWindow(
             Sub()
-                MainModule.ProgramDir = programDir
-                GuiThread.WhenRunning(
-                    Sub()
-                        UISettings.operationType = PdfGUIConstants.OperationTypeSpecifier.ACTION_COMPRESS
-                        UISettings.jobType = PdfGUIConstants.JobTypeSpecifier.JT_BATCH_RUN
-                        prepare()
-                        frmStartup.btnFullOptions.PerformClick()
-                        check()
-                    End Sub,
-                    Sub() fMainForm.Close(),
-                    AddressOf StartMainWindow)
+                UISettings.operationType = PdfGUIConstants.OperationTypeSpecifier.ACTION_COMPRESS
+                UISettings.jobType = PdfGUIConstants.JobTypeSpecifier.JT_BATCH_RUN
+                prepare()
+                frmStartup.btnFullOptions.PerformClick()
+                check()
             End Sub)
     End Sub
 

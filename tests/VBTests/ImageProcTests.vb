@@ -149,22 +149,12 @@ Public Class ImageProcTests
             End Sub,
             Sub(f)
                 Dim shown As String = Nothing
-                Dim t As New System.Windows.Forms.Timer With {.Interval = 200}
-                AddHandler t.Tick, Sub()
-                                       For Each o As Form In Application.OpenForms
-                                           Dim n As SuppressableNoticeForm = TryCast(o, SuppressableNoticeForm)
-                                           If n IsNot Nothing Then
-                                               t.Stop()
-                                               shown = n.lblNotice.Text
-                                               n.chkSuppressNotice.Checked = True
-                                               n.btnOK.PerformClick()
-                                               Exit For
-                                           End If
-                                       Next
-                                   End Sub
-                t.Start()
-                f.cbColorRemapType.SelectedIndex = 1
-                t.Dispose()
+                WithDialog(Of SuppressableNoticeForm)(Sub() f.cbColorRemapType.SelectedIndex = 1,
+                    Sub(n)
+                        shown = n.lblNotice.Text
+                        n.chkSuppressNotice.Checked = True
+                        n.btnOK.PerformClick()
+                    End Sub)
                 Assert.Equal(PdfGuiDT.My.Resources.S_AUTO_THRESHOLD_SHORT_NOTICE, shown)
                 Assert.False(UISettings.warnOnMRCAutoThreshold)
             End Sub)

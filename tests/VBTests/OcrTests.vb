@@ -152,20 +152,15 @@ Public Class OcrTests
                 Dim ocr As OCRForm = EnterWithOcr()
                 Dim notice As Boolean = False
                 Dim names As New List(Of String)
-                Dim t As New Timer With {.Interval = 200}
-                AddHandler t.Tick, Sub()
-                                       t.Stop()
-                                       Dim lf As OCRLanguagesForm = Application.OpenForms.OfType(Of OCRLanguagesForm)().First()
-                                       notice = lf.lblLanguagePackNotice.Visible
-                                       For Each lvi As ListViewItem In lf.lstLanguages.Items
-                                           names.Add(lvi.Text)
-                                           lvi.Checked = lvi.Text = "German" Or lvi.Text = "Italian"
-                                       Next
-                                       lf.btnOK.PerformClick()
-                                   End Sub
-                t.Start()
-                ocr.btnAddLanguages.PerformClick()
-                t.Dispose()
+                WithDialog(Of OCRLanguagesForm)(AddressOf ocr.btnAddLanguages.PerformClick,
+                    Sub(lf)
+                        notice = lf.lblLanguagePackNotice.Visible
+                        For Each lvi As ListViewItem In lf.lstLanguages.Items
+                            names.Add(lvi.Text)
+                            lvi.Checked = lvi.Text = "German" Or lvi.Text = "Italian"
+                        Next
+                        lf.btnOK.PerformClick()
+                    End Sub)
                 Assert.True(notice)
                 Assert.Equal(New String() {"English", "French", "German", "Italian", "Spanish"}, names.ToArray())
                 Assert.Equal("GERM,ITAL", OCROptions.languages.GetSelectedAcronyms())

@@ -18,41 +18,6 @@ Public Class ProgramDialogsTests
         Directory.Delete(dir, True)
     End Sub
 
-    ' Runs open (which returns when the dialog it shows is closed) and, once the dialog is up, use.
-    Private Shared Sub WithDialog(Of T As Form)(ByVal open As Action, ByVal use As Action(Of T))
-        WhenShown(Function(f) TypeOf f Is T, open, Sub(f) use(DirectCast(f, T)))
-    End Sub
-
-    Private Shared Sub WhenShown(ByVal match As Func(Of Form, Boolean), ByVal open As Action, ByVal use As Action(Of Form))
-        Dim err As Exception = Nothing
-        Dim tmr As New Timer With {.Interval = 100}
-        AddHandler tmr.Tick, Sub()
-                                 Dim f As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(match)
-                                 If f Is Nothing Then Return
-                                 tmr.Stop()
-                                 Try
-                                     use(f)
-                                 Catch ex As Exception
-                                     err = ex
-                                 End Try
-                                 If Not f.IsDisposed AndAlso f.Visible Then f.Close()
-                             End Sub
-        tmr.Start()
-        open()
-        tmr.Dispose()
-        If err IsNot Nothing Then Throw New Exception(err.ToString(), err)
-    End Sub
-
-    ' Clicks OK on the dialog and answers the message box it raises.
-    Private Shared Sub AnswerPrompt(ByVal ok As Button, ByVal answer As DialogResult)
-        WhenShown(Function(f) f.GetType().Name.Contains("MessageBox"), Sub() ok.PerformClick(),
-                  Sub(box) box.DialogResult = answer)
-    End Sub
-
-    Private Shared Sub InMainWindow(ByVal check As Action)
-        GuiThread.Run(Sub() GuiThread.WhenRunning(check, Sub() fMainForm.Close(), AddressOf StartMainWindow))
-    End Sub
-
     <Fact>
     Public Sub ProgramOptions_SurviveARestart_CancelKeepsThem()
         GuiThread.Run(Sub() File.Delete(GUIOptionsFile()))

@@ -14,21 +14,13 @@ Public Class QuickRunTests
 
     ' Starts the main window, presses Quick Run on the chooser, then runs body.
     Private Sub InQuickRun(ByVal body As Action)
-        GuiThread.Run(
+        InMainWindow(
             Sub()
-                GuiThread.WhenRunning(
-                    Sub()
-                        MainModule.szMainRegKey = regKey
-                        UISettings.operationType = PdfGUIConstants.OperationTypeSpecifier.ACTION_COMPRESS
-                        frmStartup.btnQuickRun.PerformClick()
-                        Assert.Same(frmQuickRun1, fMainForm.childForm)
-                        body()
-                    End Sub,
-                    Sub()
-                        If frmProgress IsNot Nothing Then frmProgress.Dispose()
-                        fMainForm.Close()
-                    End Sub,
-                    AddressOf StartMainWindow)
+                MainModule.szMainRegKey = regKey
+                UISettings.operationType = PdfGUIConstants.OperationTypeSpecifier.ACTION_COMPRESS
+                frmStartup.btnQuickRun.PerformClick()
+                Assert.Same(frmQuickRun1, fMainForm.childForm)
+                body()
             End Sub)
     End Sub
 

@@ -11,33 +11,12 @@ Public Class SavedSettingsTests
 
     ' One run of the program: the main window with the compression walkthrough, body, then exit.
     Private Shared Sub RunProgram(ByVal body As Action)
-        GuiThread.Run(Sub() GuiThread.WhenRunning(
+        InMainWindow(
             Sub()
                 UISettings.operationType = PdfGUIConstants.OperationTypeSpecifier.ACTION_COMPRESS
                 frmStartup.btnFullOptions.PerformClick()
                 body()
-            End Sub,
-            Sub()
-                fMainForm.Close()
-                ' the settings are the program's globals: the next run starts from defaults
-                CompressionOptions = New cvCompressionInfo
-                DocumentFeatures = New cvDocumentFeatures
-                SecurityOptions = New cvSecurityInfo
-                LogFiles = New cvLogFileSettings
-                UISettings = New cvUISettings
-            End Sub,
-            AddressOf StartMainWindow))
-    End Sub
-
-    ' Opens the dialog from its menu item and, once it shows, runs use (which closes it).
-    Private Shared Sub InDialog(Of T As Form)(ByVal item As ToolStripMenuItem, ByVal use As Action(Of T))
-        Dim tmr As New Timer With {.Interval = 100}
-        AddHandler tmr.Tick, Sub()
-                                 If Application.OpenForms.OfType(Of T)().Any() Then tmr.Stop() : use(Application.OpenForms.OfType(Of T)().First())
-                             End Sub
-        tmr.Start()
-        item.PerformClick()
-        tmr.Dispose()
+            End Sub)
     End Sub
 
     <Fact>
@@ -46,13 +25,13 @@ Public Class SavedSettingsTests
         Dim units As PdfGUIConstants.UnitsSystemTypes
         RunProgram(
             Sub()
-                InDialog(Of ProgramOptionsForm)(fMainForm.mnuOptionsProgram,
+                WithDialog(Of ProgramOptionsForm)(AddressOf fMainForm.mnuOptionsProgram.PerformClick,
                     Sub(f)
                         f.cbDefaultUnits.SelectedIndex = 1 - f.cbDefaultUnits.SelectedIndex
                         f.btnOK.PerformClick()
                     End Sub)
                 units = DefaultUnitSystem
-                InDialog(Of LogfileSettingsForm)(fMainForm.mnuOptionsLogFiles,
+                WithDialog(Of LogfileSettingsForm)(AddressOf fMainForm.mnuOptionsLogFiles.PerformClick,
                     Sub(f)
                         f.chkBatchErrorLog.Checked = True
                         f.txtBatchErrorFile.Text = Path.Combine(dir, "err.log")
@@ -98,7 +77,7 @@ Public Class SavedSettingsTests
         Dim quality As Decimal
         RunProgram(
             Sub()
-                InDialog(Of ProgramOptionsForm)(fMainForm.mnuOptionsProgram,
+                WithDialog(Of ProgramOptionsForm)(AddressOf fMainForm.mnuOptionsProgram.PerformClick,
                     Sub(f)
                         f.chkCompression.Checked = False
                         f.chkUISettings.Checked = False
@@ -127,7 +106,7 @@ Public Class SavedSettingsTests
                 EnterPanel(frmDocFeatures)
                 Assert.Equal("Report", frmDocFeatures.txtTitle.Text)
                 frmDocFeatures.txtTitle.Text = "Other"
-                InDialog(Of ProgramOptionsForm)(fMainForm.mnuOptionsProgram,
+                WithDialog(Of ProgramOptionsForm)(AddressOf fMainForm.mnuOptionsProgram.PerformClick,
                     Sub(f)
                         f.chkAutoSave.Checked = False
                         f.btnOK.PerformClick()

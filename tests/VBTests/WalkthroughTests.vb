@@ -15,26 +15,13 @@ Public Class WalkthroughTests
 
     ''' <summary>Starts the main window and presses Full Options for a compression job, then runs body.</summary>
     Private Sub InWalkthrough(ByVal body As Action)
-        GuiThread.Run(
+        InMainWindow(
             Sub()
-                GuiThread.WhenRunning(
-                    Sub()
-                        MainModule.szMainRegKey = regKey
-                        UISettings.operationType = OperationTypeSpecifier.ACTION_COMPRESS
-                        UISettings.jobType = JobTypeSpecifier.JT_BATCH_RUN
-                        frmStartup.btnFullOptions.PerformClick()
-                        body()
-                    End Sub,
-                    Sub()
-                        If frmProgress IsNot Nothing Then frmProgress.Dispose()
-                        fMainForm.Close()
-                        ' the settings are the program's globals: later tests start from defaults
-                        OutputSettings = New cvOutputOptions
-                        CompressionOptions = New cvCompressionInfo
-                        SecurityOptions = New cvSecurityInfo
-                        DecompressionOptions = New cvDecompressionInfo
-                    End Sub,
-                    AddressOf StartMainWindow)
+                MainModule.szMainRegKey = regKey
+                UISettings.operationType = OperationTypeSpecifier.ACTION_COMPRESS
+                UISettings.jobType = JobTypeSpecifier.JT_BATCH_RUN
+                frmStartup.btnFullOptions.PerformClick()
+                body()
             End Sub)
     End Sub
 
@@ -90,17 +77,12 @@ Public Class WalkthroughTests
                 frmExplorer.txtSrcPath.Text = source
 
                 ' Options > Input File Types: the types ticked are the batch's file types
-                Dim t As New Timer With {.Interval = 300}
-                AddHandler t.Tick, Sub()
-                                       t.Stop()
-                                       Dim f As CompFileFormatsForm = Application.OpenForms.OfType(Of CompFileFormatsForm)().First()
-                                       f.FileTypeCheckBox(0).Checked = True
-                                       f.FileTypeCheckBox(8).Checked = True
-                                       f.btnOK.PerformClick()
-                                   End Sub
-                t.Start()
-                main.mnuOptionsFileTypes.PerformClick()
-                t.Dispose()
+                WithDialog(Of CompFileFormatsForm)(AddressOf main.mnuOptionsFileTypes.PerformClick,
+                    Sub(f)
+                        f.FileTypeCheckBox(0).Checked = True
+                        f.FileTypeCheckBox(8).Checked = True
+                        f.btnOK.PerformClick()
+                    End Sub)
 
                 ' PDF/A keeps the colour profile chosen; then Acrobat 6 with JPEG 2000 on the compression panel
                 GoTo_(frmOutputOptions)
