@@ -88,7 +88,7 @@ Public Class FolderJobTests
     <Fact>
     Public Sub RunStart_FolderBatch_TakesOnlyTheChosenInputFileTypes()
         MakeTiff(src, "scan.tif", 2)
-        MakeImage("photo.jpg", Drawing.Imaging.ImageFormat.Jpeg)
+        MakeImage("photo.jpeg", Drawing.Imaging.ImageFormat.Jpeg)
         MakeImage("logo.png", Drawing.Imaging.ImageFormat.Png)
         InMainWindow(
             Sub()

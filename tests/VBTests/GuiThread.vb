@@ -69,11 +69,14 @@ Friend Module GuiThread
                 fMainForm.Close()
                 OutputSettings = New cvOutputOptions
                 CompressionOptions = New cvCompressionInfo
+                CImageProcessingOptions = New cvImageProcessingInfo
+                OCROptions = New cvOCRInfo
                 DecompressionOptions = New cvDecompressionInfo
                 DocumentFeatures = New cvDocumentFeatures
                 SecurityOptions = New cvSecurityInfo
                 LogFiles = New cvLogFileSettings
                 UISettings = New cvUISettings
+                FeaturePermissions = New cvFeaturePermissions
             End Sub,
             AddressOf StartMainWindow))
     End Sub

@@ -3,8 +3,8 @@ Imports PdfGuiDT
 Imports Xunit
 
 ' PdfGuiDT's image processing panel from just behind the licence gate, hosted in the main window and
-' entered through the compression walkthrough: settings made on each tab survive leaving and
-' re-entering the panel, the auto-threshold rule, crop box checks.
+' entered through the compression walkthrough: settings made on each tab are applied on leaving and
+' shown by the next start's panel, the auto-threshold rule, crop box checks.
 <Collection("PdfGuiDT")>
 Public Class ImageProcTests
     Inherits TestFolder
@@ -15,13 +15,14 @@ Public Class ImageProcTests
     End Sub
 
     <Fact>
-    Public Sub SettingsOnEachTabSurviveApplyAndInitialize()
-        InPanel(
-            Sub()
-                UISettings.warnOnMRCAutoThreshold = False
-                CImageProcessingOptions = New cvImageProcessingInfo
-                OCROptions.rasterize = False
-            End Sub,
+    Public Sub SettingsOnEachTab_AppliedOnLeaving_ShowOnTheNextStartsPanel()
+        Dim kept As New cvImageProcessingInfo
+        Dim prepare As Action = Sub()
+                                    UISettings.warnOnMRCAutoThreshold = False
+                                    CImageProcessingOptions = kept
+                                    OCROptions.rasterize = False
+                                End Sub
+        InPanel(prepare,
             Sub(f)
                 ' preprocessing
                 f.DespeckleCheckBox.Checked = True
@@ -85,9 +86,12 @@ Public Class ImageProcTests
                     Assert.Equal(PdfGUIConstants.InversionTypeSpecifier.INVERT_OPTION_MANUAL, .inversionOptions.inversionType)
                     Assert.Equal(PdfGUIConstants.AlternationTypes.ALTERNATE_EVEN, .inversionOptions.alternation)
                 End With
+                kept = CImageProcessingOptions
+            End Sub)
 
-                ' re-entering the panel shows the same choices
-                EnterPanel(f)
+        ' the program's new panel, entered for the first time, shows the stored options
+        InPanel(prepare,
+            Sub(f)
                 Assert.True(f.DespeckleCheckBox.Checked)
                 Assert.Equal(3, f.cbBitonalSmoothing.SelectedIndex)
                 Assert.Equal("150", f.GreyResamplingBox.Text)

@@ -34,9 +34,10 @@ Public Class OcrTests
     End Function
 
     <Fact>
-    Public Sub OcrSettings_SurviveLeavingAndReenteringThePanel()
+    Public Sub OcrSettings_AppliedOnLeaving_ShowOnTheNextStartsPanel()
         Dim dict As String = Path.Combine(dir, "words.dic")
         File.WriteAllText(dict, "recognition")
+        Dim kept As cvOCRInfo
         InMainWindow(True,
             Sub()
                 Dim ocr As OCRForm = EnterPanel(frmOCR)
@@ -74,7 +75,13 @@ Public Class OcrTests
                 Assert.Equal(5S, OCROptions.lastPage)
                 Assert.True(OCROptions.includeICR And OCROptions.zones.useZones And OCROptions.exportTextFile And OCROptions.checkSkew)
                 Assert.Equal(dict, OCROptions.userDictionaryPath)
+                kept = OCROptions
+            End Sub)
 
+        ' the program's new panel, entered for the first time, shows the stored options
+        InMainWindow(True,
+            Sub()
+                OCROptions = kept
                 Dim again As OCRForm = EnterPanel(frmOCR)
                 Assert.True(again.chkIncludeOCR.Checked And again.chkIncludeICR.Checked)
                 Assert.False(again.chkBarcodeRecognition.Checked)

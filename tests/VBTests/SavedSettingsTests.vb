@@ -38,18 +38,32 @@ Public Class SavedSettingsTests
                         f.btnOK.PerformClick()
                     End Sub)
                 frmExplorer.txtSrcPath.Text = source
+                EnterPanel(frmOutputOptions).udMargin.Value = 1
+                EnterPanel(frmImageProc).DespeckleCheckBox.Checked = True
                 EnterPanel(frmCompression)
                 frmCompression.udColorQuality.Value = 42
+                MainModule.FeaturePermissions.OCR_Enabled = True
+                Click(EnterPanel(frmOCR).chkIncludeOCR)
                 EnterPanel(frmDocFeatures)
                 frmDocFeatures.txtTitle.Text = "Report"
                 frmDocFeatures.TabStrip1.SelectedIndex = 2
                 frmDocFeatures.txtKey.Text = "Dept"
                 frmDocFeatures.txtValue.Text = "Sales"
                 frmDocFeatures.btnAddKey.PerformClick()
-                EnterPanel(frmAnnotations)
-                frmAnnotations.TabControl1.SelectedIndex = 2
-                frmAnnotations.txtStampFilename.Text = "a.jpg"
-                frmAnnotations.btnAddStamp.PerformClick()
+                With EnterPanel(frmAnnotations)
+                    .FieldTypeCombo.SelectedIndex = PdfGUIConstants.AnnotationTypeSpecifier.ANNOT_CUSTOM
+                    .CustomTextBox.Text = "Draft"
+                    .AlignmentCombo.SelectedIndex = PdfGUIConstants.AlignmentType.CENTER_JUSTIFIED
+                    .btnAddHeaderFooter.PerformClick()
+                    .TabControl1.SelectedIndex = 1
+                    .btnAddHeaderFooter.PerformClick()
+                    .TabControl1.SelectedIndex = 2
+                    .txtStampFilename.Text = "a.jpg"
+                    .btnAddStamp.PerformClick()
+                    .TabControl1.SelectedIndex = 3
+                    .chkUseWatermark.CheckState = CheckState.Checked
+                    .txtWMFilename.Text = "wm.jpg"
+                End With
                 EnterPanel(frmSecurity)
                 frmSecurity.chkEncrypt.CheckState = CheckState.Checked
                 frmSecurity.txtOwnerPasswd.Text = "owner"
@@ -60,6 +74,9 @@ Public Class SavedSettingsTests
                 Assert.Equal(units, DefaultUnitSystem)
                 Assert.Equal(Path.Combine(dir, "err.log"), LogFiles.BatchErrors.filename)
                 Assert.Equal(source, frmExplorer.txtSrcPath.Text)
+                Assert.True(OCROptions.includeOCR)
+                Assert.Equal(1D, EnterPanel(frmOutputOptions).udMargin.Value)
+                Assert.True(EnterPanel(frmImageProc).DespeckleCheckBox.Checked)
                 EnterPanel(frmCompression)
                 Assert.Equal(42D, frmCompression.udColorQuality.Value)
                 EnterPanel(frmDocFeatures)
@@ -67,6 +84,9 @@ Public Class SavedSettingsTests
                 Assert.Equal("Sales", frmDocFeatures.lvMetadata.Items(0).SubItems(1).Text)
                 EnterPanel(frmAnnotations)
                 Assert.Equal("a.jpg", frmAnnotations.StampListView.Items(0).Text)
+                Assert.Equal("wm.jpg", frmAnnotations.txtWMFilename.Text)
+                Assert.Equal(1, HeaderAnnotations.CenterItems.Count)
+                Assert.Equal(1, FooterAnnotations.CenterItems.Count)
                 EnterPanel(frmSecurity)
                 Assert.Equal("owner", frmSecurity.txtOwnerPasswd.Text)
             End Sub)
@@ -103,6 +123,7 @@ Public Class SavedSettingsTests
                 Assert.Equal(quality, frmCompression.udColorQuality.Value)
                 EnterPanel(frmSecurity)
                 Assert.Equal("", frmSecurity.txtOwnerPasswd.Text)
+                Assert.False(frmSecurity.chkEncrypt.Checked)
                 EnterPanel(frmDocFeatures)
                 Assert.Equal("Report", frmDocFeatures.txtTitle.Text)
                 frmDocFeatures.txtTitle.Text = "Other"
