@@ -352,8 +352,9 @@ L0:
 
         ' picInner's height follows the mode, so lay the panel out again.
         picOuter_Resize(picOuter, EventArgs.Empty)
-        ' The destination proposed for the other job type is proposed again for this one.
-        If File.Exists(txtSrcPath.Text) Then SetDestFilename()
+        ' A destination without the extension this job type produces (decompression: the chosen
+        ' output format) is proposed again; one that has it, as kept in config.xml, stays.
+        If File.Exists(txtSrcPath.Text) And Not LCase(txtDestPath.Text).EndsWith("." & If(motif = PdfGUIConstants.OperationTypeSpecifier.ACTION_COMPRESS, "pdf", GetExtensionList(True))) Then SetDestFilename()
 
     End Sub
 

@@ -405,7 +405,7 @@ Public Class MDIMainForm
     End Sub
 
     Private Sub MDIMainForm_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
-        If StickyOptions.autoSave Then SaveGUIOptions(GUIOptionsFile())
+        SaveGUIOptions(GUIOptionsFile())
     End Sub
 
 End Class

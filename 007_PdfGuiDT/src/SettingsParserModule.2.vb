@@ -37,7 +37,8 @@ Partial Module SettingsParserModule
     ''' </summary>
     Private Sub AddXMLTreeObject(ByVal tagname As String, ByVal obj As Object, ByRef NodeList As TreeNodeCollection, ByRef curnod As TreeNode)
         If Type.GetTypeCode(obj.GetType()) <> TypeCode.Object Then
-            AddXMLTreeValue(tagname, CStr(obj), NodeList, curnod)
+            ' what ReadXMLFile would end or trim a value at (&, <, >, line breaks, end spaces) as &#n;
+            AddXMLTreeValue(tagname, Text.RegularExpressions.Regex.Replace(CStr(obj), "[&<>\r\n]|^\s|\s$", Function(m) "&#" & AscW(m.Value) & ";"), NodeList, curnod)
             Exit Sub
         End If
         BeginXMLTreeGroup(tagname, NodeList, curnod)
@@ -49,7 +50,7 @@ Partial Module SettingsParserModule
             Next
         ElseIf TypeOf obj Is Hashtable Then
             For Each entry As DictionaryEntry In obj
-                AddXMLTreeValue(entry.Key, entry.Value, NodeList, curnod)
+                AddXMLTreeObject(entry.Key, entry.Value, NodeList, curnod)
             Next
         Else
             For Each member As Object In XMLTreeMembers(obj.GetType())

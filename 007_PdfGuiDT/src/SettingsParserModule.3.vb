@@ -177,7 +177,7 @@ Partial Module SettingsParserModule
     Private Function GetXMLTreeObject(ByVal t As Type, ByVal obj As Object, ByRef tree As TreeNodeCollection, ByVal curnod As TreeNode) As Object
         Dim tmpnod As TreeNode
         If Type.GetTypeCode(t) <> TypeCode.Object Then
-            Return CTypeDynamic(curnod.FirstNode.Text, t)
+            Return CTypeDynamic(Net.WebUtility.HtmlDecode(curnod.FirstNode.Text), t)
         ElseIf t Is GetType(clsCVOcrLanguageList) Then
             obj = New clsCVOcrLanguageList
             obj.DeselectAll()
@@ -192,7 +192,7 @@ Partial Module SettingsParserModule
         ElseIf t Is GetType(Hashtable) Then
             obj = New Hashtable
             For Each tmpnod In curnod.Nodes
-                obj(tmpnod.Text) = tmpnod.FirstNode.Text
+                obj(tmpnod.Text) = GetXMLTreeObject(GetType(String), Nothing, tree, tmpnod)
             Next
         Else
             For Each member As Object In XMLTreeMembers(t)
@@ -270,14 +270,16 @@ Partial Module SettingsParserModule
         ' end program node
         tmpStr = "program" : EndXMLTreeGroup(tmpStr, tvTemp, cur_node)
 
-        ' settings kept from job to job: one group for each ticked box
-        If StickyOptions.saveCompressionOptions Then AddXMLTreeGroup("compression", "options imageprocessing output ocr", tvTemp, cur_node, CompressionOptions, CImageProcessingOptions, OutputSettings, OCROptions)
-        If StickyOptions.saveDocFeatures Then AddXMLTreeGroup("docfeatures", "features", tvTemp, cur_node, DocumentFeatures)
-        If StickyOptions.saveAnnotations Then AddXMLTreeGroup("annotations", "headers footers stamps watermark", tvTemp, cur_node, HeaderAnnotations, FooterAnnotations, StampItems, Watermark)
-        If StickyOptions.saveSecuritySettings Then AddXMLTreeGroup("security", "options", tvTemp, cur_node, SecurityOptions)
-        If StickyOptions.saveDocList Then AddXMLTreeGroup("doclist", "source destination", tvTemp, cur_node, frmExplorer.txtSrcPath.Text, frmExplorer.txtDestPath.Text)
-        If StickyOptions.saveLoggingOptions Then AddXMLTreeGroup("logging", "logfiles", tvTemp, cur_node, LogFiles)
-        If StickyOptions.saveUIOptions Then AddXMLTreeGroup("uisettings", "mrcautothreshold units", tvTemp, cur_node, UISettings.warnOnMRCAutoThreshold, DefaultUnitSystem)
+        ' settings kept from job to job, with Save settings on exit: one group for each ticked box
+        If StickyOptions.autoSave Then
+            If StickyOptions.saveCompressionOptions Then AddXMLTreeGroup("compression", "options imageprocessing output ocr formats", tvTemp, cur_node, CompressionOptions, CImageProcessingOptions, OutputSettings, OCROptions, CompressionFormats)
+            If StickyOptions.saveDocFeatures Then AddXMLTreeGroup("docfeatures", "features", tvTemp, cur_node, DocumentFeatures)
+            If StickyOptions.saveAnnotations Then AddXMLTreeGroup("annotations", "headers footers stamps watermark", tvTemp, cur_node, HeaderAnnotations, FooterAnnotations, StampItems, Watermark)
+            If StickyOptions.saveSecuritySettings Then AddXMLTreeGroup("security", "options", tvTemp, cur_node, SecurityOptions)
+            If StickyOptions.saveDocList Then AddXMLTreeGroup("doclist", "source destination", tvTemp, cur_node, frmExplorer.txtSrcPath.Text, frmExplorer.txtDestPath.Text)
+            If StickyOptions.saveLoggingOptions Then AddXMLTreeGroup("logging", "logfiles", tvTemp, cur_node, LogFiles)
+            If StickyOptions.saveUIOptions Then AddXMLTreeGroup("uisettings", "mrcautothreshold units", tvTemp, cur_node, UISettings.warnOnMRCAutoThreshold, DefaultUnitSystem)
+        End If
 
         ' end config node
         tmpStr = "config" : EndXMLTreeGroup(tmpStr, tvTemp, cur_node)
@@ -395,8 +397,8 @@ Err_SaveJobProperties:
             End If
 
             ' settings kept from job to job, the groups SaveGUIOptions wrote for the ticked boxes
-            values = {CompressionOptions, CImageProcessingOptions, OutputSettings, OCROptions}
-            If GetXMLTreeGroup("compression", "options imageprocessing output ocr", fMainForm.tvConfigSettings.Nodes, node_startup, values) Then CompressionOptions = values(0) : CImageProcessingOptions = values(1) : OutputSettings = values(2) : OCROptions = values(3)
+            values = {CompressionOptions, CImageProcessingOptions, OutputSettings, OCROptions, CompressionFormats}
+            If GetXMLTreeGroup("compression", "options imageprocessing output ocr formats", fMainForm.tvConfigSettings.Nodes, node_startup, values) Then CompressionOptions = values(0) : CImageProcessingOptions = values(1) : OutputSettings = values(2) : OCROptions = values(3) : CompressionFormats = values(4)
             values = {DocumentFeatures}
             If GetXMLTreeGroup("docfeatures", "features", fMainForm.tvConfigSettings.Nodes, node_startup, values) Then DocumentFeatures = values(0)
             values = {HeaderAnnotations, FooterAnnotations, StampItems, Watermark}

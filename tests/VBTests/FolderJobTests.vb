@@ -27,17 +27,6 @@ Public Class FolderJobTests
             End Sub)
     End Sub
 
-    ' Options > Input File Types with TIFF and JPEG ticked
-    Private Shared Sub ChooseTiffAndJpeg()
-        WithDialog(Of CompFileFormatsForm)(AddressOf fMainForm.mnuOptionsFileTypes.PerformClick,
-            Sub(types)
-                For i As Integer = 0 To types.FileTypeCheckBox.Count - 1
-                    types.FileTypeCheckBox(i).Checked = (i = 0 Or i = 2)
-                Next
-                types.btnOK.PerformClick()
-            End Sub)
-    End Sub
-
     ' Run > Start on the walkthrough of the job type, from src into dest
     Private Function StartJob(ByVal jobType As Integer) As CompressionProgressForm
         frmStartup.btnFullOptions.PerformClick()

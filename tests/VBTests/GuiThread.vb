@@ -152,6 +152,17 @@ Friend Module Walkthrough
         Return frmProgress
     End Function
 
+    ''' <summary>Options > Input File Types with TIFF and JPEG ticked.</summary>
+    Sub ChooseTiffAndJpeg()
+        WithDialog(Of CompFileFormatsForm)(AddressOf fMainForm.mnuOptionsFileTypes.PerformClick,
+            Sub(types)
+                For i As Integer = 0 To types.FileTypeCheckBox.Count - 1
+                    types.FileTypeCheckBox(i).Checked = (i = 0 Or i = 2)
+                Next
+                types.btnOK.PerformClick()
+            End Sub)
+    End Sub
+
     ''' <summary>Clicks the box as a user does: Mono raises CheckStateChanged only then.</summary>
     Sub Click(ByVal box As CheckBox)
         Assert.True(box.Enabled, box.Name)

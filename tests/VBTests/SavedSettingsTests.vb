@@ -31,6 +31,7 @@ Public Class SavedSettingsTests
                         f.btnOK.PerformClick()
                     End Sub)
                 units = DefaultUnitSystem
+                ChooseTiffAndJpeg()
                 WithDialog(Of LogfileSettingsForm)(AddressOf fMainForm.mnuOptionsLogFiles.PerformClick,
                     Sub(f)
                         f.chkBatchErrorLog.Checked = True
@@ -60,6 +61,7 @@ Public Class SavedSettingsTests
                 Assert.Equal(units, DefaultUnitSystem)
                 Assert.Equal(Path.Combine(dir, "err.log"), LogFiles.BatchErrors.filename)
                 Assert.Equal(source, frmExplorer.txtSrcPath.Text)
+                Assert.Equal("tif jpg", frmExplorer.GetExtensionList(False))
                 EnterPanel(frmCompression)
                 Assert.Equal(42D, frmCompression.udColorQuality.Value)
                 EnterPanel(frmDocFeatures)
@@ -95,7 +97,6 @@ Public Class SavedSettingsTests
             End Sub)
         ' a number in the security group that cannot be read
         File.WriteAllText(GUIOptionsFile(), Regex.Replace(File.ReadAllText(GUIOptionsFile()), "<revision>\d+<", "<revision>x<"))
-        Dim saved As String = File.ReadAllText(GUIOptionsFile())
         RunProgram(
             Sub()
                 Assert.True(UISettings.warnOnMRCAutoThreshold)
@@ -113,6 +114,52 @@ Public Class SavedSettingsTests
                     End Sub)
                 EnterPanel(frmJobChecklist)
             End Sub)
-        Assert.Equal(saved, File.ReadAllText(GUIOptionsFile()))
+        Assert.DoesNotContain("Other", File.ReadAllText(GUIOptionsFile()))
+    End Sub
+
+    <Fact>
+    Public Sub KeptDestinationAndClearedSaveOnExit_SurviveARestart()
+        Dim source As String = MakeTiff(dir, "photo.tif", 1)
+        Dim dest As String = Path.Combine(dir, "photo_kept.pdf")
+        RunProgram(
+            Sub()
+                frmExplorer.txtSrcPath.Text = source
+                frmExplorer.txtDestPath.Text = dest
+            End Sub)
+        RunProgram(
+            Sub()
+                Assert.Equal(dest, frmExplorer.txtDestPath.Text)
+                WithDialog(Of ProgramOptionsForm)(AddressOf fMainForm.mnuOptionsProgram.PerformClick,
+                    Sub(f)
+                        f.chkAutoSave.Checked = False
+                        f.btnOK.PerformClick()
+                    End Sub)
+            End Sub)
+        RunProgram(
+            Sub()
+                WithDialog(Of ProgramOptionsForm)(AddressOf fMainForm.mnuOptionsProgram.PerformClick,
+                    Sub(f) Assert.False(f.chkAutoSave.Checked))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TypedMarkupAndLineBreaks_ComeBackAsTyped_TheGroupsAfterStillLoad()
+        Dim title As String = "Q1 <draft> & </Title>" & vbCrLf & "notes"
+        RunProgram(
+            Sub()
+                EnterPanel(frmDocFeatures)
+                frmDocFeatures.txtTitle.Text = title
+                EnterPanel(frmSecurity)
+                frmSecurity.chkEncrypt.CheckState = CheckState.Checked
+                frmSecurity.txtOwnerPasswd.Text = "a<b"
+                EnterPanel(frmJobChecklist)
+            End Sub)
+        RunProgram(
+            Sub()
+                EnterPanel(frmDocFeatures)
+                Assert.Equal(title, frmDocFeatures.txtTitle.Text)
+                EnterPanel(frmSecurity)
+                Assert.Equal("a<b", frmSecurity.txtOwnerPasswd.Text)
+            End Sub)
     End Sub
 End Class
