@@ -176,7 +176,7 @@ namespace SolneLin
                 {
                     if (flat != null)
                     {
-                        flat.SetResolution(image.HorizontalResolution, image.VerticalResolution);
+                        flat.SetResolution(Dpi(image, image.HorizontalResolution), Dpi(image, image.VerticalResolution));
                         using (Graphics g = Graphics.FromImage(flat))
                         {
                             g.Clear(Color.White);
