@@ -10,15 +10,18 @@ Public Class CompressionProgressForm
     Const WM_NOTIFY As UInteger = &H4E
 
     Public bAllowClose As Boolean
+    ''' <summary>The watch on the source folder of this window's watched-folder job; Nothing when it does not watch.</summary>
+    Public Watcher As System.IO.FileSystemWatcher
 
     Private Sub CompressionProgressForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Closing, including through btnOK, is cancelled until bAllowClose is set to True.
         If bAllowClose = False Then
             e.Cancel = True
-        ElseIf FolderWatcher IsNot Nothing Then
-            ' closing ends a watched-folder job
+        ElseIf Watcher IsNot Nothing Then
+            ' closing ends its watched-folder job
             If MsgBox(My.Resources.S_KILL_PROCESS_Q, MsgBoxStyle.Question Or MsgBoxStyle.YesNo, My.Resources.S_QUESTION) = MsgBoxResult.Yes Then
-                StopWatching()
+                Watcher.Dispose()
+                Watcher = Nothing
             Else
                 e.Cancel = True
             End If

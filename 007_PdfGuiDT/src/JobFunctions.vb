@@ -221,26 +221,30 @@ Module JobFunctions
 
     ' ----- folder jobs -----
 
-    ''' <summary>The source folder of a running watched-folder job; Nothing when none runs.</summary>
-    Public FolderWatcher As FileSystemWatcher
-    Private folderDest As String
-    Private folderExt As String
-
     ''' <summary>
     ''' A folder source: each file of the job's types directly in the folder goes to the destination
     ''' folder under its own name with the output extension (a free name unless clobber is set). A
-    ''' watched-folder job then goes on with each new file until its progress window is closed.
+    ''' watched-folder job goes on with each file put in while it runs until its progress window is
+    ''' closed, keeping the folders, output type and operation it started with.
     ''' </summary>
     Sub RunFolderJob()
         Dim srcDir As String = Trim(frmExplorer.txtSrcPath.Text)
+        Dim folderDest As String = Trim(frmExplorer.txtDestPath.Text)
+        Dim folderExt As String = "pdf"
+        Dim op As PdfGUIConstants.OperationTypeSpecifier = UISettings.operationType
         Dim bWatched As Boolean = (UISettings.jobType = PdfGUIConstants.JobTypeSpecifier.JT_WATCHED_FOLDER)
-        Dim settings As cvBatchRunSettings = JobSettings()
+        Dim settings As cvBatchRunSettings = JobSettings(op)
+        Dim prog As CompressionProgressForm = frmProgress
+        Dim files As New List(Of String)
+        Dim bPassing As Boolean = True
         Dim sError As String = ""
         Dim nFiles As Integer = 0
 
-        folderDest = Trim(frmExplorer.txtDestPath.Text)
-        folderExt = "pdf"
-        If UISettings.operationType = PdfGUIConstants.OperationTypeSpecifier.ACTION_DECOMPRESS Then
+        If Not Directory.Exists(folderDest) Then
+            EndWithError(IIf(folderDest = "", My.Resources.S_DESTINATION_PATH_CANNOT_BE_BLANK, My.Resources.S_FOLDER_NONEXISTENT))
+            Exit Sub
+        End If
+        If op = PdfGUIConstants.OperationTypeSpecifier.ACTION_DECOMPRESS Then
             folderExt = settings.filetypes
             If folderExt = "" Then folderExt = DecompressionFormats.Formats(frmExplorer.cbOutputFormat.SelectedIndex + 1).extension
         End If
@@ -248,26 +252,55 @@ Module JobFunctions
         ' a log with append off starts anew with the job
         If bWatched Then
             If LogFiles.WatchedFolder.useLog And Not LogFiles.WatchedFolder.append Then File.WriteAllText(LogFiles.WatchedFolder.filename, "")
+            ' watching starts before the files there are handled: a file put in meanwhile joins that
+            ' pass; a later one is handled on its window's thread, one at a time, once its copy has
+            ' ended (its size stays)
+            prog.Watcher = New FileSystemWatcher(srcDir)
+            prog.Watcher.SynchronizingObject = prog
+            AddHandler prog.Watcher.Created,
+                Sub(sender As Object, e As FileSystemEventArgs)
+                    Dim size As Long = -1
+                    If Not IsJobFile(e.FullPath, op) Then Exit Sub
+                    Do While size <> New FileInfo(e.FullPath).Length
+                        size = New FileInfo(e.FullPath).Length
+                        Threading.Thread.Sleep(500)
+                    Loop
+                    SyncLock files
+                        If files.Contains(e.FullPath) Then Exit Sub
+                        files.Add(e.FullPath)
+                        If bPassing Then Exit Sub
+                    End SyncLock
+                    ' shown in its own window, not in a later job's
+                    Dim current As CompressionProgressForm = frmProgress
+                    frmProgress = prog
+                    EndJob(RunFolderFile(e.FullPath, folderDest, folderExt, op, True), "Watching " & srcDir)
+                    frmProgress = current
+                End Sub
+            prog.Watcher.EnableRaisingEvents = True
         Else
             If LogFiles.BatchErrors.useLog And Not LogFiles.BatchErrors.append Then File.WriteAllText(LogFiles.BatchErrors.filename, "")
             If LogFiles.BatchAuditing.useLog And Not LogFiles.BatchAuditing.append Then File.WriteAllText(LogFiles.BatchAuditing.filename, "")
         End If
 
-        For Each sFile As String In Directory.GetFiles(srcDir)
-            If IsJobFile(sFile) Then
-                nFiles += 1
-                Dim sFileError As String = RunFolderFile(sFile, bWatched)
-                If sFileError <> "" Then sError = sFileError
-            End If
-        Next
+        SyncLock files
+            For Each sFile As String In Directory.GetFiles(srcDir)
+                If IsJobFile(sFile, op) And Not files.Contains(sFile) Then files.Add(sFile)
+            Next
+        End SyncLock
+        Do
+            Dim sFile As String
+            SyncLock files
+                bPassing = (nFiles < files.Count)
+                If Not bPassing Then Exit Do
+                sFile = files(nFiles)
+            End SyncLock
+            nFiles += 1
+            Dim sFileError As String = RunFolderFile(sFile, folderDest, folderExt, op, bWatched)
+            If sFileError <> "" Then sError &= IIf(sError = "", "", vbNewLine) & sFileError
+        Loop
 
         Dim sEnd As String = "Completed"
         If bWatched Then
-            FolderWatcher = New FileSystemWatcher(srcDir)
-            ' each new file is handled on the progress window's thread, one at a time
-            FolderWatcher.SynchronizingObject = frmProgress
-            AddHandler FolderWatcher.Created, AddressOf FolderWatcher_Created
-            FolderWatcher.EnableRaisingEvents = True
             sEnd = "Watching " & srcDir
         ElseIf nFiles = 0 Then
             sEnd = IIf(settings.filetypes = "", My.Resources.S_NO_FORMATS_SELECTED, My.Resources.S_NOTHING_TO_PROCESS)
@@ -275,9 +308,9 @@ Module JobFunctions
         EndJob(sError, sEnd)
     End Sub
 
-    ''' <summary>The batch settings of the job's operation.</summary>
-    Private Function JobSettings() As cvBatchRunSettings
-        If UISettings.operationType = PdfGUIConstants.OperationTypeSpecifier.ACTION_DECOMPRESS Then Return BatchDecompressionSettings
+    ''' <summary>The batch settings of the operation.</summary>
+    Private Function JobSettings(ByVal op As PdfGUIConstants.OperationTypeSpecifier) As cvBatchRunSettings
+        If op = PdfGUIConstants.OperationTypeSpecifier.ACTION_DECOMPRESS Then Return BatchDecompressionSettings
         Return BatchCompressionSettings
     End Function
 
@@ -285,11 +318,11 @@ Module JobFunctions
     ''' A compression takes the job's file types, each with its other spellings (".tiff"); a
     ''' decompression takes each PDF.
     ''' </summary>
-    Private Function IsJobFile(ByVal sFile As String) As Boolean
+    Private Function IsJobFile(ByVal sFile As String, ByVal op As PdfGUIConstants.OperationTypeSpecifier) As Boolean
         Dim ext As String = LCase(Path.GetExtension(sFile).TrimStart("."c))
-        If UISettings.operationType = PdfGUIConstants.OperationTypeSpecifier.ACTION_DECOMPRESS Then Return ext = "pdf"
+        If op = PdfGUIConstants.OperationTypeSpecifier.ACTION_DECOMPRESS Then Return ext = "pdf"
         For Each fmt As clsCVFileFormat In CompressionFormats.Formats
-            If Array.IndexOf(Split(JobSettings().filetypes), fmt.extension) >= 0 And _
+            If Array.IndexOf(Split(JobSettings(op).filetypes), fmt.extension) >= 0 And _
                (fmt.extension = ext Or Array.IndexOf(Split(fmt.altExtensions), ext) >= 0) Then Return True
         Next
         Return False
@@ -300,13 +333,13 @@ Module JobFunctions
     ''' log takes every file, else the batch error log each error and the audit log each result.
     ''' Returns the error ("name: text"), or "".
     ''' </summary>
-    Private Function RunFolderFile(ByVal sFile As String, ByVal bWatched As Boolean) As String
+    Private Function RunFolderFile(ByVal sFile As String, ByVal folderDest As String, ByVal folderExt As String, ByVal op As PdfGUIConstants.OperationTypeSpecifier, ByVal bWatched As Boolean) As String
         Dim outputName As String = Path.Combine(folderDest, Path.GetFileName(sFile))
         Dim sError As String
 
-        ChangeFileExtension(outputName, folderExt, Not JobSettings().clobber)
+        ChangeFileExtension(outputName, folderExt, Not JobSettings(op).clobber)
         SetProgressFileName(sFile)
-        If UISettings.operationType = PdfGUIConstants.OperationTypeSpecifier.ACTION_DECOMPRESS Then
+        If op = PdfGUIConstants.OperationTypeSpecifier.ACTION_DECOMPRESS Then
             sError = DecompressOne(sFile, outputName, folderExt)
         Else
             sError = CompressOne(sFile, outputName)
@@ -327,24 +360,6 @@ Module JobFunctions
     Private Sub WriteLog(ByVal bUse As Boolean, ByVal filename As String, ByVal ParamArray fields() As String)
         If Not bUse Then Exit Sub
         File.AppendAllText(filename, Format(Now, "yyyy-MM-dd HH:mm:ss") & vbTab & Join(fields, vbTab) & vbNewLine)
-    End Sub
-
-    ''' <summary>A new file in a watched folder, once its copy has ended (its size stays); the job goes on watching.</summary>
-    Private Sub FolderWatcher_Created(ByVal sender As Object, ByVal e As FileSystemEventArgs)
-        Dim size As Long = -1
-
-        If Not IsJobFile(e.FullPath) Then Exit Sub
-        Do While size <> New FileInfo(e.FullPath).Length
-            size = New FileInfo(e.FullPath).Length
-            Threading.Thread.Sleep(500)
-        Loop
-        EndJob(RunFolderFile(e.FullPath, True), "Watching " & FolderWatcher.Path)
-    End Sub
-
-    ''' <summary>Ends a watched-folder job.</summary>
-    Sub StopWatching()
-        FolderWatcher.Dispose()
-        FolderWatcher = Nothing
     End Sub
 
 End Module

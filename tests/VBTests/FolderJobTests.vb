@@ -38,12 +38,12 @@ Public Class FolderJobTests
             End Sub)
     End Sub
 
-    ' Run > Start on the walkthrough of the job type, from src into dest
-    Private Function StartJob(ByVal jobType As Integer) As CompressionProgressForm
+    ' Run > Start on the walkthrough of the job type, from src into dest unless told
+    Private Function StartJob(ByVal jobType As Integer, Optional ByVal from As String = Nothing, Optional ByVal into As String = Nothing) As CompressionProgressForm
         frmStartup.btnFullOptions.PerformClick()
         fMainForm.cbJobType.SelectedIndex = jobType
-        frmExplorer.txtSrcPath.Text = src
-        frmExplorer.txtDestPath.Text = dest
+        frmExplorer.txtSrcPath.Text = If(from, src)
+        frmExplorer.txtDestPath.Text = If(into, dest)
         fMainForm.mnuRunStart.PerformClick()
         Return WaitForJob()
     End Function
@@ -99,12 +99,24 @@ Public Class FolderJobTests
     End Sub
 
     <Fact>
-    Public Sub LogFiles_BatchErrorsAndAuditedFiles_StartAnewWithoutAppend()
+    Public Sub FolderJob_BlankOrMissingDestination_EndsWithOneError()
+        MakeTiff(src, "multi.tif", 2)
+        InMainWindow(
+            Sub()
+                ChooseTiffAndJpeg()
+                Assert.Equal("ERROR: " & PdfGuiDT.My.Resources.Resources.S_DESTINATION_PATH_CANNOT_BE_BLANK, StartJob(1, into:="").lblStatus.Text)
+                Assert.Equal("ERROR: " & PdfGuiDT.My.Resources.Resources.S_FOLDER_NONEXISTENT, StartJob(1, into:=Path.Combine(dir, "none")).lblStatus.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LogFiles_BatchErrorsAndAuditedFiles_StartAnewWithoutAppend_EveryErrorShown()
         Dim errLog As String = Path.Combine(dir, "err.log")
         Dim auditLog As String = Path.Combine(dir, "audit.log")
         File.WriteAllText(errLog, "older job" & vbNewLine)
         MakeTiff(src, "good.tif", 1)
         File.WriteAllText(Path.Combine(src, "bad.tif"), "not an image")
+        File.WriteAllText(Path.Combine(src, "bad.jpg"), "not an image")
         InMainWindow(
             Sub()
                 ChooseTiffAndJpeg()
@@ -119,18 +131,22 @@ Public Class FolderJobTests
                         logs.btnOK.PerformClick()
                     End Sub)
                 Dim prog As CompressionProgressForm = StartJob(1)
-                Assert.StartsWith("ERROR: bad.tif: ", prog.lblStatus.Text)
+                Assert.StartsWith("ERROR: ", prog.lblStatus.Text)
+                Assert.Contains("bad.tif: ", prog.lblStatus.Text)
+                Assert.Contains("bad.jpg: ", prog.lblStatus.Text)
                 Assert.Equal(Color.Red, prog.lblStatus.ForeColor)
             End Sub)
-        Dim errLine As String() = File.ReadAllLines(errLog).Single().Split(vbTab)
-        Assert.Equal(Path.Combine(src, "bad.tif"), errLine(1))
+        Assert.Equal(New String() {Path.Combine(src, "bad.jpg"), Path.Combine(src, "bad.tif")},
+                     File.ReadAllLines(errLog).Select(Function(l) l.Split(vbTab)(1)).OrderBy(Function(n) n).ToArray())
         Assert.Equal(New String() {Path.Combine(src, "good.tif"), Path.Combine(dest, "good.pdf"), "ACME"},
                      File.ReadAllLines(auditLog).Single().Split(vbTab).Skip(1).ToArray())
     End Sub
 
     <Fact>
-    Public Sub WatchedFolder_CompressesAFileCopiedInLater_UntilItsWindowIsClosed()
+    Public Sub WatchedFolder_CompressesAFileCopiedInLater_IntoItsOwnDestination_UntilItsWindowIsClosed()
         Dim wfLog As String = Path.Combine(dir, "wf.log")
+        Dim src2 As String = Directory.CreateDirectory(Path.Combine(dir, "in2")).FullName
+        Dim dest2 As String = Directory.CreateDirectory(Path.Combine(dir, "out2")).FullName
         MakeTiff(src, "first.tif", 1)
         Dim later As String = MakeTiff(dir, "later.tif", 1)
         InMainWindow(
@@ -138,22 +154,29 @@ Public Class FolderJobTests
                 ChooseTiffAndJpeg()
                 LogFiles.WatchedFolder.useLog = True
                 LogFiles.WatchedFolder.filename = wfLog
+                LogFiles.WatchedFolder.append = True
                 Dim prog As CompressionProgressForm = StartJob(3)
                 Assert.Equal("Watching " & src, prog.lblStatus.Text)
                 Assert.True(File.Exists(Path.Combine(dest, "first.pdf")))
 
+                ' a later watched job takes nothing of this one
+                Dim prog2 As CompressionProgressForm = StartJob(3, src2, dest2)
                 File.Copy(later, Path.Combine(src, "later.tif"))
                 Dim until As Date = Now.AddSeconds(30)
                 While Not File.Exists(Path.Combine(dest, "later.pdf")) And Now < until
                     Application.DoEvents()
                 End While
                 Assert.Equal("Watching " & src, prog.lblStatus.Text)
+                Assert.Equal("Watching " & src2, prog2.lblStatus.Text)
+                Assert.Empty(Directory.GetFiles(dest2))
                 Assert.Equal(2, File.ReadAllLines(wfLog).Length)
 
-                ' closing asks whether to stop the job
+                ' closing asks whether to stop the job, and stops that one only
                 AnswerPrompt(prog.btnOK, DialogResult.Yes)
-                Assert.Null(JobFunctions.FolderWatcher)
+                Assert.Null(prog.Watcher)
                 Assert.False(prog.Visible)
+                Assert.NotNull(prog2.Watcher)
+                AnswerPrompt(prog2.btnOK, DialogResult.Yes)
             End Sub)
     End Sub
 
