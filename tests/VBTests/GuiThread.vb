@@ -74,6 +74,7 @@ Friend Module GuiThread
                 DecompressionOptions = New cvDecompressionInfo
                 DocumentFeatures = New cvDocumentFeatures
                 SecurityOptions = New cvSecurityInfo
+                Watermark = New cvWatermarkInfo
                 LogFiles = New cvLogFileSettings
                 UISettings = New cvUISettings
                 FeaturePermissions = New cvFeaturePermissions

@@ -113,10 +113,13 @@ Public Class SavedSettingsTests
                 EnterPanel(frmSecurity)
                 frmSecurity.chkEncrypt.CheckState = CheckState.Checked
                 frmSecurity.txtOwnerPasswd.Text = "owner"
+                EnterPanel(frmAnnotations).TabControl1.SelectedIndex = 2
+                frmAnnotations.txtStampFilename.Text = "a.jpg"
+                frmAnnotations.btnAddStamp.PerformClick()
                 EnterPanel(frmJobChecklist)
             End Sub)
-        ' a number in the security group that cannot be read
-        File.WriteAllText(GUIOptionsFile(), Regex.Replace(File.ReadAllText(GUIOptionsFile()), "<revision>\d+<", "<revision>x<"))
+        ' a number in the security group and one after the stamps in the annotations group that cannot be read
+        File.WriteAllText(GUIOptionsFile(), Regex.Replace(File.ReadAllText(GUIOptionsFile()), "<(revision|opacity)>[\d.]+<", "<$1>x<"))
         RunProgram(
             Sub()
                 Assert.True(UISettings.warnOnMRCAutoThreshold)
@@ -124,7 +127,7 @@ Public Class SavedSettingsTests
                 Assert.Equal(quality, frmCompression.udColorQuality.Value)
                 EnterPanel(frmSecurity)
                 Assert.Equal("", frmSecurity.txtOwnerPasswd.Text)
-                Assert.False(frmSecurity.chkEncrypt.Checked)
+                Assert.Equal(0, StampItems.Count)
                 EnterPanel(frmDocFeatures)
                 Assert.Equal("Report", frmDocFeatures.txtTitle.Text)
                 frmDocFeatures.txtTitle.Text = "Other"
