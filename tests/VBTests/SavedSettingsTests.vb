@@ -20,8 +20,10 @@ Public Class SavedSettingsTests
     End Sub
 
     <Fact>
-    Public Sub TickedGroups_ComeBackAtTheNextStart()
+    Public Sub TickedGroups_ComeBackAtTheNextStart_TextAsTyped()
         Dim source As String = MakeTiff(dir, "scan.tif", 1)
+        ' markup and a line break in a typed text do not end the groups after it
+        Dim title As String = "Q1 <draft> & </Title>" & vbCrLf & "notes"
         Dim units As PdfGUIConstants.UnitsSystemTypes
         RunProgram(
             Sub()
@@ -46,7 +48,7 @@ Public Class SavedSettingsTests
                 MainModule.FeaturePermissions.OCR_Enabled = True
                 Click(EnterPanel(frmOCR).chkIncludeOCR)
                 EnterPanel(frmDocFeatures)
-                frmDocFeatures.txtTitle.Text = "Report"
+                frmDocFeatures.txtTitle.Text = title
                 frmDocFeatures.TabStrip1.SelectedIndex = 2
                 frmDocFeatures.txtKey.Text = "Dept"
                 frmDocFeatures.txtValue.Text = "Sales"
@@ -67,7 +69,7 @@ Public Class SavedSettingsTests
                 End With
                 EnterPanel(frmSecurity)
                 frmSecurity.chkEncrypt.CheckState = CheckState.Checked
-                frmSecurity.txtOwnerPasswd.Text = "owner"
+                frmSecurity.txtOwnerPasswd.Text = "a<b"
                 EnterPanel(frmJobChecklist)
             End Sub)
         RunProgram(
@@ -82,7 +84,7 @@ Public Class SavedSettingsTests
                 EnterPanel(frmCompression)
                 Assert.Equal(42D, frmCompression.udColorQuality.Value)
                 EnterPanel(frmDocFeatures)
-                Assert.Equal("Report", frmDocFeatures.txtTitle.Text)
+                Assert.Equal(title, frmDocFeatures.txtTitle.Text)
                 Assert.Equal("Sales", frmDocFeatures.lvMetadata.Items(0).SubItems(1).Text)
                 EnterPanel(frmAnnotations)
                 Assert.Equal("a.jpg", frmAnnotations.StampListView.Items(0).Text)
@@ -90,7 +92,7 @@ Public Class SavedSettingsTests
                 Assert.Equal(1, HeaderAnnotations.CenterItems.Count)
                 Assert.Equal(1, FooterAnnotations.CenterItems.Count)
                 EnterPanel(frmSecurity)
-                Assert.Equal("owner", frmSecurity.txtOwnerPasswd.Text)
+                Assert.Equal("a<b", frmSecurity.txtOwnerPasswd.Text)
             End Sub)
     End Sub
 
@@ -163,27 +165,6 @@ Public Class SavedSettingsTests
             Sub()
                 WithDialog(Of ProgramOptionsForm)(AddressOf fMainForm.mnuOptionsProgram.PerformClick,
                     Sub(f) Assert.False(f.chkAutoSave.Checked))
-            End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub TypedMarkupAndLineBreaks_ComeBackAsTyped_TheGroupsAfterStillLoad()
-        Dim title As String = "Q1 <draft> & </Title>" & vbCrLf & "notes"
-        RunProgram(
-            Sub()
-                EnterPanel(frmDocFeatures)
-                frmDocFeatures.txtTitle.Text = title
-                EnterPanel(frmSecurity)
-                frmSecurity.chkEncrypt.CheckState = CheckState.Checked
-                frmSecurity.txtOwnerPasswd.Text = "a<b"
-                EnterPanel(frmJobChecklist)
-            End Sub)
-        RunProgram(
-            Sub()
-                EnterPanel(frmDocFeatures)
-                Assert.Equal(title, frmDocFeatures.txtTitle.Text)
-                EnterPanel(frmSecurity)
-                Assert.Equal("a<b", frmSecurity.txtOwnerPasswd.Text)
             End Sub)
     End Sub
 End Class
