@@ -233,6 +233,7 @@ Module JobFunctions
         Dim folderExt As String = "pdf"
         Dim op As PdfGUIConstants.OperationTypeSpecifier = UISettings.operationType
         Dim bWatched As Boolean = (UISettings.jobType = PdfGUIConstants.JobTypeSpecifier.JT_WATCHED_FOLDER)
+        Dim sEnd As String = IIf(bWatched, "Watching " & srcDir, "Completed")
         Dim settings As cvBatchRunSettings = JobSettings(op)
         Dim prog As CompressionProgressForm = frmProgress
         Dim files As New List(Of String)
@@ -273,7 +274,7 @@ Module JobFunctions
                     ' shown in its own window, not in a later job's
                     Dim current As CompressionProgressForm = frmProgress
                     frmProgress = prog
-                    EndJob(RunFolderFile(e.FullPath, folderDest, folderExt, op, True), "Watching " & srcDir)
+                    EndJob(RunFolderFile(e.FullPath, folderDest, folderExt, op, True), sEnd)
                     frmProgress = current
                 End Sub
             prog.Watcher.EnableRaisingEvents = True
@@ -299,12 +300,7 @@ Module JobFunctions
             If sFileError <> "" Then sError &= IIf(sError = "", "", vbNewLine) & sFileError
         Loop
 
-        Dim sEnd As String = "Completed"
-        If bWatched Then
-            sEnd = "Watching " & srcDir
-        ElseIf nFiles = 0 Then
-            sEnd = IIf(settings.filetypes = "", My.Resources.S_NO_FORMATS_SELECTED, My.Resources.S_NOTHING_TO_PROCESS)
-        End If
+        If Not bWatched And nFiles = 0 Then sEnd = IIf(settings.filetypes = "", My.Resources.S_NO_FORMATS_SELECTED, My.Resources.S_NOTHING_TO_PROCESS)
         EndJob(sError, sEnd)
     End Sub
 
