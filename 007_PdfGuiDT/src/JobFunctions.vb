@@ -248,28 +248,31 @@ Module JobFunctions
         If op = PdfGUIConstants.OperationTypeSpecifier.ACTION_DECOMPRESS Then
             folderExt = settings.filetypes
             If folderExt = "" Then folderExt = DecompressionFormats.Formats(frmExplorer.cbOutputFormat.SelectedIndex + 1).extension
+        ElseIf settings.filetypes = "" Then
+            EndJob("", My.Resources.S_NO_FORMATS_SELECTED)
+            Exit Sub
         End If
 
         ' a log with append off starts anew with the job
         If bWatched Then
             If LogFiles.WatchedFolder.useLog And Not LogFiles.WatchedFolder.append Then File.WriteAllText(LogFiles.WatchedFolder.filename, "")
             ' watching starts before the files there are handled: a file put in meanwhile joins that
-            ' pass; a later one is handled on its window's thread, one at a time, once its copy has
-            ' ended (its size stays)
+            ' pass (once, though the pass sees it too); a later one, each time it is put in, is
+            ' handled on its window's thread, one at a time, once its copy has ended (its size stays)
             prog.Watcher = New FileSystemWatcher(srcDir)
             prog.Watcher.SynchronizingObject = prog
             AddHandler prog.Watcher.Created,
                 Sub(sender As Object, e As FileSystemEventArgs)
                     Dim size As Long = -1
+                    Dim bDuringPass As Boolean = bPassing
                     If Not IsJobFile(e.FullPath, op) Then Exit Sub
                     Do While size <> New FileInfo(e.FullPath).Length
                         size = New FileInfo(e.FullPath).Length
                         Threading.Thread.Sleep(500)
                     Loop
                     SyncLock files
-                        If files.Contains(e.FullPath) Then Exit Sub
-                        files.Add(e.FullPath)
-                        If bPassing Then Exit Sub
+                        If bDuringPass And files.Contains(e.FullPath) Then Exit Sub
+                        If bPassing Then files.Add(e.FullPath) : Exit Sub
                     End SyncLock
                     ' shown in its own window, not in a later job's
                     Dim current As CompressionProgressForm = frmProgress
@@ -300,7 +303,7 @@ Module JobFunctions
             If sFileError <> "" Then sError &= IIf(sError = "", "", vbNewLine) & sFileError
         Loop
 
-        If Not bWatched And nFiles = 0 Then sEnd = IIf(settings.filetypes = "", My.Resources.S_NO_FORMATS_SELECTED, My.Resources.S_NOTHING_TO_PROCESS)
+        If Not bWatched And nFiles = 0 Then sEnd = My.Resources.S_NOTHING_TO_PROCESS
         EndJob(sError, sEnd)
     End Sub
 
