@@ -352,9 +352,11 @@ L0:
 
         ' picInner's height follows the mode, so lay the panel out again.
         picOuter_Resize(picOuter, EventArgs.Empty)
-        ' A destination without the extension this job type produces (decompression: the chosen
-        ' output format) is proposed again; one that has it, as kept in config.xml, stays.
-        If File.Exists(txtSrcPath.Text) And Not LCase(txtDestPath.Text).EndsWith("." & If(motif = PdfGUIConstants.OperationTypeSpecifier.ACTION_COMPRESS, "pdf", GetExtensionList(True))) Then SetDestFilename()
+        ' A destination without the extension this job type produces (decompression: the format
+        ' shown in the output box) is proposed again; one that has it, as kept in config.xml, stays.
+        Dim ext As String = If(motif = PdfGUIConstants.OperationTypeSpecifier.ACTION_COMPRESS, "pdf", "")
+        If ext = "" And cbOutputFormat.SelectedIndex >= 0 Then ext = DecompressionFormats.Formats(cbOutputFormat.SelectedIndex + 1).extension
+        If File.Exists(txtSrcPath.Text) And Not LCase(txtDestPath.Text).EndsWith("." & ext) Then SetDestFilename()
 
     End Sub
 

@@ -405,6 +405,11 @@ Public Class MDIMainForm
     End Sub
 
     Private Sub MDIMainForm_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+        ' the shown panel is left as Next leaves it, so what was typed there is kept; a failed check stays
+        If currentButton >= 0 Then
+            If Not childForms(currentButton).CheckForm() Then e.Cancel = True : Exit Sub
+            childForms(currentButton).ApplyOptions()
+        End If
         SaveGUIOptions(GUIOptionsFile())
     End Sub
 

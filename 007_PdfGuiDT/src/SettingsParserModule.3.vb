@@ -212,8 +212,12 @@ Partial Module SettingsParserModule
         Dim blnWriteSuccess As Boolean
         Dim tmpStr As String
         Dim tmpVal As String
+        Dim kept As TreeNode = Nothing
 
 
+        ' with Save settings on exit cleared, the kept groups stay as config.xml holds them (read at
+        ' the start; a file that could not be read was deleted then)
+        If Not StickyOptions.autoSave And FileIO.FileSystem.FileExists(fname) And fMainForm.tvConfigSettings.Nodes.Count > 0 Then kept = fMainForm.tvConfigSettings.Nodes(0).FirstNode
         fout = New System.IO.StreamWriter(fname)
 
 
@@ -279,6 +283,10 @@ Partial Module SettingsParserModule
             If StickyOptions.saveDocList Then AddXMLTreeGroup("doclist", "source destination", tvTemp, cur_node, frmExplorer.txtSrcPath.Text, frmExplorer.txtDestPath.Text)
             If StickyOptions.saveLoggingOptions Then AddXMLTreeGroup("logging", "logfiles", tvTemp, cur_node, LogFiles)
             If StickyOptions.saveUIOptions Then AddXMLTreeGroup("uisettings", "mrcautothreshold units", tvTemp, cur_node, UISettings.warnOnMRCAutoThreshold, DefaultUnitSystem)
+        ElseIf Not kept Is Nothing Then
+            For Each group As TreeNode In kept.Nodes
+                If group.Text <> "program" Then cur_node.Nodes.Add(group.Clone())
+            Next
         End If
 
         ' end config node

@@ -62,6 +62,7 @@ Partial Module SettingsParserModule
                     ' The trimmed value becomes a child of its tag node.
                     r = Trim(Mid(s, iClose + 1, iOpen - 1 - iClose))    'get tag data 
                     n.Nodes.Add(r)
+                    n.Tag = "VALUE" ' as AddXMLTreeValue marks it, so the tree can be written again
                     iClose = InStr(iOpen + 1, s, ">", CompareMethod.Text)
                     ' The closing tag must end the line, so any text after it fails.
                     If iClose = 0 Or iClose <> Len(s) Then GoTo Close_Err
