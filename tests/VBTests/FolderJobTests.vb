@@ -75,12 +75,17 @@ Public Class FolderJobTests
     End Sub
 
     <Fact>
-    Public Sub RunStart_FolderBatch_TakesOnlyTheChosenInputFileTypes()
+    Public Sub RunStart_FolderJobs_TakeOnlyTheChosenInputFileTypes_DecompressionOnlyPdfs()
         MakeTiff(src, "scan.tif", 2)
         MakeImage("photo.jpeg", Drawing.Imaging.ImageFormat.Jpeg)
         MakeImage("logo.png", Drawing.Imaging.ImageFormat.Png)
         InMainWindow(
             Sub()
+                ' no input type ticked: a watched compression ends without watching
+                Dim watched As CompressionProgressForm = StartJob(3)
+                Assert.Equal(PdfGuiDT.My.Resources.Resources.S_NO_FORMATS_SELECTED, watched.lblStatus.Text)
+                Assert.Null(watched.Watcher)
+                Assert.Equal(PdfGuiDT.My.Resources.Resources.S_NOTHING_TO_PROCESS, StartJob(2).lblStatus.Text)
                 ChooseTiffAndJpeg()
                 Assert.Equal("Completed", StartJob(1).lblStatus.Text)
                 Assert.Equal(New String() {"photo.pdf", "scan.pdf"}, Directory.GetFiles(dest).Select(AddressOf Path.GetFileName).OrderBy(Function(n) n).ToArray())
@@ -103,6 +108,7 @@ Public Class FolderJobTests
         Dim errLog As String = Path.Combine(dir, "err.log")
         Dim auditLog As String = Path.Combine(dir, "audit.log")
         File.WriteAllText(errLog, "older job" & vbNewLine)
+        File.WriteAllText(auditLog, "older job" & vbNewLine)
         MakeTiff(src, "good.tif", 1)
         File.WriteAllText(Path.Combine(src, "bad.tif"), "not an image")
         File.WriteAllText(Path.Combine(src, "bad.jpg"), "not an image")
@@ -132,7 +138,7 @@ Public Class FolderJobTests
     End Sub
 
     <Fact>
-    Public Sub WatchedFolder_CompressesAFileCopiedInLater_IntoItsOwnDestination_UntilItsWindowIsClosed()
+    Public Sub WatchedFolder_CompressesEachFileCopiedIn_AgainUnderTheSameName_IntoItsOwnDestination_UntilItsWindowIsClosed()
         Dim wfLog As String = Path.Combine(dir, "wf.log")
         Dim src2 As String = Directory.CreateDirectory(Path.Combine(dir, "in2")).FullName
         Dim dest2 As String = Directory.CreateDirectory(Path.Combine(dir, "out2")).FullName
@@ -148,17 +154,18 @@ Public Class FolderJobTests
                 Assert.Equal("Watching " & src, prog.lblStatus.Text)
                 Assert.True(File.Exists(Path.Combine(dest, "first.pdf")))
 
-                ' a later watched job takes nothing of this one
-                Dim prog2 As CompressionProgressForm = StartJob(3, src2, dest2)
-                File.Copy(later, Path.Combine(src, "later.tif"))
-                Dim until As Date = Now.AddSeconds(30)
-                While Not File.Exists(Path.Combine(dest, "later.pdf")) And Now < until
-                    Application.DoEvents()
-                End While
+                ' a later watched job, a decompression, takes nothing of this one
+                Dim prog2 As CompressionProgressForm = StartJob(4, src2, dest2)
+                PutIn(later)
                 Assert.Equal("Watching " & src, prog.lblStatus.Text)
                 Assert.Equal("Watching " & src2, prog2.lblStatus.Text)
                 Assert.Empty(Directory.GetFiles(dest2))
                 Assert.Equal(2, File.ReadAllLines(wfLog).Length)
+
+                ' the same name put in again is handled again
+                File.Delete(Path.Combine(src, "later.tif"))
+                File.Delete(Path.Combine(dest, "later.pdf"))
+                PutIn(later)
 
                 ' closing asks whether to stop the job, and stops that one only
                 AnswerPrompt(prog.btnOK, DialogResult.Yes)
@@ -167,6 +174,17 @@ Public Class FolderJobTests
                 Assert.NotNull(prog2.Watcher)
                 AnswerPrompt(prog2.btnOK, DialogResult.Yes)
             End Sub)
+    End Sub
+
+    ' Copies the file into src and waits for the watched job to make its PDF in dest.
+    Private Sub PutIn(ByVal file As String)
+        Dim pdf As String = Path.Combine(dest, Path.GetFileNameWithoutExtension(file) & ".pdf")
+        IO.File.Copy(file, Path.Combine(src, Path.GetFileName(file)))
+        Dim until As Date = Now.AddSeconds(30)
+        While Not IO.File.Exists(pdf) And Now < until
+            Application.DoEvents()
+        End While
+        Assert.True(IO.File.Exists(pdf), pdf)
     End Sub
 
 End Class

@@ -37,7 +37,7 @@ Public Class OcrTests
     Public Sub OcrSettings_AppliedOnLeaving_ShowOnTheNextStartsPanel()
         Dim dict As String = Path.Combine(dir, "words.dic")
         File.WriteAllText(dict, "recognition")
-        Dim kept As cvOCRInfo
+        Dim kept As cvOCRInfo = Nothing
         InMainWindow(True,
             Sub()
                 Dim ocr As OCRForm = EnterPanel(frmOCR)

@@ -6,17 +6,7 @@ Imports Xunit
 ' the licence gate) runs.
 <Collection("PdfGuiDT")>
 Public Class ProgramDialogsTests
-    Implements IDisposable
-    Private ReadOnly dir As String = Path.Combine(Path.GetTempPath(), "progdlg-" & Guid.NewGuid().ToString("N"))
-
-    Public Sub New()
-        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Path.Combine(dir, "config"))
-        Directory.CreateDirectory(dir)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Directory.Delete(dir, True)
-    End Sub
+    Inherits TestFolder
 
     <Fact>
     Public Sub ProgramOptions_SurviveARestart_CancelKeepsThem()
@@ -54,8 +44,8 @@ Public Class ProgramDialogsTests
     End Sub
 
     <Fact>
-    Public Sub CommandLineFlags_ReachTheOptionStrings()
-        InMainWindow(
+    Public Sub CommandLineFlags_ReachTheOptionStringsOfARun()
+        InCompressionWalkthrough(dir, Sub() MainModule.szMainRegKey = regKey,
             Sub()
                 WithDialog(Of CommandLineFlagsForm)(Sub() fMainForm.mnuOptionsFlags.PerformClick(),
                     Sub(f)
@@ -63,8 +53,17 @@ Public Class ProgramDialogsTests
                         f.txtDecompressionFlags.Text = "-dpi 150"
                         f.btnOK.PerformClick()
                     End Sub)
-                Assert.EndsWith(" -xyz 3", JobFunctions.GetCompressionOptionString())
-                Assert.Equal("-dpi 150", JobFunctions.GetDecompressionOptionString())
+                frmExplorer.txtSrcPath.Text = MakeTiff(dir, "scan.tif", 1)
+                fMainForm.mnuRunStart.PerformClick()
+                Assert.Equal("Completed", WaitForJob().lblStatus.Text)
+                fMainForm.cbJobType.SelectedIndex = 2
+                frmExplorer.txtSrcPath.Text = Path.Combine(dir, "scan.pdf")
+                fMainForm.mnuRunStart.PerformClick()
+                Assert.Equal("Completed", WaitForJob().lblStatus.Text)
+                Using k As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(regKey)
+                    Assert.EndsWith(" -xyz 3", CStr(k.GetValue("LastCompOptions")))
+                    Assert.Equal("-dpi 150", k.GetValue("LastDecompOptions"))
+                End Using
                 WithDialog(Of CommandLineFlagsForm)(Sub() fMainForm.mnuOptionsFlags.PerformClick(),
                     Sub(f)
                         Assert.Equal("-xyz 3", f.txtCompressionFlags.Text)

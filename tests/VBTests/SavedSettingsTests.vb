@@ -9,23 +9,13 @@ Imports Xunit
 Public Class SavedSettingsTests
     Inherits TestFolder
 
-    ' One run of the program: the main window with the compression walkthrough, body, then exit.
-    Private Shared Sub RunProgram(ByVal body As Action)
-        InMainWindow(
-            Sub()
-                UISettings.operationType = PdfGUIConstants.OperationTypeSpecifier.ACTION_COMPRESS
-                frmStartup.btnFullOptions.PerformClick()
-                body()
-            End Sub)
-    End Sub
-
     <Fact>
     Public Sub TickedGroups_ComeBackAtTheNextStart_TextAsTyped()
         Dim source As String = MakeTiff(dir, "scan.tif", 1)
-        ' markup and a line break in a typed text do not end the groups after it
-        Dim title As String = "Q1 <draft> & </Title>" & vbCrLf & "notes"
+        ' markup, an entity and blank lines in a typed text do not end or change the groups after it
+        Dim title As String = "Q1 &lt; <draft> </Title>" & vbCrLf & vbCrLf & "notes"
         Dim units As PdfGUIConstants.UnitsSystemTypes
-        RunProgram(
+        InCompressionWalkthrough(dir, Sub() Exit Sub,
             Sub()
                 WithDialog(Of ProgramOptionsForm)(AddressOf fMainForm.mnuOptionsProgram.PerformClick,
                     Sub(f)
@@ -72,7 +62,7 @@ Public Class SavedSettingsTests
                 frmSecurity.txtOwnerPasswd.Text = "a<b"
                 EnterPanel(frmJobChecklist)
             End Sub)
-        RunProgram(
+        InCompressionWalkthrough(dir, Sub() Exit Sub,
             Sub()
                 Assert.Equal(units, DefaultUnitSystem)
                 Assert.Equal(Path.Combine(dir, "err.log"), LogFiles.BatchErrors.filename)
@@ -99,12 +89,15 @@ Public Class SavedSettingsTests
     <Fact>
     Public Sub ClearedBoxOrUnreadableGroup_KeepsDefaults_TheRestLoads_NoSaveWithoutAutoSave()
         Dim quality As Decimal
-        RunProgram(
+        Dim units As PdfGUIConstants.UnitsSystemTypes
+        InCompressionWalkthrough(dir, Sub() Exit Sub,
             Sub()
+                units = DefaultUnitSystem
                 WithDialog(Of ProgramOptionsForm)(AddressOf fMainForm.mnuOptionsProgram.PerformClick,
                     Sub(f)
                         f.chkCompression.Checked = False
                         f.chkUISettings.Checked = False
+                        f.cbDefaultUnits.SelectedIndex = 1 - f.cbDefaultUnits.SelectedIndex
                         f.btnOK.PerformClick()
                     End Sub)
                 EnterPanel(frmCompression)
@@ -122,9 +115,9 @@ Public Class SavedSettingsTests
             End Sub)
         ' a number in the security group and one after the stamps in the annotations group that cannot be read
         File.WriteAllText(GUIOptionsFile(), Regex.Replace(File.ReadAllText(GUIOptionsFile()), "<(revision|opacity)>[\d.]+<", "<$1>x<"))
-        RunProgram(
+        InCompressionWalkthrough(dir, Sub() Exit Sub,
             Sub()
-                Assert.True(UISettings.warnOnMRCAutoThreshold)
+                Assert.Equal(units, DefaultUnitSystem)
                 EnterPanel(frmCompression)
                 Assert.Equal(quality, frmCompression.udColorQuality.Value)
                 EnterPanel(frmSecurity)
@@ -144,27 +137,33 @@ Public Class SavedSettingsTests
     End Sub
 
     <Fact>
-    Public Sub KeptDestinationAndClearedSaveOnExit_SurviveARestart()
+    Public Sub KeptDestinationAndTitleTypedAtExit_SurviveARestart_ClearedSaveOnExitKeepsWhatWasSaved()
         Dim source As String = MakeTiff(dir, "photo.tif", 1)
         Dim dest As String = Path.Combine(dir, "photo_kept.pdf")
-        RunProgram(
+        InCompressionWalkthrough(dir, Sub() Exit Sub,
             Sub()
                 frmExplorer.txtSrcPath.Text = source
                 frmExplorer.txtDestPath.Text = dest
+                ' typed on the panel shown at exit
+                EnterPanel(frmDocFeatures).txtTitle.Text = "Typed"
             End Sub)
-        RunProgram(
+        InCompressionWalkthrough(dir, Sub() Exit Sub,
             Sub()
                 Assert.Equal(dest, frmExplorer.txtDestPath.Text)
+                Assert.Equal("Typed", EnterPanel(frmDocFeatures).txtTitle.Text)
                 WithDialog(Of ProgramOptionsForm)(AddressOf fMainForm.mnuOptionsProgram.PerformClick,
                     Sub(f)
                         f.chkAutoSave.Checked = False
                         f.btnOK.PerformClick()
                     End Sub)
+                frmDocFeatures.txtTitle.Text = "Not kept"
             End Sub)
-        RunProgram(
+        InCompressionWalkthrough(dir, Sub() Exit Sub,
             Sub()
                 WithDialog(Of ProgramOptionsForm)(AddressOf fMainForm.mnuOptionsProgram.PerformClick,
                     Sub(f) Assert.False(f.chkAutoSave.Checked))
+                Assert.Equal(dest, frmExplorer.txtDestPath.Text)
+                Assert.Equal("Typed", EnterPanel(frmDocFeatures).txtTitle.Text)
             End Sub)
     End Sub
 End Class

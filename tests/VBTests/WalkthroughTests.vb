@@ -13,18 +13,6 @@ Imports Xunit
 Public Class WalkthroughTests
     Inherits TestFolder
 
-    ''' <summary>Starts the main window and presses Full Options for a compression job, then runs body.</summary>
-    Private Sub InWalkthrough(ByVal body As Action)
-        InMainWindow(
-            Sub()
-                MainModule.szMainRegKey = regKey
-                UISettings.operationType = OperationTypeSpecifier.ACTION_COMPRESS
-                UISettings.jobType = JobTypeSpecifier.JT_BATCH_RUN
-                frmStartup.btnFullOptions.PerformClick()
-                body()
-            End Sub)
-    End Sub
-
     Private Sub AssertShows(ByVal i As Integer)
         Assert.Equal(i, fMainForm.currentButton)
         Assert.Same(childForms(i), fMainForm.childForm)
@@ -53,12 +41,6 @@ Public Class WalkthroughTests
         Next
     End Sub
 
-    ''' <summary>Enters the panel by its sidebar button.</summary>
-    Private Sub GoTo_(ByVal panel As PdfCGuiPanel.PdfCGuiPanel)
-        fMainForm.WalkthroughButton(Array.IndexOf(childForms, panel)).PerformClick()
-        Assert.Same(panel, fMainForm.childForm)
-    End Sub
-
     Private Function RunJob() As CompressionProgressForm
         fMainForm.mnuRunStart.PerformClick()
         Return WaitForJob()
@@ -67,7 +49,7 @@ Public Class WalkthroughTests
     <Fact>
     Public Sub Compression_PanelsInOrder_SettingsKeptOnReentry_RunStartMakesThePdf()
         Dim source As String = MakeTiff(dir, "scan.tif", 2)
-        InWalkthrough(
+        InCompressionWalkthrough(dir, Sub() MainModule.szMainRegKey = regKey,
             Sub()
                 Dim main As MDIMainForm = fMainForm
                 Assert.Equal(New String() {"ExplorerFormDT", "OutputOptionsForm", "ImageProcForm", "CompressionForm", "OCRForm", _
@@ -76,42 +58,34 @@ Public Class WalkthroughTests
                 WalkAllPanels()
                 frmExplorer.txtSrcPath.Text = source
 
-                ' Options > Input File Types: the types ticked are the batch's file types
-                WithDialog(Of CompFileFormatsForm)(AddressOf main.mnuOptionsFileTypes.PerformClick,
-                    Sub(f)
-                        f.FileTypeCheckBox(0).Checked = True
-                        f.FileTypeCheckBox(8).Checked = True
-                        f.btnOK.PerformClick()
-                    End Sub)
-
                 ' PDF/A keeps the colour profile chosen; then Acrobat 6 with JPEG 2000 on the compression panel
-                GoTo_(frmOutputOptions)
+                EnterPanel(frmOutputOptions)
                 frmOutputOptions.cbAcrobatVersion.SelectedIndex = 6
                 frmOutputOptions.cbRGBProfile.SelectedIndex = 2
-                GoTo_(frmCompression)
+                EnterPanel(frmCompression)
                 Assert.Equal(1, frmCompression.cbColorFilter.Items.Count)
-                GoTo_(frmOutputOptions)
+                EnterPanel(frmOutputOptions)
                 Assert.Equal(2, frmOutputOptions.cbRGBProfile.SelectedIndex)
                 frmOutputOptions.cbAcrobatVersion.SelectedIndex = 3
                 frmOutputOptions.udMargin.Value = 0.5D
-                GoTo_(frmCompression)
+                EnterPanel(frmCompression)
                 frmCompression.cbColorFilter.SelectedIndex = 1
                 frmCompression.udColorQuality.Value = 42
                 frmCompression.chkAutoSegmentation.Checked = True
 
-                GoTo_(frmDocFeatures)
+                EnterPanel(frmDocFeatures)
                 frmDocFeatures.chkCustomInfo.Checked = True
                 frmDocFeatures.txtTitle.Text = "Report"
 
                 ' 40-bit encryption, and 128-bit with forms fill-in and document assembly
-                GoTo_(frmSecurity)
+                EnterPanel(frmSecurity)
                 Dim sec As SecurityOptionsForm = frmSecurity
                 sec.chkEncrypt.CheckState = CheckState.Checked
                 sec.txtOwnerPasswd.Text = "owner"
                 sec.cbCompatibility.SelectedIndex = 0
                 sec.cbPrinting.SelectedIndex = 0
-                GoTo_(frmExplorer)
-                GoTo_(frmSecurity)
+                EnterPanel(frmExplorer)
+                EnterPanel(frmSecurity)
                 Assert.Equal(0, sec.cbCompatibility.SelectedIndex)
                 Assert.Equal(0, sec.cbPrinting.SelectedIndex)
                 Assert.Equal("owner", sec.txtOwnerPasswd.Text)
@@ -119,19 +93,19 @@ Public Class WalkthroughTests
                 sec.cbModification.SelectedIndex = 1
                 sec.optFormsEtc_1.Checked = True
                 sec.chkDocAssembly.CheckState = CheckState.Checked
-                GoTo_(frmExplorer)
+                EnterPanel(frmExplorer)
 
-                GoTo_(frmOutputOptions)
+                EnterPanel(frmOutputOptions)
                 Assert.Equal(3, frmOutputOptions.cbAcrobatVersion.SelectedIndex)
                 Assert.Equal(0.5D, frmOutputOptions.udMargin.Value)
-                GoTo_(frmCompression)
+                EnterPanel(frmCompression)
                 Assert.Equal(1, frmCompression.cbColorFilter.SelectedIndex)
                 Assert.Equal(42D, frmCompression.udColorQuality.Value)
                 Assert.True(frmCompression.chkAutoSegmentation.Checked)
-                GoTo_(frmDocFeatures)
+                EnterPanel(frmDocFeatures)
                 Assert.True(frmDocFeatures.chkCustomInfo.Checked)
                 Assert.Equal("Report", frmDocFeatures.txtTitle.Text)
-                GoTo_(frmSecurity)
+                EnterPanel(frmSecurity)
                 Assert.Equal(1, sec.cbCompatibility.SelectedIndex)
                 Assert.Equal(1, sec.cbModification.SelectedIndex)
                 Assert.True(sec.optFormsEtc_1.Checked)
@@ -139,9 +113,8 @@ Public Class WalkthroughTests
                 Assert.Equal(0, frmExplorer.cbOutputFormat.SelectedIndex)
                 Assert.Equal(source, frmExplorer.txtSrcPath.Text)
 
-                GoTo_(frmJobChecklist)
+                EnterPanel(frmJobChecklist)
                 Assert.Equal("Completed", RunJob().lblStatus.Text)
-                Assert.Equal("tif png", BatchCompressionSettings.filetypes)
                 Using doc As PdfDocument = PdfReader.Open(Path.Combine(dir, "scan.pdf"), PdfDocumentOpenMode.Import)
                     Assert.Equal(2, doc.PageCount)
                 End Using
@@ -161,7 +134,7 @@ Public Class WalkthroughTests
             doc.AddPage()
             doc.Save(source)
         End Using
-        InWalkthrough(
+        InCompressionWalkthrough(dir, Sub() MainModule.szMainRegKey = regKey,
             Sub()
                 Dim main As MDIMainForm = fMainForm
                 main.cbJobType.SelectedIndex = 2
