@@ -354,8 +354,8 @@ L0:
         picOuter_Resize(picOuter, EventArgs.Empty)
         ' A destination without the extension this job type produces (decompression: the format
         ' shown in the output box) is proposed again; one that has it, as kept in config.xml, stays.
-        Dim ext As String = If(motif = PdfGUIConstants.OperationTypeSpecifier.ACTION_COMPRESS, "pdf", "")
-        If ext = "" And cbOutputFormat.SelectedIndex >= 0 Then ext = DecompressionFormats.Formats(cbOutputFormat.SelectedIndex + 1).extension
+        Dim ext As String = "pdf"
+        If motif = PdfGUIConstants.OperationTypeSpecifier.ACTION_DECOMPRESS And cbOutputFormat.SelectedIndex >= 0 Then ext = DecompressionFormats.Formats(cbOutputFormat.SelectedIndex + 1).extension
         If File.Exists(txtSrcPath.Text) And Not LCase(txtDestPath.Text).EndsWith("." & ext) Then SetDestFilename()
 
     End Sub
