@@ -47,6 +47,7 @@ namespace PdfCompressorContextMenu.PdfCompressorContextMenu
 			// Reading standard output to the end blocks until the tool closes its output, so the
 			// menu command waits for compression to finish; the text read is not used.
 			string result = proc.StandardOutput.ReadToEnd();
+			proc.Close();
 		}
 		
 		protected override bool OnInitialize()
@@ -160,6 +161,11 @@ namespace PdfCompressorContextMenu.PdfCompressorContextMenu
 						string params_Renamed;
 						
 						path = Path.Combine(CVDotNetLoc, "pdfcrc.exe");
+						if (!(File.Exists(path)))
+						{
+							Interaction.MsgBox("Cannot find program " + path, MsgBoxStyle.Critical, "ElbeVan PdfCompressor");
+							return true;
+						}
 						
 						params_Renamed = "/d \"";
 						params_Renamed = params_Renamed + TargetFiles[0] + "\"";

@@ -25,6 +25,7 @@ internal class OfficeMerger
             return 4;
         };
         int retVal = 0;
+        try
         {
             Word._Application _wordApp = wordApp;
             // An empty version string returns 3; the application is still quit and released.
@@ -71,6 +72,14 @@ internal class OfficeMerger
             // document was already saved when it was closed.
             _wordApp.Quit(ref oFalse, ref missing, ref missing);
         }
+        catch (System.Exception)
+        {
+            // A merge that throws after the application has started still quits and releases it
+            // before the error reaches Main.
+            ((Word._Application)wordApp).Quit(ref oFalse, ref missing, ref missing);
+            Marshal.ReleaseComObject(wordApp);
+            throw;
+        }
         Marshal.ReleaseComObject(wordApp);
         wordApp = null;
         return retVal;
@@ -88,6 +97,7 @@ internal class OfficeMerger
             return 4;
         };
         int retVal = 0;
+        try
         {
             PowerPoint._Application _appPowerpoint = appPowerpoint;
             if (_appPowerpoint.Version.Length > 0)
@@ -110,6 +120,10 @@ internal class OfficeMerger
                     presentation.Close();
                     Marshal.ReleaseComObject(presentation);
                     presentation = null;
+                    Marshal.ReleaseComObject(srcPresentation);
+                    srcPresentation = null;
+                    Marshal.ReleaseComObject(slides);
+                    slides = null;
                     Marshal.ReleaseComObject(presentations);
                     presentations = null;
                 }
@@ -123,6 +137,14 @@ internal class OfficeMerger
                 retVal = 3;
             }
             _appPowerpoint.Quit();
+        }
+        catch (System.Exception)
+        {
+            // A merge that throws after the application has started still quits and releases it
+            // before the error reaches Main.
+            ((PowerPoint._Application)appPowerpoint).Quit();
+            Marshal.ReleaseComObject(appPowerpoint);
+            throw;
         }
         Marshal.ReleaseComObject(appPowerpoint);
         appPowerpoint = null;
@@ -144,6 +166,7 @@ internal class OfficeMerger
             return 4;
         };
         int retVal = 0;
+        try
         {
             Excel._Application _appExcel = appExcel;
             if (_appExcel.Version.Length > 0)
@@ -228,6 +251,14 @@ internal class OfficeMerger
             }
             _appExcel.Quit();
         }
+        catch (System.Exception)
+        {
+            // A merge that throws after the application has started still quits and releases it
+            // before the error reaches Main.
+            ((Excel._Application)appExcel).Quit();
+            Marshal.ReleaseComObject(appExcel);
+            throw;
+        }
         Marshal.ReleaseComObject(appExcel);
         appExcel = null;
         return retVal;
@@ -288,7 +319,7 @@ internal class OfficeMerger
         {
         }
         // Reached only when something throws, including failures inside a merge after the
-        // application has started; that application is then neither quit nor released.
+        // application has started; that application has then been quit and released.
         return 1;
     }
 }

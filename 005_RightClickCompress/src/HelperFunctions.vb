@@ -115,7 +115,12 @@ Module HelperFunctions
         'get the output filename based on the input filename 
         'and the new extension
         Dim outputName As String = strInputFilename
-        ChangeFileExtension(outputName, "pdf", True)
+        ' A name that cannot be made would leave the input as the output, so nothing is written.
+        If Not ChangeFileExtension(outputName, "pdf", True) Then
+            Call SetStatusText("Could not make the output file name", True)
+            EnableOKButton()
+            Exit Sub
+        End If
 
         ' default compress options
         If Path.GetExtension(strInputFilename) = ".pdf" Then
@@ -185,10 +190,12 @@ Module HelperFunctions
         If compressor Is Nothing Then
             Call SetStatusText("Could not initialize compression engine", True)
             EnableOKButton()
+            Exit Sub
         Else
             If compressor.GetLastError() <> ERROR_NONE Then
                 Call SetStatusText(compressor.GetErrorString(compressor.GetLastError()), True)
                 EnableOKButton()
+                Exit Sub
             End If
         End If
 
@@ -203,6 +210,7 @@ Module HelperFunctions
         If compressor.GetLastError() <> 0 Then
             Call SetStatusText(compressor.GetErrorString(compressor.GetLastError()), True)
             EnableOKButton()
+            Exit Sub
         End If
 
         ' The page count becomes the progress maximum; CUInt throws OverflowException if the count
@@ -219,11 +227,14 @@ Module HelperFunctions
 
             SetStatusText(compressor.GetErrorString(compressor.GetLastError()), True)
             EnableOKButton()
+            ' the error stays shown; Close only releases the output
+            compressor.Close()
+            Exit Sub
         End If
 
         compressor.Close()
 
-        ' "Completed" is shown only when Close itself reports no error.
+        ' "Completed" is shown only when adding the input and Close both report no error.
         If compressor.GetLastError() <> ERROR_NONE Then
             Call SetStatusText(compressor.GetErrorString(compressor.GetLastError()), True)
         Else
@@ -268,7 +279,11 @@ Module HelperFunctions
         End If
 
         Dim outputName As String = strInputFilename
-        ChangeFileExtension(outputName, strExtension, True)
+        If Not ChangeFileExtension(outputName, strExtension, True) Then
+            Call SetStatusText("Could not make the output file name", True)
+            EnableOKButton()
+            Exit Sub
+        End If
 
         tCompOptions = "" 'for now all decompression options are default values
 
@@ -295,14 +310,16 @@ Module HelperFunctions
         If decompressor Is Nothing Then
             Call SetStatusText("Could not initialize compression engine", True)
             EnableOKButton()
+            Exit Sub
         Else
             If decompressor.GetLastError() <> ERROR_NONE Then
                 Call SetStatusText(decompressor.GetErrorString(decompressor.GetLastError()), True)
                 EnableOKButton()
+                Exit Sub
             End If
         End If
 
-        ' A failed Open is the one early exit. The engine is dropped and OK enabled before
+        ' A failed Open ends the job too. The engine is dropped and OK enabled before
         ' returning.
         decompressor.Open(strInputFilename, tCompOptions)
 

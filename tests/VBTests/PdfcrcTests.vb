@@ -108,6 +108,18 @@ Public Class PdfcrcTests
             Assert.Equal(Drawing.Color.Red, form.lblStatus.ForeColor)
         End Using
         Assert.False(File.Exists(Path.Combine(dir, "bad_CV1.pdf")))
+        ' An output that cannot be opened ends the job with its own error
+        Directory.CreateDirectory(Path.Combine(dir, "scan.pdf"))
+        Using form As StatusForm = RunJob(MakeTiff(dir, "scan.tif", 1), OperationTypeSpecifier.ACTION_COMPRESS)
+            Assert.Equal("ERROR: Could not open output file", form.lblStatus.Text)
+        End Using
+        ' A name too long for the output leaves the input as it was
+        Dim longName As String = Path.Combine(dir, New String("a"c, 258 - dir.Length))
+        File.Copy(Path.Combine(dir, "scan.tif"), longName)
+        Using form As StatusForm = RunJob(longName, OperationTypeSpecifier.ACTION_COMPRESS)
+            Assert.Equal(Drawing.Color.Red, form.lblStatus.ForeColor)
+        End Using
+        Assert.Equal(File.ReadAllBytes(Path.Combine(dir, "scan.tif")), File.ReadAllBytes(longName))
     End Sub
 
     <Fact>
