@@ -37,7 +37,7 @@ Friend Class AboutForm
     End Sub
 
     Private Sub btnSupport_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnSupport.Click
-        Dim ID As Short
+        Dim ID As Integer
 
         ' Keeps WebBrowser if it still exists; otherwise tries two fixed Internet Explorer
         ' short-name paths on SystemDrive and stores the one found for later clicks.
@@ -100,7 +100,7 @@ Friend Class AboutForm
     End Sub
 
     Private Sub imgLogo_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
-        Dim ID As Short
+        Dim ID As Integer
 
         If FileIO.FileSystem.FileExists(WebBrowser) = True Then
         Else

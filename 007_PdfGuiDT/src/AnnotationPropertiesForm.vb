@@ -10,6 +10,13 @@ Friend Class AnnotationPropertiesForm
     End Sub
 
     Private Sub btnOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnOK.Click
+        ' FontSizeCombo is editable: a size that is not a number keeps the stamp as it was.
+        If Not IsNumeric(FontSizeCombo.Text) Then
+            Beep()
+            FontSizeCombo.Focus()
+            Exit Sub
+        End If
+
         ' Only date and page-number stamps take a format from the style list.
         If (m_annot.annotType = PdfGUIConstants.AnnotationTypeSpecifier.ANNOT_DATE Or m_annot.annotType = PdfGUIConstants.AnnotationTypeSpecifier.ANNOT_PAGENUM) Then
             m_annot.annotFormat = StyleCombo.Text
@@ -18,8 +25,6 @@ Friend Class AnnotationPropertiesForm
         End If
 
         m_annot.fontName = FontCombo.Text
-        ' FontSizeCombo is editable, so non-numeric text makes CShort throw after the format and
-        ' font are already stored on the stamp.
         m_annot.fontSize = CShort(FontSizeCombo.Text)
         ' Stored as an OLE colour, e.g. red becomes 255.
         m_annot.color = ColorTranslator.ToOle(picColor.BackColor)
@@ -63,8 +68,7 @@ Friend Class AnnotationPropertiesForm
     End Sub
 
     Private Sub ColorButton_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ColorButton.Click
-        frmAnnotations.ColorDialog1.ShowDialog()
-        picColor.BackColor = frmAnnotations.ColorDialog1.Color
+        If frmAnnotations.ColorDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then picColor.BackColor = frmAnnotations.ColorDialog1.Color
         btnOK.Focus()
     End Sub
 End Class

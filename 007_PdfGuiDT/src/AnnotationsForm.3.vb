@@ -129,9 +129,9 @@ Partial Friend Class AnnotationsForm
 		Dim Item As System.Windows.Forms.ListViewItem
 		Dim stampInfo As clsCVStampItem = New clsCVStampItem
 		
-		' Substring(1) drops the leading dot that GetExtension returns, and LCase makes the
-		' comparison case-insensitive.
-		ext = LCase(System.IO.Path.GetExtension(txtStampFilename.Text).Substring(1))
+		' Mid from 2 drops the leading dot that GetExtension returns (a name without one gives ""),
+		' and LCase makes the comparison case-insensitive.
+		ext = LCase(Mid(System.IO.Path.GetExtension(txtStampFilename.Text), 2))
 		' TIFF and BMP stamps are accepted only when the bitonal image type is chosen. Any other
 		' file must be JPEG.
 		If  ext = "tif" Or ext = "tiff" Or ext = "bmp" Then

@@ -15,6 +15,17 @@ Friend Class CompFileFormatsForm
 		Dim numSels, i As Short
 		numSels = 0
 		
+		' The dialog only closes, and stores the boxes, once at least one format is ticked (unused
+		' boxes are unchecked).
+		For i = 0 To FileTypeCheckBox.UBound
+			If FileTypeCheckBox.Item(i).CheckState = System.Windows.Forms.CheckState.Checked Then numSels = numSels + 1
+		Next i
+		If numSels = 0 Then
+			MsgBox(My.Resources.S_MUST_SELECT_FILE_FORMAT, MsgBoxStyle.Exclamation, My.Resources.S_INVALID_SELECTION)
+			FileTypeCheckBox.Item(0).Focus()
+			Exit Sub
+		End If
+		
 		' Formats beyond the last box keep their previous selected value.
 		For i = 1 To CompressionFormats.Formats.Count
             If i > FileTypeCheckBox.Count Then
@@ -22,19 +33,11 @@ Friend Class CompFileFormatsForm
             End If
 			If FileTypeCheckBox.Item(i - 1).CheckState = System.Windows.Forms.CheckState.Checked Then
                 CompressionFormats.Formats.Item(i).selected = True
-				numSels = numSels + 1
 			Else
                 CompressionFormats.Formats.Item(i).selected = False
 			End If
 			
 		Next i
-		
-		' The dialog only closes once at least one format is ticked.
-		If numSels = 0 Then
-			MsgBox(My.Resources.S_MUST_SELECT_FILE_FORMAT, MsgBoxStyle.Exclamation, My.Resources.S_INVALID_SELECTION)
-			FileTypeCheckBox.Item(0).Focus()
-			Exit Sub
-		End If
 		
 		Me.Close()
 	End Sub

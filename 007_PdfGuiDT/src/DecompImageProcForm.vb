@@ -65,7 +65,7 @@ Friend Class DecompImageProcForm
         If (Me.ResolutionOption_0.Checked = True) Then
             DecompressionOptions.rasterization.dpi = -1
         Else
-            ' Throws if the text does not convert to a Short.
+            ' CheckForm has made sure the text converts to a Short.
             DecompressionOptions.rasterization.dpi = CShort(Me.DpiCombo.Text)
         End If
 
@@ -109,6 +109,13 @@ Friend Class DecompImageProcForm
 
     Public Overrides Function CheckForm() As Boolean
         Dim frmVal As Boolean = True
+
+        ' A manual resolution must be a number ApplyOptions can store.
+        If Me.ResolutionOption_1.Checked And Not (IsNumeric(Me.DpiCombo.Text) AndAlso Val(Me.DpiCombo.Text) >= 1 AndAlso Val(Me.DpiCombo.Text) <= 32767) Then
+            Beep()
+            Me.DpiCombo.Focus()
+            frmVal = False
+        End If
 
         Return frmVal
     End Function

@@ -40,7 +40,7 @@ Friend Class DecompSecurityForm
                 txtUserPwd.Text = SecurityOptions.inputFiles.userPassword
             Else
                 chkUserPwd.CheckState = System.Windows.Forms.CheckState.Unchecked
-                txtUserPwd.Enabled = True
+                txtUserPwd.Enabled = False
                 txtUserPwd.Text = ""
             End If
         Else

@@ -113,9 +113,9 @@ Friend Class ExplorerFormDT
 
             BatchCompressionSettings.filetypes = GetExtensionList(True)
 
-            ' The extension is compared with its dot and in the case typed, as returned by
+            ' The extension is compared with its dot, in any case, as returned by
             ' Path.GetExtension.
-            If (System.IO.Path.GetExtension(txtSrcPath.Text) = ".pdf") Then
+            If (LCase(System.IO.Path.GetExtension(txtSrcPath.Text)) = ".pdf") Then
 
                 CompressionOptions.CompressPDF = True
             Else
@@ -589,6 +589,7 @@ L0:
 
         'Reset the viewer
         pbPageImage.Visible = False
+        If pbPageImage.BackgroundImage IsNot Nothing Then pbPageImage.BackgroundImage.Dispose()
         pbPageImage.BackgroundImage = Nothing
         pnlViewerArea.Visible = False
         pnlBottomStrip.Visible = False
@@ -709,6 +710,7 @@ L0:
         If pageDib Is Nothing Or _
         ((Not oWriter.GetLastError = 0) And Not oWriter.GetLastError = 10) Then
 
+            If pbPageImage.BackgroundImage IsNot Nothing Then pbPageImage.BackgroundImage.Dispose()
             pbPageImage.BackgroundImage = Nothing
             pbPageImage.BorderStyle = BorderStyle.None
             pbPageImage.Refresh()
@@ -725,17 +727,22 @@ L0:
 
         ' The hi-res path draws into a new bitmap exactly the size of pbPageImage with bicubic
         ' filtering; otherwise the page image is shown as returned and stretched by
-        ' BackgroundImageLayout.Stretch.
+        ' BackgroundImageLayout.Stretch. The image replaced, and a page image drawn into a copy,
+        ' are released.
+        Dim oldDib As Image = pbPageImage.BackgroundImage
         If bHiRes Then
             Dim newDib As Bitmap
             newDib = New Bitmap(pbPageImage.Width, pbPageImage.Height)
             Dim newGraphics As Graphics = Graphics.FromImage(newDib)
             newGraphics.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
             newGraphics.DrawImage(pageDib, 0, 0, newDib.Width + 1, newDib.Height + 1) 'NOTE: the +1 here is a workaround to badly rounded Doubles
+            newGraphics.Dispose()
+            pageDib.Dispose()
             pbPageImage.BackgroundImage = newDib
         Else
             pbPageImage.BackgroundImage = pageDib
         End If
+        If oldDib IsNot Nothing Then oldDib.Dispose()
         pageDib = Nothing
         pbPageImage.BorderStyle = BorderStyle.FixedSingle
         pbPageImage.Refresh()
@@ -847,7 +854,7 @@ L0:
                 ' "current of total" text can be confirmed with Enter unchanged.
                 Page = Integer.Parse(Pages(0))
 
-            Catch ex As FormatException
+            Catch ex As Exception
                 Beep()
                 SetViewerToPage(GetCurrentPage(), True)
             End Try
@@ -970,14 +977,14 @@ L0:
                 mutx.ReleaseMutex()
             Catch
             End Try
-            mutx = Nothing
+            mutx.Close()
             Return True
         Else
             Try
                 mutx.ReleaseMutex()
             Catch
             End Try
-            mutx = Nothing
+            mutx.Close()
             Return False
         End If
 
@@ -992,7 +999,7 @@ L0:
             mutx.ReleaseMutex()
         Catch
         End Try
-        mutx = Nothing
+        mutx.Close()
         Return retVal
     End Function
 
@@ -1006,14 +1013,14 @@ L0:
                 mutx.ReleaseMutex()
             Catch
             End Try
-            mutx = Nothing
+            mutx.Close()
             Return True
         Else
             Try
                 mutx.ReleaseMutex()
             Catch
             End Try
-            mutx = Nothing
+            mutx.Close()
             Return False
         End If
 
@@ -1030,14 +1037,14 @@ L0:
                 mutx.ReleaseMutex()
             Catch
             End Try
-            mutx = Nothing
+            mutx.Close()
             Return True
         Else
             Try
                 mutx.ReleaseMutex()
             Catch
             End Try
-            mutx = Nothing
+            mutx.Close()
             Return False
         End If
 
@@ -1055,14 +1062,14 @@ L0:
                 mutx.ReleaseMutex()
             Catch
             End Try
-            mutx = Nothing
+            mutx.Close()
             Return True
         Else
             Try
                 mutx.ReleaseMutex()
             Catch
             End Try
-            mutx = Nothing
+            mutx.Close()
             Return False
 
         End If
@@ -1080,7 +1087,7 @@ L0:
             mutx.ReleaseMutex()
         Catch
         End Try
-        mutx = Nothing
+        mutx.Close()
         Return retval
     End Function
 

@@ -45,19 +45,17 @@ Friend Class FolderPropertiesForm
             FileDialog.CheckFileExists = False
             FileDialog.CheckPathExists = True
             FileDialog.FileName = szExtensions
-            ' Any error from here to the end of the Sub jumps to ExitSub, leaving txtDestPath as
-            ' it was.
+            ' Any error from here to the end of the Sub, or Cancel, leaves txtDestPath as it was.
             On Error GoTo ExitSub
-            FileDialog.ShowDialog()
-            txtDestPath.Text = GetUNCPath(FileDialog.FileName)
+            If FileDialog.ShowDialog() = System.Windows.Forms.DialogResult.OK Then txtDestPath.Text = GetUNCPath(FileDialog.FileName)
 ExitSub:
         Else
             szBrowsed = BrowseDirectoriesOnly.BrowseForFolder(Me, My.Resources.S_SELECT_A_FOLDER, txtDestPath.Text)
             If Len(szBrowsed) > 0 Then
                 txtDestPath.Text = szBrowsed
-                ' Strips one trailing backslash, so "D:\Out\" becomes "D:\Out", and a drive root
-                ' "C:\" becomes "C:".
-                If Strings.Right(txtDestPath.Text, 1) = "\" Then txtDestPath.Text = Strings.Left(txtDestPath.Text, Len(txtDestPath.Text) - 1)
+                ' Strips one trailing backslash, so "D:\Out\" becomes "D:\Out"; a drive root "C:\"
+                ' keeps it, as "C:" would mean the drive's current folder.
+                If Strings.Right(txtDestPath.Text, 1) = "\" And Len(txtDestPath.Text) > 3 Then txtDestPath.Text = Strings.Left(txtDestPath.Text, Len(txtDestPath.Text) - 1)
                 txtDestPath.Text = GetUNCPath(txtDestPath.Text)
             End If
         End If
@@ -110,7 +108,9 @@ ExitSub:
             Dim sDestinationPath As String
             ' Only the parent folder of the output file is checked, for example "D:\out" for
             ' "D:\out\a.pdf".
-            sDestinationPath = System.IO.Directory.GetParent(txtDestPath.Text).FullName
+            ' A drive root has no parent and is its own folder.
+            sDestinationPath = txtDestPath.Text
+            If Not System.IO.Directory.GetParent(txtDestPath.Text) Is Nothing Then sDestinationPath = System.IO.Directory.GetParent(txtDestPath.Text).FullName
             If Not (System.IO.Directory.Exists(sDestinationPath)) Then
                 Dim Result As Short
                 Result = MsgBox(My.Resources.S_PROMPT_CREATE_DESTINATION_FOLDER, _
@@ -229,9 +229,8 @@ ExitSub:
             FileDialog.Multiselect = False
             FileDialog.FileName = TrimWhitespace(txtSrcPath.Text)
             On Error GoTo ExitSub
-            FileDialog.ShowDialog()
-            ' Fills in the paths only when the chosen name exists as a file.
-            If FileIO.FileSystem.FileExists(FileDialog.FileName) Then
+            ' Fills in the paths only when a name was chosen (not on Cancel) and exists as a file.
+            If FileDialog.ShowDialog() = System.Windows.Forms.DialogResult.OK AndAlso FileIO.FileSystem.FileExists(FileDialog.FileName) Then
                 txtSrcPath.Text = GetUNCPath(FileDialog.FileName)
                 sCurrentDestExt = txtSrcPath.Text
                 If (UISettings.operationType = PdfGUIConstants.OperationTypeSpecifier.ACTION_COMPRESS) Then
@@ -247,7 +246,7 @@ ExitSub:
             sBrowseFolder = BrowseDirectoriesOnly.BrowseForFolder(Me, My.Resources.S_SELECT_A_FOLDER, txtSrcPath.Text)
             If Len(sBrowseFolder) > 0 Then
                 txtSrcPath.Text = sBrowseFolder
-                If Strings.Right(txtSrcPath.Text, 1) = "\" Then txtSrcPath.Text = Strings.Left(txtSrcPath.Text, Len(txtSrcPath.Text) - 1)
+                If Strings.Right(txtSrcPath.Text, 1) = "\" And Len(txtSrcPath.Text) > 3 Then txtSrcPath.Text = Strings.Left(txtSrcPath.Text, Len(txtSrcPath.Text) - 1)
                 txtSrcPath.Text = GetUNCPath(txtSrcPath.Text)
             End If
         End If

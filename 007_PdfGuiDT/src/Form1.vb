@@ -64,7 +64,7 @@ Public Class Form1
     Private Sub btnRedraw_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnRedraw.Click
 
         FMainForm.Refresh()
-        FMainForm.childForm.Parent.Refresh()
+        If Not FMainForm.childForm.Parent Is Nothing Then FMainForm.childForm.Parent.Refresh()
         FMainForm.childForm.Refresh()
 
     End Sub

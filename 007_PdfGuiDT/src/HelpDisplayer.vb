@@ -93,7 +93,7 @@ Module HelpDisplayer
                     If (frmSecurity.TabStrip1.SelectedIndex = 0) Then
                         strHelpPage = "security-passwords.html"
                     Else
-                        strHelpPage = "security-features.htm"
+                        strHelpPage = "security-features.html"
                     End If
                 ' Forms without their own page fall back to the walkthrough.
                 Case Else

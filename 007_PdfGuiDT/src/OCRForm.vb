@@ -290,9 +290,9 @@ Friend Class OCRForm
             End If
             If retVal = 1 Then
                 Me.btnDefineZones.Enabled = True
-                ' Changing the index raises cbOCRMode_SelectedIndexChanged. That handler runs its
-                ' non-turbo branch, which may widen the language selection.
-                Me.cbOCRMode.SelectedIndex = 1
+                ' Only turbo excludes zones. Leaving it raises cbOCRMode_SelectedIndexChanged, whose
+                ' non-turbo branch may widen the language selection.
+                If Me.cbOCRMode.SelectedIndex = 0 Then Me.cbOCRMode.SelectedIndex = 1
                 Me.chkTwoDimensionalOCR.CheckState = CheckState.Unchecked
             Else
                 ' Unchecking here re-enters this handler, which only disables the define-zones
@@ -396,7 +396,10 @@ Friend Class OCRForm
             If retval = 1 Then
                 Me.chkUseOCRZones.CheckState = CheckState.Unchecked
             Else
+                ' Going back re-enters this handler, whose branch for the saved mode sees to the
+                ' languages.
                 Me.cbOCRMode.SelectedIndex = OCROptions.OCRType + 1
+                Exit Sub
             End If
 
             ' When only the default language is selected, turbo and the other non-Auto modes widen

@@ -73,7 +73,7 @@ Friend Class OutputOptionsForm
         OutputSettings.PdfAColorProfiles.CMYK = PdfGUIConstants.PdfA_CMYKColorProfileSpecifier.PDFA_CMYKCOLORPROFILE_UNKNOWN
 
         OutputSettings.outputSize = CStr(cbPageSize.SelectedItem)
-        If OutputSettings.outputSize = My.Resources.S_CUSTOM Then
+        If LCase(OutputSettings.outputSize) = My.Resources.S_CUSTOM Then
             OutputSettings.outputDimensions.Width = CSng(udCustomWidth.Value)
             OutputSettings.outputDimensions.Height = CSng(udCustomHeight.Value)
         Else

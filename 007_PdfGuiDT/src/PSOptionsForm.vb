@@ -33,8 +33,7 @@ Friend Class PSOptionsForm
 
     Private Sub ApplyOptions()
 
-        ' The checkbox state is ignored; saving always turns removal on.
-        BatchDecompressionSettings.psOptions.removeFonts = True ' always remove fonts
+        BatchDecompressionSettings.psOptions.removeFonts = (chkRemoveFonts.CheckState = CheckState.Checked)
         BatchDecompressionSettings.psOptions.PSLevel = cbPSLevel.SelectedIndex + 1
 
     End Sub

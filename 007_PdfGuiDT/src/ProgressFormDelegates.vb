@@ -143,9 +143,9 @@ Module ProgressFormDelegates
     Public Function SetViewerPageByProxy(ByVal val As UInt32, ByVal bHiRes As Boolean) As Boolean
         If frmExplorer.InvokeRequired Then
             Dim d As New SetViewerPageCallback(AddressOf SetViewerPageByProxy)
-            frmExplorer.Invoke(d, New Object() {val, bHiRes})
+            Return frmExplorer.Invoke(d, New Object() {val, bHiRes})
         Else
-            frmExplorer.SetViewerToPage(CInt(val), bHiRes)
+            Return frmExplorer.SetViewerToPage(CInt(val), bHiRes)
         End If
     End Function
 

@@ -117,8 +117,10 @@ Friend Class SecurityOptionsForm
         ' Check or uncheck the Use Old Passwords option
         chkUseOldPasswords.CheckState = Bool2Check(SecurityOptions.outputFiles.useInputPasswords)
 
-        ' Check or uncheck the Use Encryption option
+        ' Check or uncheck the Use Encryption option; a box already checked raises no event, so its
+        ' handler gives back the controls SetFeatureAccess(False) took above.
         chkEncrypt.CheckState = Bool2Check(SecurityOptions.outputFiles.encrypt)
+        If chkEncrypt.CheckState = System.Windows.Forms.CheckState.Checked Then chkEncrypt_CheckStateChanged(chkEncrypt, New System.EventArgs())
 
         ' Show either Acrobat level or number of bit text in labels
         ' in the feature permissions box
@@ -592,8 +594,8 @@ Friend Class SecurityOptionsForm
 
     ''' <summary>
     ''' True enables printing, extraction and modification. The form and assembly sub-options are
-    ''' enabled only for modification index 1. Here the Acrobat 5 option follows
-    ''' OutputSettings.acrobatVersion, with the same test that adds the 5.0 entry in Initialize.
+    ''' enabled only for modification index 1. The Acrobat 5 option and document assembly follow
+    ''' the compatibility chosen, as in cbModification_SelectedIndexChanged: revision 2 has neither.
     ''' </summary>
     Private Sub SetFeatureAccess(ByRef val_Renamed As Boolean)
         ' Enable or disable all the feature permission controls
@@ -609,14 +611,14 @@ Friend Class SecurityOptionsForm
                 lblFormOptions.Enabled = True
                 optFormsEtc_0.Enabled = True
                 ' Only enable for PDF version 1.4
-                If OutputSettings.acrobatVersion = 0 Or OutputSettings.acrobatVersion > 4 Then
+                If cbCompatibility.SelectedIndex > 0 Then
                     optFormsEtc_1.Enabled = True
                 Else
                     optFormsEtc_1.Enabled = False
                 End If
                 optFormsEtc_2.Enabled = True
-                lblDocAssembly.Enabled = True
-                chkDocAssembly.Enabled = True
+                lblDocAssembly.Enabled = cbCompatibility.SelectedIndex > 0
+                chkDocAssembly.Enabled = cbCompatibility.SelectedIndex > 0
             Else
                 lblFormOptions.Enabled = False
                 optFormsEtc_0.Enabled = False

@@ -296,7 +296,7 @@ Partial Module SettingsParserModule
         blnWriteSuccess = WriteChildrenToXMLFile(0, cur_node, fout)
 
         ' Closed before the result is checked, so a False result still releases the file; any
-        ' error or failed write ends the sub with nothing reported to the caller.
+        ' error or failed write is reported below.
         fout.Close()
 
         If Not blnWriteSuccess Then
@@ -306,6 +306,9 @@ Partial Module SettingsParserModule
         Exit Sub
 
 Err_SaveJobProperties:
+        ' the file is released and the user told that the settings were not saved
+        If Not fout Is Nothing Then fout.Close()
+        MsgBox(My.Resources.S_ERROR_WRITING_CONFIG_FILE, MsgBoxStyle.Exclamation, My.Resources.S_ERROR)
 
     End Sub
 

@@ -10,6 +10,8 @@ Partial Module SettingsParserModule
             Exit Function
         End If
         Dim fnum As New IO.StreamReader(fname)
+        ' A read that throws ends as a failed read too, so the file is closed.
+        On Error GoTo Close_Err
 
         ' The tree is cleared before parsing, so a failed read leaves the nodes built so far.
         tree.Clear()
@@ -31,6 +33,7 @@ Partial Module SettingsParserModule
             ' Every non-blank line must start with a tag.
             If Left(s, 1) <> "<" Then GoTo Close_Err
             iClose = InStr(2, s, ">", CompareMethod.Text)
+            If iClose = 0 Then GoTo Close_Err
             t = Mid(s, 2, iClose - 2)
             If t = "" Then GoTo Close_Err
             If Left(t, 1) = "/" Then

@@ -153,8 +153,11 @@ Public Class clsCVOcrLanguageList
             Input(CInt(filenum), strMultiCode)
         Loop
         FileClose(CInt(filenum))
+        filenum = 0
 
 labelLoadError:
+        ' A read that fails partway still closes the file.
+        If filenum <> 0 Then FileClose(CInt(filenum))
         ' The defaults apply only when nothing was read, for example when the file starts with
         ' "#" or fails on its first pair. The resource default comes first, then the five
         ' basic languages, leaving out one whose name equals the default. All of them start

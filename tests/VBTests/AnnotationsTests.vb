@@ -57,6 +57,10 @@ Public Class AnnotationsTests
                 f.RedValBox_0.Text = "10"
                 f.btnAddStamp.PerformClick()
                 Assert.Equal(2, StampItems.Count)
+                ' a file without an extension is refused as not JPEG
+                f.txtStampFilename.Text = "scan"
+                AnswerPrompt(f.btnAddStamp, DialogResult.OK)
+                Assert.Equal(2, StampItems.Count)
                 Assert.True(CType(StampItems(2), clsCVStampItem).useMask)
                 Assert.Equal(10, CInt(CType(StampItems(2), clsCVStampItem).redRange.min))
 
@@ -118,6 +122,15 @@ Public Class AnnotationsTests
 
                 f.TabControl1.SelectedIndex = 0
                 ClickItem(f.CenterItems)
+                ' a font size that is not a number keeps the item as it was
+                WithDialog(Of AnnotationPropertiesForm)(AddressOf f.mnuAnnotationProperties.PerformClick,
+                    Sub(p)
+                        p.CustomTextBox.Text = "Final"
+                        p.FontSizeCombo.Text = "big"
+                        p.btnOK.PerformClick()
+                        Assert.True(p.Visible)
+                    End Sub)
+                Assert.Contains("Draft", CStr(f.CenterItems.Items(0)))
                 Assert.True(f.btnRemoveHeader.Enabled)
                 f.btnRemoveHeader.PerformClick()
                 Assert.Equal(0, HeaderAnnotations.CenterItems.Count)

@@ -87,6 +87,15 @@ Public Class FolderJobTests
                 Assert.Null(watched.Watcher)
                 Assert.Equal(PdfGuiDT.My.Resources.Resources.S_NOTHING_TO_PROCESS, StartJob(2).lblStatus.Text)
                 ChooseTiffAndJpeg()
+                ' unticking every type is refused, and Cancel then keeps the types chosen
+                WithDialog(Of CompFileFormatsForm)(AddressOf fMainForm.mnuOptionsFileTypes.PerformClick,
+                    Sub(types)
+                        For i As Integer = 0 To types.FileTypeCheckBox.Count - 1
+                            types.FileTypeCheckBox(i).Checked = False
+                        Next
+                        AnswerPrompt(types.btnOK, DialogResult.OK)
+                        types.btnCancel.PerformClick()
+                    End Sub)
                 Assert.Equal("Completed", StartJob(1).lblStatus.Text)
                 Assert.Equal(New String() {"photo.pdf", "scan.pdf"}, Directory.GetFiles(dest).Select(AddressOf Path.GetFileName).OrderBy(Function(n) n).ToArray())
             End Sub)

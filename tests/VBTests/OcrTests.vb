@@ -53,9 +53,10 @@ Public Class OcrTests
                 ocr.txtFirstPage.Text = "2"
                 ocr.txtLastPage.Text = "5"
                 ocr.cbAlternation.SelectedIndex = 1
+                ocr.cbOCRMode.SelectedIndex = 2
                 Click(ocr.chkUseOCRZones)
                 Assert.True(ocr.btnDefineZones.Enabled)
-                ocr.cbOCRMode.SelectedIndex = 2
+                Assert.Equal(2, ocr.cbOCRMode.SelectedIndex)
                 Click(ocr.chkOutputText)
                 Assert.True(ocr.cbOutputFormat.Enabled)
                 ocr.cbOutputFormat.SelectedIndex = 3

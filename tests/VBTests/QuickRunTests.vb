@@ -110,9 +110,12 @@ Public Class QuickRunTests
                 frmExplorer.btnNextPage.PerformClick()
                 Assert.Equal(2, frmExplorer.GetCurrentPage())
                 Assert.Equal("2 of 3", frmExplorer.txtCurrentPage.Text)
-                Assert.NotNull(frmExplorer.pbPageImage.BackgroundImage)
+                Dim shown As Drawing.Image = frmExplorer.pbPageImage.BackgroundImage
+                Assert.NotNull(shown)
                 frmExplorer.btnLastPage.PerformClick()
                 Assert.Equal(3, frmExplorer.GetCurrentPage())
+                ' the page image replaced is released
+                Assert.Throws(Of ArgumentException)(Function() shown.Width)
                 Assert.False(frmExplorer.btnNextPage.Enabled)
                 frmExplorer.btnPreviousPage.PerformClick()
                 frmExplorer.btnFirstPage.PerformClick()

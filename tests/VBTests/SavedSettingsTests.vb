@@ -134,6 +134,9 @@ Public Class SavedSettingsTests
                 EnterPanel(frmJobChecklist)
             End Sub)
         Assert.DoesNotContain("Other", File.ReadAllText(GUIOptionsFile()))
+        ' a tag not closed on its line is a failed read
+        File.WriteAllText(GUIOptionsFile(), "<config" & vbCrLf)
+        Assert.False(ReadXMLFile(GUIOptionsFile(), New TreeView().Nodes))
     End Sub
 
     <Fact>

@@ -88,6 +88,7 @@ Public Class WalkthroughTests
                 EnterPanel(frmSecurity)
                 Assert.Equal(0, sec.cbCompatibility.SelectedIndex)
                 Assert.Equal(0, sec.cbPrinting.SelectedIndex)
+                Assert.True(sec.cbPrinting.Enabled)
                 Assert.Equal("owner", sec.txtOwnerPasswd.Text)
                 sec.cbCompatibility.SelectedIndex = 1
                 sec.cbModification.SelectedIndex = 1
@@ -123,6 +124,10 @@ Public Class WalkthroughTests
                     Assert.Contains("-m -c ON -acroversion 6", opts)
                     Assert.Contains("-qualityc 42", opts)
                 End Using
+                ' a PDF source, its extension in capitals, is compressed as a PDF
+                frmExplorer.txtSrcPath.Text = MakePdf(dir, "doc.PDF", 1)
+                frmExplorer.ApplyOptions()
+                Assert.True(CompressionOptions.CompressPDF)
             End Sub)
     End Sub
 
@@ -152,6 +157,9 @@ Public Class WalkthroughTests
 
                 main.btnNext.PerformClick()
                 frmDecompImageProc.ResolutionOption_1.Checked = True
+                frmDecompImageProc.DpiCombo.Text = ""
+                main.btnNext.PerformClick()
+                Assert.Same(frmDecompImageProc, main.childForm)
                 frmDecompImageProc.DpiCombo.Text = "150"
                 main.btnNext.PerformClick()
                 frmDecompSecurity.chkOwnerPwd.CheckState = CheckState.Checked
@@ -167,6 +175,20 @@ Public Class WalkthroughTests
                 Using img As Drawing.Image = Drawing.Image.FromFile(Path.Combine(dir, "doc.tif"))
                     Assert.Equal(2, img.GetFrameCount(Drawing.Imaging.FrameDimension.Page))
                 End Using
+
+                ' PostScript's options keep the fonts when the box is cleared
+                main.WalkthroughButton(0).PerformClick()
+                frmExplorer.cbOutputFormat.SelectedIndex = 11
+                Dim kept As Boolean = BatchDecompressionSettings.psOptions.removeFonts
+                For Each removeFonts As Boolean In {True, False, True}
+                    WithDialog(Of PSOptionsForm)(AddressOf frmExplorer.btnDecompFmtOptions.PerformClick,
+                        Sub(ps)
+                            Assert.Equal(kept, ps.chkRemoveFonts.Checked)
+                            ps.chkRemoveFonts.Checked = removeFonts
+                            ps.btnOK.PerformClick()
+                        End Sub)
+                    kept = removeFonts
+                Next
 
                 ' Quick Run in the job type list leaves the walkthrough
                 main.cbJobType.SelectedIndex = 0

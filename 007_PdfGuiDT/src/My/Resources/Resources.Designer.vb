@@ -828,6 +828,12 @@ Namespace My.Resources
             End Get
         End Property
 
+        Friend ReadOnly Property S_ERROR_WRITING_CONFIG_FILE() As String
+            Get
+                Return ResourceManager.GetString("S_ERROR_WRITING_CONFIG_FILE", resourceCulture)
+            End Get
+        End Property
+
         Friend ReadOnly Property S_ERROR_WRITING_WF_CONFIG_FILE() As String
             Get
                 Return ResourceManager.GetString("S_ERROR_WRITING_WF_CONFIG_FILE", resourceCulture)
