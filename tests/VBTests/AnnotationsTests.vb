@@ -61,6 +61,12 @@ Public Class AnnotationsTests
                 f.txtStampFilename.Text = "scan"
                 AnswerPrompt(f.btnAddStamp, DialogResult.OK)
                 Assert.Equal(2, StampItems.Count)
+                ' a page beyond 32767 falls back as any invalid page does
+                f.txtFirstStampPage.Text = "40000"
+                Raise(f.txtFirstStampPage, "OnLeave", EventArgs.Empty)
+                f.txtLastStampPage.Text = "40000"
+                Raise(f.txtLastStampPage, "OnLeave", EventArgs.Empty)
+                Assert.Equal("1 1", f.txtFirstStampPage.Text & " " & f.txtLastStampPage.Text)
                 Assert.True(CType(StampItems(2), clsCVStampItem).useMask)
                 Assert.Equal(10, CInt(CType(StampItems(2), clsCVStampItem).redRange.min))
 
