@@ -46,7 +46,7 @@ namespace PdfCompressorContextMenu.PdfCompressorContextMenu
 			
 			// Reading standard output to the end blocks until the tool closes its output, so the
 			// menu command waits for compression to finish; the text read is not used.
-			string result = proc.StandardOutput.ReadToEnd();
+			proc.StandardOutput.ReadToEnd();
 			proc.Close();
 		}
 		
@@ -104,10 +104,9 @@ namespace PdfCompressorContextMenu.PdfCompressorContextMenu
 		
 		protected override bool OnExecuteMenuItem(ExecuteItemEventArgs e)
 		{
-			bool ret = false;
 			// The handle constants are negative ints, and QueryValue matches on these exact values
 			// to pick the registry root.
-			int lhMainKey = unchecked(RegAccess.HKEY_LOCAL_MACHINE);
+			int lhMainKey = RegAccess.HKEY_LOCAL_MACHINE;
 			string registryDir;
 			string CVDotNetLoc;
 			string sSubkeyName = "Software\\SolneLin Technologies\\PdfCompressor DeskTop";
@@ -124,8 +123,8 @@ namespace PdfCompressorContextMenu.PdfCompressorContextMenu
 			{
 				// The ProgramDir value is read from the per-version subkey, so both registry reads
 				// must succeed before any verb is handled.
-				registryDir = @"Software\SolneLin Technologies\PdfCompressor DeskTop\" + @CVDotNetLoc;
-				lhMainKey = unchecked(RegAccess.HKEY_LOCAL_MACHINE);
+				registryDir = @"Software\SolneLin Technologies\PdfCompressor DeskTop\" + CVDotNetLoc;
+				lhMainKey = RegAccess.HKEY_LOCAL_MACHINE;
 				sValueName = "ProgramDir";
 				
 				CVDotNetLoc = Convert.ToString(RegAccess.QueryValue(lhMainKey, ref registryDir, ref sValueName));
@@ -137,7 +136,7 @@ namespace PdfCompressorContextMenu.PdfCompressorContextMenu
 				}
 				else if ((Strings.StrComp(e.MenuItem.Verb, "compress", CompareMethod.Binary) == 0))
 				{
-					string params_Renamed;
+					string args;
 					string path;
 					path = Path.Combine(CVDotNetLoc, "pdfcrc.exe");
 					if (!(File.Exists(path)))
@@ -147,10 +146,10 @@ namespace PdfCompressorContextMenu.PdfCompressorContextMenu
 					}
 					// The path is wrapped in quotes so file names with spaces reach the tool as
 					// one argument, e.g. /c "C:\My Scans\a.tif".
-					params_Renamed = "/c \"";
-					params_Renamed = params_Renamed + TargetFiles[0] + "\"";
+					args = "/c \"";
+					args = args + TargetFiles[0] + "\"";
 					
-					RunProcess(path, params_Renamed);
+					RunProcess(path, args);
 					return true;
 				}
 				else
@@ -158,7 +157,7 @@ namespace PdfCompressorContextMenu.PdfCompressorContextMenu
 					if ((Strings.StrComp(e.MenuItem.Verb, "decompress", CompareMethod.Binary) == 0))
 					{
 						string path;
-						string params_Renamed;
+						string args;
 						
 						path = Path.Combine(CVDotNetLoc, "pdfcrc.exe");
 						if (!(File.Exists(path)))
@@ -167,10 +166,10 @@ namespace PdfCompressorContextMenu.PdfCompressorContextMenu
 							return true;
 						}
 						
-						params_Renamed = "/d \"";
-						params_Renamed = params_Renamed + TargetFiles[0] + "\"";
+						args = "/d \"";
+						args = args + TargetFiles[0] + "\"";
 						
-						RunProcess(path, params_Renamed);
+						RunProcess(path, args);
 					}
 					// Any verb other than compress still returns true here, so the error box is
 					// shown only for registry failures, not for unknown verbs.
@@ -178,7 +177,7 @@ namespace PdfCompressorContextMenu.PdfCompressorContextMenu
 				}
 			}
 			Interaction.MsgBox("An error has occurred.  You may need to reinstall ElbeVan PdfCompressor.  Please contact SOLNELIN support for assistance." + "", MsgBoxStyle.Critical, "Error");
-			return ret;
+			return false;
 		}
 		
 		/// <summary>
@@ -247,10 +246,6 @@ namespace PdfCompressorContextMenu
          
         public const short REG_OPTION_NON_VOLATILE = 0;
         
-        static RegAccess()
-		{
-		}
-
         /// <summary>
         /// Opens the subkey read-only under the root named by lhMainKey. It returns an empty string
         /// when the subkey cannot be opened or the value is absent, so callers test for "" rather
@@ -258,31 +253,30 @@ namespace PdfCompressorContextMenu
         /// </summary>
         public static object QueryValue(int lhMainKey, ref string sSubkeyName, ref string sValueName)
         {
-			object vRetVal;
 			object vstrretval = null;
 			
 			
-			Microsoft.Win32.RegistryKey intResult = null;
+			Microsoft.Win32.RegistryKey key = null;
 			
-			// An unmatched root leaves intResult null and yields "".
+			// An unmatched root leaves key null and yields "".
 			switch (lhMainKey) {
 				case HKEY_CLASSES_ROOT:
-					intResult = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(sSubkeyName, false);
+					key = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(sSubkeyName, false);
 					break;
 				case HKEY_LOCAL_MACHINE:
-					intResult = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(sSubkeyName, false);
+					key = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(sSubkeyName, false);
 					break;
 				case HKEY_CURRENT_USER:
-					intResult = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(sSubkeyName, false);
+					key = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(sSubkeyName, false);
 					break;
 				case HKEY_USERS:
-					intResult = Microsoft.Win32.Registry.Users.OpenSubKey(sSubkeyName, false);
+					key = Microsoft.Win32.Registry.Users.OpenSubKey(sSubkeyName, false);
 					break;
 			}
 			
 			
 			
-			if ((intResult == null))
+			if ((key == null))
 			{
 				
 				vstrretval = "";
@@ -293,12 +287,10 @@ namespace PdfCompressorContextMenu
 				
 				
 		  
-				vRetVal = intResult.GetValue(sValueName, "");
-				
-				vstrretval = vRetVal;
+				vstrretval = key.GetValue(sValueName, "");
 				
 				
-				intResult.Close();
+				key.Close();
 				
 			}
 			
@@ -315,26 +307,26 @@ namespace PdfCompressorContextMenu
         {
 			bool blnretval;
 			
-			Microsoft.Win32.RegistryKey intResult = null;
+			Microsoft.Win32.RegistryKey key = null;
 			
 			switch (lhKey) {
 				case HKEY_CLASSES_ROOT:
-					intResult = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(sSubkeyName, true);
+					key = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(sSubkeyName, true);
 					break;
 				case HKEY_LOCAL_MACHINE:
-					intResult = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(sSubkeyName, true);
+					key = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(sSubkeyName, true);
 					break;
 				case HKEY_CURRENT_USER:
-					intResult = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(sSubkeyName, true);
+					key = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(sSubkeyName, true);
 					break;
 				case HKEY_USERS:
-					intResult = Microsoft.Win32.Registry.Users.OpenSubKey(sSubkeyName, true);
+					key = Microsoft.Win32.Registry.Users.OpenSubKey(sSubkeyName, true);
 					break;
 			}
 			
 			
 			
-			if ((intResult == null))
+			if ((key == null))
 			{
 				
 				
@@ -348,10 +340,10 @@ namespace PdfCompressorContextMenu
 				try {
 					switch (lValueType) {
 						case REG_SZ:
-							intResult.SetValue(sValueName, vValueSetting.ToString(), Microsoft.Win32.RegistryValueKind.String);
+							key.SetValue(sValueName, vValueSetting.ToString(), Microsoft.Win32.RegistryValueKind.String);
 							break;
 						default:
-							intResult.SetValue(sValueName, vValueSetting, (Microsoft.Win32.RegistryValueKind) lValueType);
+							key.SetValue(sValueName, vValueSetting, (Microsoft.Win32.RegistryValueKind) lValueType);
 							break;
 					}
 				}
@@ -361,7 +353,7 @@ namespace PdfCompressorContextMenu
 					blnretval = false;
 					
 					// The key is closed on the failure path too, before the early return.
-					intResult.Close();
+					key.Close();
 					
 					return blnretval;
 					
@@ -371,7 +363,7 @@ namespace PdfCompressorContextMenu
 				
 				
 				
-				intResult.Close();
+				key.Close();
 				
 				
 			}
