@@ -23,7 +23,7 @@ internal class OfficeMerger
         catch (System.Exception)
         {
             return 4;
-        };
+        }
         int retVal = 0;
         try
         {
@@ -95,7 +95,7 @@ internal class OfficeMerger
         catch (System.Exception)
         {
             return 4;
-        };
+        }
         int retVal = 0;
         try
         {
@@ -164,7 +164,7 @@ internal class OfficeMerger
         catch (System.Exception)
         {
             return 4;
-        };
+        }
         int retVal = 0;
         try
         {
