@@ -65,11 +65,9 @@ namespace SolneLin
 
 			bRes = pAPI->Open(pInFileName, pOptions);
 
-			IntPtr pTmp1 = new IntPtr(pInFileName);
-			Marshal.FreeHGlobal(pTmp1);
+			Marshal.FreeHGlobal(pInFileNameUnmanaged);
 
-			IntPtr pTmp2 = new IntPtr(pOptions);
-			Marshal.FreeHGlobal(pTmp2);
+			Marshal.FreeHGlobal(pOptionsUnmanaged);
 
 			return bRes;
 		}
@@ -115,11 +113,9 @@ namespace SolneLin
 
 			bRes = pAPI->SaveToFile(pOutFileName, pOptions);
 
-			IntPtr pTmp1 = new IntPtr(pOutFileName);
-			Marshal.FreeHGlobal(pTmp1);
+			Marshal.FreeHGlobal(pOutFileNameUnmanaged);
 
-			IntPtr pTmp2 = new IntPtr(pOptions);
-			Marshal.FreeHGlobal(pTmp2);
+			Marshal.FreeHGlobal(pOptionsUnmanaged);
 
 			return bRes;
 		}
@@ -135,8 +131,7 @@ namespace SolneLin
 
 			bRes = pAPI->SaveToFile(pOutFileName);
 
-			IntPtr pTmp1 = new IntPtr(pOutFileName);
-			Marshal.FreeHGlobal(pTmp1);
+			Marshal.FreeHGlobal(pOutFileNameUnmanaged);
 
 			return bRes;
 		}
@@ -152,11 +147,9 @@ namespace SolneLin
 
 			bRes = pAPI->SavePageToFile(pOutFileName, pOptions);
 
-			IntPtr pTmp1 = new IntPtr(pOutFileName);
-			Marshal.FreeHGlobal(pTmp1);
+			Marshal.FreeHGlobal(pOutFileNameUnmanaged);
 
-			IntPtr pTmp2 = new IntPtr(pOptions);
-			Marshal.FreeHGlobal(pTmp2);
+			Marshal.FreeHGlobal(pOptionsUnmanaged);
 
 			return bRes;
 		}
@@ -171,8 +164,7 @@ namespace SolneLin
 
 			bRes = pAPI->SavePageToFile(pOutFileName);
 
-			IntPtr pTmp1 = new IntPtr(pOutFileName);
-			Marshal.FreeHGlobal(pTmp1);
+			Marshal.FreeHGlobal(pOutFileNameUnmanaged);
 
 			return bRes;
 		}
