@@ -41,7 +41,6 @@ Module HelperFunctions
     ''' does not exist on disk. fname receives that free name.
     ''' </summary>
     Function MakeFilenameUnique(ByRef fname As String) As Boolean
-        Dim fnamer As New FileNamer
         Dim ext As String = IO.Path.GetExtension(fname)
         Dim filename As String = fname
 
@@ -207,7 +206,7 @@ Module HelperFunctions
         End If
 
         compressor.Open(outputName, tCompOptions)
-        If compressor.GetLastError() <> 0 Then
+        If compressor.GetLastError() <> ERROR_NONE Then
             Call SetStatusText(compressor.GetErrorString(compressor.GetLastError()), True)
             EnableOKButton()
             Exit Sub
@@ -223,7 +222,7 @@ Module HelperFunctions
 
         compressor.AddFile(strInputFilename, tCompOptions)
 
-        If compressor.GetLastError() <> 0 Then
+        If compressor.GetLastError() <> ERROR_NONE Then
 
             SetStatusText(compressor.GetErrorString(compressor.GetLastError()), True)
             EnableOKButton()
@@ -259,7 +258,7 @@ Module HelperFunctions
         Dim iCurrentPage As Integer
         Dim strTmp As String
         Dim tmpTimeSeed As Integer
-        Dim tCompOptions As String = ""
+        Dim decompOptions As String = ""
         Dim decompressor As APICVistaPDFReaderNET = Nothing
 
         If Not File.Exists(strInputFilename) Then
@@ -285,14 +284,14 @@ Module HelperFunctions
             Exit Sub
         End If
 
-        tCompOptions = "" 'for now all decompression options are default values
+        decompOptions = "" 'for now all decompression options are default values
 
         strTmp = QueryValue(HKEY_LOCAL_MACHINE, strMainRegKey, "LastDecompOptions")
         If strTmp <> "" Then
-            tCompOptions = strTmp
+            decompOptions = strTmp
         End If
 
-        'initialize compressor
+        'initialize decompressor
 
         For iCurrentPage = 1 To 3
             tmpTimeSeed = 65535 - CInt(Format(TimeOfDay, "mmhh")) * CInt(CDbl(Format(TimeOfDay, "ss")) / 10)
@@ -321,7 +320,7 @@ Module HelperFunctions
 
         ' A failed Open ends the job too. The engine is dropped and OK enabled before
         ' returning.
-        decompressor.Open(strInputFilename, tCompOptions)
+        decompressor.Open(strInputFilename, decompOptions)
 
         If decompressor.GetLastError() <> ERROR_NONE Then
             Call SetStatusText(decompressor.GetErrorString(decompressor.GetLastError()), True)
@@ -337,7 +336,7 @@ Module HelperFunctions
         ResetProgressBar()
         SetProgressBarMax(CUInt(iNumPages))
 
-        decompressor.SaveToFile(outputName, tCompOptions)
+        decompressor.SaveToFile(outputName, decompOptions)
 
         If decompressor.GetLastError() <> ERROR_NONE Then
             'If the PDF file cannot be converted to more than one output file, then
