@@ -1,6 +1,12 @@
+Option Strict Off
+Option Explicit On
 Imports Microsoft.VisualBasic.Compatibility
 
+''' <summary>
+''' Layout and content come entirely from the designer-generated partial class.
+''' </summary>
 Friend Class AboutForm
+	Inherits System.Windows.Forms.Form
 
 	Public Sub New()
 		MyBase.New()
