@@ -1,5 +1,4 @@
 Imports PdfCGuiPanel
-Imports pdfcni
 Imports System.Windows.Forms
 Public Class Form1
     Public Sub New()

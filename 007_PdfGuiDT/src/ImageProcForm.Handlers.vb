@@ -2,7 +2,6 @@ Option Strict Off
 Option Explicit On
 Imports VB = Microsoft.VisualBasic
 Imports Microsoft.VisualBasic.Compatibility
-Imports PTools
 Partial Friend Class ImageProcForm
 	Inherits PdfCGuiPanel.PdfCGuiPanel
 	

@@ -4,7 +4,6 @@ Option Explicit On
 Imports PdfCGuiPanel.PdfCGuiPanel
 Imports VB = Microsoft.VisualBasic
 Imports System.Drawing.Printing
-Imports System.ServiceProcess
 Imports Microsoft.Win32
 
 Partial Friend Class ImageProcForm

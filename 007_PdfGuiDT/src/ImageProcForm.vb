@@ -1,14 +1,4 @@
-Imports pdfcni
-Imports pdfdni
-Imports pdfdni.pdf
-Imports pdfdni.pdf.images
-Imports pdfdni.pdf.images.imageProcessing.autoCrop
-Imports pdfdni.deskewUtility.fti
-Imports pdfcni.tiff
-
-Imports PdfCFancyPanel.PdfCFancy
 Imports System.Drawing.Imaging
-Imports pdfdni.pdf.images.pdfImage
 
 Partial Friend Class ImageProcForm
 	Inherits PdfCGuiPanel.PdfCGuiPanel

@@ -1,6 +1,3 @@
-Imports ExplorerFormDT
-Imports CommonCode.CommonSupport
-
 ''' <summary>
 ''' Each helper checks the form's InvokeRequired (the job starts in Load, before the child
 ''' controls' handles exist) and, off the UI thread, re-invokes itself through Control.Invoke,

@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 
-Imports PdfGUIConstants
+Imports PdfGuiDT.PdfGUIConstants
 
 Partial Module SettingsParserModule
 

@@ -1,5 +1,4 @@
 Imports PdfGuiDT.PdfGUIConstants
-Imports CVFileNaming.CVFileNaming
 Imports Microsoft.VisualBasic.Compatibility.VB6
 Class StartupForm
 
