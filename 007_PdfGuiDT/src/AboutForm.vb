@@ -43,8 +43,6 @@ Friend Class AboutForm
     End Sub
 
     Private Sub btnSupport_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnSupport.Click
-        Dim ID As Integer
-
         ' Keeps WebBrowser if it still exists; otherwise tries two fixed Internet Explorer
         ' short-name paths on SystemDrive and stores the one found for later clicks.
         If FileIO.FileSystem.FileExists(WebBrowser) = True Then
@@ -61,7 +59,7 @@ Friend Class AboutForm
 
         ' Shell does not wait for the browser. bWebSiteVisited is set only after a browser path
         ' was found.
-        ID = Shell(WebBrowser & " http://www.solnelintech.com/support.html", AppWinStyle.NormalFocus, False)
+        Shell(WebBrowser & " http://www.solnelintech.com/support.html", AppWinStyle.NormalFocus, False)
         bWebSiteVisited = True
     End Sub
 
@@ -69,7 +67,7 @@ Friend Class AboutForm
 
         Dim majorver As String
         Dim lcount As Short
-        Dim s As String
+        Dim buildNumber As String
         Dim YearOfVersion As String
 
         ' Centres on the primary screen, whichever monitor the owner is on.
@@ -77,23 +75,21 @@ Friend Class AboutForm
         Me.Top = CInt((System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height - Me.Height) / 2)
 
         majorver = currver
-        If majorver = "" Then majorver = "4.0"
-        s = RegAccess.QueryValue(HKEY_LOCAL_MACHINE, szMainRegKey, "BuildNumber")
+        If majorver = "" Then majorver = PdfGUIConstants.DEFAULT_VERSION
+        buildNumber = RegAccess.QueryValue(HKEY_LOCAL_MACHINE, szMainRegKey, "BuildNumber")
         ' The build number is padded to three digits, keeping a trailing letter: "4.0" with "7"
         ' gives "4.0.007", with "12b" gives "4.0.012b". Without one, the edition is left out.
-        If s <> "" Then
-            If Not IsNumeric(Microsoft.VisualBasic.Right(s, 1)) Then
-                lcount = Len(s)
+        If buildNumber <> "" Then
+            If Not IsNumeric(Microsoft.VisualBasic.Right(buildNumber, 1)) Then
+                lcount = Len(buildNumber)
                 'last char is not a number, needs to be handled differently by checking for positioning on left string
-                VersionLabel.Text = My.Resources.S_EDITION & " - " & My.Resources.S_VERSION & " " & majorver & "." & VB6.Format(Microsoft.VisualBasic.Left(s, lcount - 1), "000") & Microsoft.VisualBasic.Right(s, 1)
+                VersionLabel.Text = My.Resources.S_EDITION & " - " & My.Resources.S_VERSION & " " & majorver & "." & VB6.Format(Microsoft.VisualBasic.Left(buildNumber, lcount - 1), "000") & Microsoft.VisualBasic.Right(buildNumber, 1)
             Else
-                VersionLabel.Text = My.Resources.S_EDITION & " - " & My.Resources.S_VERSION & " " & majorver & "." & VB6.Format(s, "000")
+                VersionLabel.Text = My.Resources.S_EDITION & " - " & My.Resources.S_VERSION & " " & majorver & "." & VB6.Format(buildNumber, "000")
             End If
         Else
             VersionLabel.Text = My.Resources.S_VERSION & " " & majorver
         End If
-
-        VersionLabel.Text = VersionLabel.Text
 
         YearOfVersion = "2009"
 
@@ -106,8 +102,6 @@ Friend Class AboutForm
     End Sub
 
     Private Sub imgLogo_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
-        Dim ID As Integer
-
         If FileIO.FileSystem.FileExists(WebBrowser) = True Then
         Else
             WebBrowser = SystemDrive & "\Progra~1\Intern~1\Iexplore.exe"
@@ -121,7 +115,7 @@ Friend Class AboutForm
         End If
 
         ' Same browser lookup as the support button, but opens the home page.
-        ID = Shell(WebBrowser & " http://www.solnelintech.com", AppWinStyle.NormalFocus, False)
+        Shell(WebBrowser & " http://www.solnelintech.com", AppWinStyle.NormalFocus, False)
         bWebSiteVisited = True
     End Sub
 

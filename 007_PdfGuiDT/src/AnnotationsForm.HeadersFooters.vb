@@ -457,10 +457,6 @@ Partial Friend Class AnnotationsForm
 		' WinForms mouse button flags sit 20 bits up. Dividing by &H100000 gives the VB6 values:
 		' Left &H100000 becomes 1 and Right &H200000 becomes 2.
 		Dim Button As Short = CShort(eventArgs.Button \ &H100000)
-		' Modifier keys sit 16 bits up. Dividing by &H10000 gives Shift 1, Ctrl 2, Alt 4.
-		Dim Shift As Short = CShort(Control.ModifierKeys \ &H10000)
-		Dim X As Single = VB6.PixelsToTwipsX(eventArgs.X)
-		Dim Y As Single = VB6.PixelsToTwipsY(eventArgs.Y)
 
 		LeftItems.Tag = ""
 		' Only one list carries the ACTIVE tag, and the other two lose their selection, so exactly
@@ -477,7 +473,7 @@ Partial Friend Class AnnotationsForm
 		End If
 		' The alignment combo follows the list that was clicked, so a stamp added next goes to the
 		' same column.
-		AlignmentCombo.SelectedIndex = 1
+		AlignmentCombo.SelectedIndex = PdfGUIConstants.AlignmentType.CENTER_JUSTIFIED
 		' The context menu opens only when an item is selected.
 		If Button = VB6.MouseButtonConstants.RightButton And CenterItems.SelectedIndex >= 0 Then
 			mnuAnnotation.Show(CenterItems, CenterItems.PointToClient(System.Windows.Forms.Cursor.Position))
@@ -492,7 +488,7 @@ Partial Friend Class AnnotationsForm
 		btnAddHeaderFooter.Focus()
 	End Sub
 
-	Private Sub FieldTypeCombo_SelectedIndexChanged(ByVal eventSnder As System.Object, ByVal eventArgs As System.EventArgs) Handles FieldTypeCombo.SelectedIndexChanged
+	Private Sub FieldTypeCombo_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles FieldTypeCombo.SelectedIndexChanged
 		Dim i As Short
 		' Skip this handler while the form is still being filled during setup.
 		If Not IsInitialized Then Exit Sub
@@ -560,9 +556,6 @@ Partial Friend Class AnnotationsForm
 
 	Private Sub LeftItems_MouseUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles LeftItems.MouseUp
 		Dim Button As Short = CShort(eventArgs.Button \ &H100000)
-		Dim Shift As Short = CShort(Control.ModifierKeys \ &H10000)
-		Dim X As Single = VB6.PixelsToTwipsX(eventArgs.X)
-		Dim Y As Single = VB6.PixelsToTwipsY(eventArgs.Y)
 
 		LeftItems.Tag = "ACTIVE"
 		CenterItems.Tag = ""
@@ -585,9 +578,6 @@ Partial Friend Class AnnotationsForm
 
 	Private Sub RightItems_MouseUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles RightItems.MouseUp
 		Dim Button As Short = CShort(eventArgs.Button \ &H100000)
-		Dim Shift As Short = CShort(Control.ModifierKeys \ &H10000)
-		Dim X As Single = VB6.PixelsToTwipsX(eventArgs.X)
-		Dim Y As Single = VB6.PixelsToTwipsY(eventArgs.Y)
 
 		LeftItems.Tag = ""
 		CenterItems.Tag = ""

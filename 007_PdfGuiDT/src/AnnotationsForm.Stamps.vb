@@ -97,25 +97,25 @@ Partial Friend Class AnnotationsForm
 	''' </summary>
 	Private Sub ValidateColorRange(ByRef colorRange As Short, ByRef rangeBnd As Short)
 		Select Case colorRange
-			Case 0 'RED
+			Case PdfGUIConstants.ColorscaleSpecifier.COLORSCALE_RED 'RED
 				If rangeBnd = 0 Then
 					If CShort(RedValBox_0.Text) > CShort(RedValBox_1.Text) Then RedValBox_1.Text = RedValBox_0.Text
 				Else
 					If CShort(RedValBox_1.Text) < CShort(RedValBox_0.Text) Then RedValBox_0.Text = RedValBox_1.Text
 				End If
-			Case 1 'GREEN
+			Case PdfGUIConstants.ColorscaleSpecifier.COLORSCALE_GREEN 'GREEN
 				If rangeBnd = 0 Then
 					If CShort(GreenValBox_0.Text) > CShort(GreenValBox_1.Text) Then GreenValBox_1.Text = GreenValBox_0.Text
 				Else
 					If CShort(GreenValBox_1.Text) < CShort(GreenValBox_0.Text) Then GreenValBox_0.Text = GreenValBox_1.Text
 				End If
-			Case 2 'BLUE
+			Case PdfGUIConstants.ColorscaleSpecifier.COLORSCALE_BLUE 'BLUE
 				If rangeBnd = 0 Then
 					If CShort(BlueValBox_0.Text) > CShort(BlueValBox_1.Text) Then BlueValBox_1.Text = BlueValBox_0.Text
 				Else
 					If CShort(BlueValBox_1.Text) < CShort(BlueValBox_0.Text) Then BlueValBox_0.Text = BlueValBox_1.Text
 				End If
-			Case 3 'GRAY
+			Case PdfGUIConstants.ColorscaleSpecifier.COLORSCALE_GRAY 'GRAY
 				If rangeBnd = 0 Then
 					If CShort(GrayValBox_0.Text) > CShort(GrayValBox_1.Text) Then GrayValBox_1.Text = GrayValBox_0.Text
 				Else
@@ -218,7 +218,7 @@ Partial Friend Class AnnotationsForm
         ElseIf CDbl(BlueValBox_0.Text) > 255 Then 
             BlueValBox_0.Text = "255"
         End If
-        ValidateColorRange(2, 0)
+        ValidateColorRange(PdfGUIConstants.ColorscaleSpecifier.COLORSCALE_BLUE, 0)
     End Sub
     
     Private Sub BlueValBox_1_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles BlueValBox_1.KeyPress
@@ -236,7 +236,7 @@ Partial Friend Class AnnotationsForm
         ElseIf CDbl(BlueValBox_1.Text) > 255 Then 
             BlueValBox_1.Text = "255"
         End If
-        ValidateColorRange(2, 1)
+        ValidateColorRange(PdfGUIConstants.ColorscaleSpecifier.COLORSCALE_BLUE, 1)
     End Sub
     
     Private Sub GreenValBox_0_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles GreenValBox_0.KeyPress
@@ -254,7 +254,7 @@ Partial Friend Class AnnotationsForm
         ElseIf CDbl(GreenValBox_0.Text) > 255 Then 
             GreenValBox_0.Text = "255"
         End If
-        ValidateColorRange(1, 0)
+        ValidateColorRange(PdfGUIConstants.ColorscaleSpecifier.COLORSCALE_GREEN, 0)
     End Sub
     
     Private Sub GreenValBox_1_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles GreenValBox_1.KeyPress
@@ -272,7 +272,7 @@ Partial Friend Class AnnotationsForm
         ElseIf CDbl(GreenValBox_1.Text) > 255 Then 
             GreenValBox_1.Text = "255"
         End If
-        ValidateColorRange(1, 1)
+        ValidateColorRange(PdfGUIConstants.ColorscaleSpecifier.COLORSCALE_GREEN, 1)
     End Sub
     
     Private Sub RedValBox_0_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles RedValBox_0.KeyPress
@@ -290,7 +290,7 @@ Partial Friend Class AnnotationsForm
         ElseIf CDbl(RedValBox_0.Text) > 255 Then 
             RedValBox_0.Text = "255"
         End If
-        ValidateColorRange(0, 0)
+        ValidateColorRange(PdfGUIConstants.ColorscaleSpecifier.COLORSCALE_RED, 0)
     End Sub
     
     Private Sub RedValBox_1_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles RedValBox_1.KeyPress
@@ -308,7 +308,7 @@ Partial Friend Class AnnotationsForm
         ElseIf CDbl(RedValBox_1.Text) > 255 Then 
             RedValBox_1.Text = "255"
         End If
-        ValidateColorRange(0, 1)
+        ValidateColorRange(PdfGUIConstants.ColorscaleSpecifier.COLORSCALE_RED, 1)
     End Sub
     
     Private Sub GrayValBox_0_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles GrayValBox_0.KeyPress
@@ -326,7 +326,7 @@ Partial Friend Class AnnotationsForm
         ElseIf CDbl(GrayValBox_0.Text) > 255 Then 
             GrayValBox_0.Text = "255"
         End If
-        ValidateColorRange(3, 0)
+        ValidateColorRange(PdfGUIConstants.ColorscaleSpecifier.COLORSCALE_GRAY, 0)
     End Sub
     
     Private Sub GrayValBox_1_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles GrayValBox_1.KeyPress
@@ -344,7 +344,7 @@ Partial Friend Class AnnotationsForm
         ElseIf CDbl(GrayValBox_1.Text) > 255 Then 
             GrayValBox_1.Text = "255"
         End If
-        ValidateColorRange(3, 1)
+        ValidateColorRange(PdfGUIConstants.ColorscaleSpecifier.COLORSCALE_GRAY, 1)
     End Sub
     
 	''' <summary>
@@ -449,7 +449,7 @@ Partial Friend Class AnnotationsForm
             Beep()
             temp = 1
         End If
-        txtFirstStampPage.Text = CStr(CShort(temp))
+        txtFirstStampPage.Text = CStr(temp)
     End Sub
     
     Private Sub txtLastStampPage_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtLastStampPage.Leave
@@ -476,7 +476,7 @@ Partial Friend Class AnnotationsForm
 		
 		Dim index As Short
 		
-		index = CType(StampListView.SelectedItems(0).Index, Short)
+		index = StampListView.SelectedItems(0).Index
 		StampItems.Remove(index + 1)
 		StampListView.Items(index).Remove()
 		
@@ -486,30 +486,30 @@ Partial Friend Class AnnotationsForm
 		
 		Dim index As Short
 		Dim stampItem As clsCVStampItem
-		Dim lblYUnits As String
-		Dim lblWidthUnits As String
-		Dim lblHeightUnits As String
-		Dim lblXUnits As String
+		Dim yUnitsText As String
+		Dim widthUnitsText As String
+		Dim heightUnitsText As String
+		Dim xUnitsText As String
 		
 		' The list view index starts at 0, while StampItems positions start at 1.
-		index = CType(StampListView.SelectedItems(0).Index + 1, Short)
+		index = StampListView.SelectedItems(0).Index + 1
 		stampItem = CType(StampItems.Item(index), clsCVStampItem)
 		
 		'CURRENT STAMP ITEM
-		lblXUnits = VB6.GetItemString(cbXUnits, stampItem.XUnits)
-		lblYUnits = VB6.GetItemString(cbYUnits, stampItem.YUnits)
-		lblWidthUnits = VB6.GetItemString(cbWidthUnits, stampItem.widthUnits)
-		lblHeightUnits = VB6.GetItemString(cbHeightUnits, stampItem.heightUnits)
+		xUnitsText = VB6.GetItemString(cbXUnits, stampItem.XUnits)
+		yUnitsText = VB6.GetItemString(cbYUnits, stampItem.YUnits)
+		widthUnitsText = VB6.GetItemString(cbWidthUnits, stampItem.widthUnits)
+		heightUnitsText = VB6.GetItemString(cbHeightUnits, stampItem.heightUnits)
 		
 		frmStampProperties = New StampPropertiesForm()
 		frmStampProperties.txtFilename.Text = stampItem.filename
 		frmStampProperties.lblImageType.Text = VB6.GetItemString(cbImageType, stampItem.colorLevel)
 		' The "0.0 " format keeps one decimal and a trailing space before the unit text. For
 		' example, 2.5 with a unit label of inches shows "X = 2.5 inches".
-		frmStampProperties.lblOffsetX.Text = "X = " & VB6.Format(stampItem.offsetX, "0.0 ") & lblXUnits
-		frmStampProperties.lblOffsetY.Text = "Y = " & VB6.Format(stampItem.offsetY, "0.0 ") & lblYUnits
-		frmStampProperties.lblWidth.Text = My.Resources.S_WIDTH & " = " & VB6.Format(stampItem.scaleX, "0.0 ") & lblWidthUnits
-		frmStampProperties.lblHeight.Text = My.Resources.S_HEIGHT & " = " & VB6.Format(stampItem.scaleY, "0.0 ") & lblHeightUnits
+		frmStampProperties.lblOffsetX.Text = "X = " & VB6.Format(stampItem.offsetX, "0.0 ") & xUnitsText
+		frmStampProperties.lblOffsetY.Text = "Y = " & VB6.Format(stampItem.offsetY, "0.0 ") & yUnitsText
+		frmStampProperties.lblWidth.Text = My.Resources.S_WIDTH & " = " & VB6.Format(stampItem.scaleX, "0.0 ") & widthUnitsText
+		frmStampProperties.lblHeight.Text = My.Resources.S_HEIGHT & " = " & VB6.Format(stampItem.scaleY, "0.0 ") & heightUnitsText
 		If stampItem.firstPage = 0 Then
 			frmStampProperties.lblPageRange.Text = My.Resources.S_ALL_PAGES
 		Else
@@ -517,9 +517,9 @@ Partial Friend Class AnnotationsForm
 		End If
 		' An alternation of 0 means no alternation and 1 means odd pages; any other value is shown
 		' as even pages.
-		If stampItem.alternation = 0 Then
+		If stampItem.alternation = PdfGUIConstants.AlternationTypes.ALTERNATE_NONE Then
 			frmStampProperties.lblAlternation.Text = My.Resources.S_NONE
-		ElseIf stampItem.alternation = 1 Then 
+		ElseIf stampItem.alternation = PdfGUIConstants.AlternationTypes.ALTERNATE_ODD Then 
 			frmStampProperties.lblAlternation.Text = My.Resources.S_ODD_PAGES
 		Else
 			frmStampProperties.lblAlternation.Text = My.Resources.S_EVEN_PAGES
@@ -637,16 +637,16 @@ Partial Friend Class AnnotationsForm
 		c = ColorDialog1.Color
 		If name.StartsWith("btnRed") Then
 			valBox.Text = CStr(c.R)
-			ValidateColorRange(0, rangeBnd)
+			ValidateColorRange(PdfGUIConstants.ColorscaleSpecifier.COLORSCALE_RED, rangeBnd)
 		ElseIf name.StartsWith("btnGreen") Then
 			valBox.Text = CStr(c.G)
-			ValidateColorRange(1, rangeBnd)
+			ValidateColorRange(PdfGUIConstants.ColorscaleSpecifier.COLORSCALE_GREEN, rangeBnd)
 		ElseIf name.StartsWith("btnBlue") Then
 			valBox.Text = CStr(c.B)
-			ValidateColorRange(2, rangeBnd)
+			ValidateColorRange(PdfGUIConstants.ColorscaleSpecifier.COLORSCALE_BLUE, rangeBnd)
 		Else
 			valBox.Text = CStr(CInt(0.299 * c.R + 0.587 * c.G + 0.114 * c.B))
-			ValidateColorRange(3, rangeBnd)
+			ValidateColorRange(PdfGUIConstants.ColorscaleSpecifier.COLORSCALE_GRAY, rangeBnd)
 		End If
 	End Sub
 

@@ -341,7 +341,7 @@ Module DataStructures
     End Structure
 
     Structure cvTextAnnotationGroup
-        'Alternation is flag - may be odd (0), even (1), or all (2)
+        'Alternation is flag - may be all (0), odd (1), or even (2)
         Dim lMargin As Single
         Dim rMargin As Single
         Dim tMargin As Single
@@ -407,7 +407,7 @@ Module DataStructures
         Dim includeOCR As Boolean
         Dim includeICR As Boolean
         Dim includeBarcoding As Boolean
-        Dim OCRType As PdfGUIConstants.OcrModeSpecifier 'Image to Text, Image to PDF, Text to Image, or Format to Image
+        Dim OCRType As PdfGUIConstants.OcrModeSpecifier 'Accurate, Balanced or Fast
         Dim turboOCR As Boolean 'Turbo OCR
         Dim rasterize As Boolean
         Dim confidence As Int32
@@ -489,7 +489,7 @@ Module DataStructures
     End Structure
 
     Structure cvTiffOutputOptionSet
-        Dim bitionalAlgorithm As PdfGUIConstants.TiffBitonalAlgorithmSpecifier
+        Dim bitonalAlgorithm As PdfGUIConstants.TiffBitonalAlgorithmSpecifier
         Dim colorGreyAlgorithm As PdfGUIConstants.TiffColorGreyAlgorithmSpecifier
     End Structure
 

@@ -43,7 +43,7 @@ Class StartupForm
     Private Sub btnFullOptions_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnFullOptions.Click
         ' Remember the startup choice if requested
 
-        If chkDontAsk.CheckState = 1 Then UISettings.startupGUIMode = StartupModeSpecifier.STARTMODE_FULL_GUI Else UISettings.startupGUIMode = StartupModeSpecifier.STARTMODE_CHOOSE
+        If chkDontAsk.CheckState = CheckState.Checked Then UISettings.startupGUIMode = StartupModeSpecifier.STARTMODE_FULL_GUI Else UISettings.startupGUIMode = StartupModeSpecifier.STARTMODE_CHOOSE
 
         fMainForm.mnuViewWalkthrough.Enabled = True
         Me.Hide()
@@ -126,8 +126,7 @@ Class StartupForm
 
     Public Overrides Function CheckForm() As Boolean
 
-        Dim nResult As Boolean = True
-        Return nResult
+        Return True
 
     End Function
 

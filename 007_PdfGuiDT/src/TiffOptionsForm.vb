@@ -13,7 +13,7 @@ Friend Class TiffOptionsForm
     Private Sub cbColorGreyTiffType_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cbColorGreyTiffType.SelectedIndexChanged
         ' Indices 2 and 3 are the two JPEG entries added in New. Quality applies only to them, so
         ' the quality controls are disabled for every other method.
-        If (cbColorGreyTiffType.SelectedIndex = 2 Or cbColorGreyTiffType.SelectedIndex = 3) Then
+        If (cbColorGreyTiffType.SelectedIndex = PdfGUIConstants.TiffColorGreyAlgorithmSpecifier.TIFF_COLORGREY_ALGORITHM_JPEG_RGB Or cbColorGreyTiffType.SelectedIndex = PdfGUIConstants.TiffColorGreyAlgorithmSpecifier.TIFF_COLORGREY_ALGORITHM_JPEG_YCBCR) Then
             lblJPGImageQuality.Enabled = True
             udJpegQuality.Enabled = True
         Else
@@ -51,7 +51,7 @@ Friend Class TiffOptionsForm
     Private Sub ApplyOptions()
         ' SelectedIndex is cast straight to the enum here, and Initialize does the reverse, so the
         ' item order added in New must match the enum values.
-        BatchDecompressionSettings.tiffOptions.bitionalAlgorithm = CType(cbBitonalTiffType.SelectedIndex, PdfGUIConstants.TiffBitonalAlgorithmSpecifier)
+        BatchDecompressionSettings.tiffOptions.bitonalAlgorithm = CType(cbBitonalTiffType.SelectedIndex, PdfGUIConstants.TiffBitonalAlgorithmSpecifier)
         BatchDecompressionSettings.tiffOptions.colorGreyAlgorithm = CType(cbColorGreyTiffType.SelectedIndex, PdfGUIConstants.TiffColorGreyAlgorithmSpecifier)
         If (BatchDecompressionSettings.tiffOptions.colorGreyAlgorithm = PdfGUIConstants.TiffColorGreyAlgorithmSpecifier.TIFF_COLORGREY_ALGORITHM_JPEG_RGB Or BatchDecompressionSettings.tiffOptions.colorGreyAlgorithm = PdfGUIConstants.TiffColorGreyAlgorithmSpecifier.TIFF_COLORGREY_ALGORITHM_JPEG_YCBCR) Then
             ' Quality is stored only for a JPEG method; for any other method the stored value is
@@ -61,7 +61,7 @@ Friend Class TiffOptionsForm
     End Sub
 
     Private Sub Initialize()
-        cbBitonalTiffType.SelectedIndex = BatchDecompressionSettings.tiffOptions.bitionalAlgorithm
+        cbBitonalTiffType.SelectedIndex = BatchDecompressionSettings.tiffOptions.bitonalAlgorithm
         ' Setting SelectedIndex raises SelectedIndexChanged, which sets the enabled state of the
         ' quality controls for the loaded method.
         cbColorGreyTiffType.SelectedIndex = BatchDecompressionSettings.tiffOptions.colorGreyAlgorithm

@@ -134,13 +134,13 @@ Public Class clsCVOcrLanguageList
         Dim strLangFileName As String = Path.Combine(ProgramDir, "ocrlang.dat")
         If Not File.Exists(strLangFileName) Then GoTo labelLoadError
 
-        Dim filenum As Short = CShort(FreeFile())
+        Dim filenum As Integer = FreeFile()
         Dim lang As DataStructures.cvOCRLanguage
 
-        FileOpen(CInt(filenum), strLangFileName, OpenMode.Input)
+        FileOpen(filenum, strLangFileName, OpenMode.Input)
 
-        Input(CInt(filenum), strMultiName)
-        Input(CInt(filenum), strMultiCode)
+        Input(filenum, strMultiName)
+        Input(filenum, strMultiCode)
         ' Both values are read before the test, so the closing "#" must still be followed by a
         ' code field or the read fails.
         Do While strMultiName <> "#"
@@ -149,15 +149,15 @@ Public Class clsCVOcrLanguageList
             lang.acronym = strMultiCode
             lang.naturalName = strMultiName
             langItems.Add(lang, lang.acronym)
-            Input(CInt(filenum), strMultiName)
-            Input(CInt(filenum), strMultiCode)
+            Input(filenum, strMultiName)
+            Input(filenum, strMultiCode)
         Loop
-        FileClose(CInt(filenum))
+        FileClose(filenum)
         filenum = 0
 
 labelLoadError:
         ' A read that fails partway still closes the file.
-        If filenum <> 0 Then FileClose(CInt(filenum))
+        If filenum <> 0 Then FileClose(filenum)
         ' The defaults apply only when nothing was read, for example when the file starts with
         ' "#" or fails on its first pair. The resource default comes first, then the five
         ' basic languages, leaving out one whose name equals the default. All of them start
