@@ -34,7 +34,7 @@ Friend Class DecompImageProcForm
 
         ' A dpi of -1 means automatic resolution; ApplyOptions writes -1 when the automatic option
         ' is chosen.
-        If (DecompressionOptions.rasterization.dpi = -1) Then
+        If (DecompressionOptions.rasterization.dpi = PdfGUIConstants.PDF_AUTO_DPI) Then
             Me.ResolutionOption_0.Checked = True
         Else
             Me.ResolutionOption_1.Checked = True
@@ -50,7 +50,7 @@ Friend Class DecompImageProcForm
         Else
             Me.PDFColorToggle_1.Checked = True
             ' The stored treatment is assumed to be one more than its list position, so the items
-            ' added at 215 to 217 must stay in the order black and white, greyscale, colour.
+            ' added in New must stay in the order black and white, greyscale, colour.
             Me.cbColorspace.SelectedIndex = DecompressionOptions.rasterization.colorTreatment - 1
         End If
 
@@ -63,7 +63,7 @@ Friend Class DecompImageProcForm
         DecompressionOptions.rasterization.rasterize = True
 
         If (Me.ResolutionOption_0.Checked = True) Then
-            DecompressionOptions.rasterization.dpi = -1
+            DecompressionOptions.rasterization.dpi = PdfGUIConstants.PDF_AUTO_DPI
         Else
             ' CheckForm has made sure the text converts to a Short.
             DecompressionOptions.rasterization.dpi = CShort(Me.DpiCombo.Text)
@@ -135,7 +135,7 @@ Friend Class DecompImageProcForm
         If sender.checked Then
             Me.DpiCombo.Enabled = True
             ' Stored values of -1 (automatic) and 0 both fall back to 300.
-            If (CImageProcessingOptions.pdfRasterization.dpi = -1) Then
+            If (CImageProcessingOptions.pdfRasterization.dpi = PdfGUIConstants.PDF_AUTO_DPI) Then
                 Me.DpiCombo.Text = 300
             ElseIf (CImageProcessingOptions.pdfRasterization.dpi = 0) Then
                 Me.DpiCombo.Text = "300"

@@ -55,17 +55,17 @@ Friend Class ExplorerFormDT
 
         'Size and locate the loading label
         Dim ok As Boolean
-        Dim llleft As Integer
-        Dim lltop As Integer
+        Dim loadingLabelLeft As Integer
+        Dim loadingLabelTop As Integer
 
         ' A writer object is created here so the viewer has one before the first page is
         ' requested.
         ok = CreateAPIWriterObject(oWriter)
 
-        llleft = CInt((picOuter.ClientRectangle.Width - lblLoadingImage.Width) / 2)
-        lltop = CInt(picInner.Bottom + (picOuter.ClientRectangle.Height - picInner.Bottom - lblLoadingImage.Height) / 2)
+        loadingLabelLeft = CInt((picOuter.ClientRectangle.Width - lblLoadingImage.Width) / 2)
+        loadingLabelTop = CInt(picInner.Bottom + (picOuter.ClientRectangle.Height - picInner.Bottom - lblLoadingImage.Height) / 2)
 
-        lblLoadingImage.SetBounds(llleft, lltop, 0, 0, Windows.Forms.BoundsSpecified.Location)
+        lblLoadingImage.SetBounds(loadingLabelLeft, loadingLabelTop, 0, 0, Windows.Forms.BoundsSpecified.Location)
 
         'Get the border width and height
         iViewerBorderWidth = 0.5 * (pnlViewerArea.Width - pnlViewerArea.ClientRectangle.Width)
@@ -202,9 +202,7 @@ L0:
 
         Dim res As Windows.Forms.DialogResult
         Dim objFileFormat As clsCVFileFormat
-        Dim extensions() As String
         Dim i As Integer
-        Dim extension As String
 
 
         If UISettings.operationType = PdfGUIConstants.OperationTypeSpecifier.ACTION_COMPRESS Then
@@ -212,31 +210,6 @@ L0:
             'Set the filter of the Dialog according to the type of
             'compression
             FileDialog.Filter = "Image files|*.tif;*.tiff;*.pdf;*.jpg;*.bmp"
-
-            Dim MegaString As String = "Image Files|"
-
-            'MegaString contains the conjunction of filters of all index files.
-            'MegaString looks like "*.Idx", i=1,..., Max Index
-
-            Dim Index As Integer
-
-            For Index = 1 To CompressionFormats.Formats.Count
-
-                objFileFormat = CType(CompressionFormats.Formats(Index), clsCVFileFormat)
-
-                extensions = objFileFormat.altExtensions.Split(" "c)
-
-                MegaString = MegaString & "*." & objFileFormat.extension & ";"
-
-                For Each extension In extensions
-
-                    MegaString = MegaString & "*." & extension & ";"
-
-                Next
-
-            Next Index
-
-            MegaString = MegaString.Substring(0, Len(MegaString) - 1)
 
             For i = 1 To CompressionFormats.Formats.Count
 
@@ -255,7 +228,7 @@ L0:
             FileDialog.Filter = "PDF files|*.pdf"
             FileDialog.DefaultExt = ".pdf"
 
-        End If 'If (Me.UISettings.operationType = OperationTypeSpecifier.ACTION_DECOMPRESS) Then
+        End If 'If (Me.UISettings.operationType = OperationTypeSpecifier.ACTION_COMPRESS) Then
 
         ' The source must be an existing file, unlike the destination dialog.
         FileDialog.CheckFileExists = True
@@ -364,8 +337,7 @@ L0:
     ''' No validation is done here; the panel always reports itself valid.
     ''' </summary>
     Public Overrides Function CheckForm() As Boolean
-        Dim retVal As Boolean = True
-        Return retVal
+        Return True
     End Function
 
     Private Sub ExplorerFormDT_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -376,7 +348,6 @@ L0:
         ' If the data is of type FileDrop...
         If Not e.Data.GetDataPresent(DataFormats.FileDrop) Then Exit Sub
 
-        ' If more than 1 file is dropped, ignore everything but the first.
         Dim sFilePaths() As String = CType(e.Data.GetData("FileDrop", True), String())
         ' A drop of two or more files changes nothing; only a single existing file path is taken.
         If sFilePaths.Length = 1 Then
@@ -473,11 +444,11 @@ L0:
             Select Case cbOutputFormat.SelectedIndex
 
                 'Output is TIFF
-                Case 0
+                Case PdfGUIConstants.DecompressionOutputTypeCode.U_TIFF_FORMAT
                     btnDecompFmtOptions.Enabled = True
-                Case 2
+                Case PdfGUIConstants.DecompressionOutputTypeCode.U_JPEG_FORMAT
                     btnDecompFmtOptions.Enabled = True
-                Case 11
+                Case PdfGUIConstants.DecompressionOutputTypeCode.U_PS_FORMAT
                     btnDecompFmtOptions.Enabled = True
                 Case Else
                     btnDecompFmtOptions.Enabled = False
@@ -609,9 +580,7 @@ L0:
             lblLoadingImage.BringToFront()
             lblLoadingImage.Refresh()
 
-            Dim result As Boolean
-
-            result = Me.SetViewerToPage(1, True)
+            Me.SetViewerToPage(1, True)
 
             lblLoadingImage.Visible = False
 
@@ -635,12 +604,12 @@ L0:
 
     End Sub
 
-    Public Function SetViewerToPage(ByVal i As Integer, ByVal bHiRes As Boolean) As Boolean
+    Public Function SetViewerToPage(ByVal pageNumber As Integer, ByVal bHiRes As Boolean) As Boolean
 
-        'i is the number of the page to be displayed.
+        'pageNumber is the number of the page to be displayed.
 
-        'Bounds check on i
-        If i < 1 Then
+        'Bounds check on pageNumber
+        If pageNumber < 1 Then
             Return False
         End If
 
@@ -695,17 +664,17 @@ L0:
             Return False
         End If
 
-        ' If i > the number of pages in the file, just leave. 
-        If i > GetNPages() Then
+        ' If pageNumber > the number of pages in the file, just leave. 
+        If pageNumber > GetNPages() Then
             oWriter.Close()
             Return False
         End If
 
         ' Update the current page displayed in the viewer
-        SetCurrentPageTo(i)
+        SetCurrentPageTo(pageNumber)
 
         Dim pageDib As Image
-        pageDib = oWriter.GetPageDib(Me.txtSrcPath.Text, i)
+        pageDib = oWriter.GetPageDib(Me.txtSrcPath.Text, pageNumber)
 
         If pageDib Is Nothing Or _
         ((Not oWriter.GetLastError = 0) And Not oWriter.GetLastError = 10) Then
@@ -820,14 +789,14 @@ L0:
         ResizeViewerArea(pbPageImage.BackgroundImage)
 
         'Set the location of the loading label
-        Dim llleft As Integer
-        Dim lltop As Integer
+        Dim loadingLabelLeft As Integer
+        Dim loadingLabelTop As Integer
 
-        llleft = (picOuter.ClientRectangle.Width - lblLoadingImage.Width - fMainForm.picLeftMain.Width) / 2
+        loadingLabelLeft = (picOuter.ClientRectangle.Width - lblLoadingImage.Width - fMainForm.picLeftMain.Width) / 2
 
-        lltop = picInner.Bottom + (picOuter.ClientRectangle.Height - picInner.Bottom - lblLoadingImage.Height) / 2
+        loadingLabelTop = picInner.Bottom + (picOuter.ClientRectangle.Height - picInner.Bottom - lblLoadingImage.Height) / 2
 
-        lblLoadingImage.SetBounds(llleft, lltop, 0, 0, Windows.Forms.BoundsSpecified.Location)
+        lblLoadingImage.SetBounds(loadingLabelLeft, loadingLabelTop, 0, 0, Windows.Forms.BoundsSpecified.Location)
 
         Refresh()
 
@@ -846,13 +815,13 @@ L0:
             txtCurrentPage.Text = String.Format(My.Resources.S_CURRENT_PAGE_OF_N, GetCurrentPage(), GetNPages())
         ElseIf e.KeyChar.Equals(Chr(System.Windows.Forms.Keys.Enter)) Then
             Dim Page As Integer
-            Dim Pages() As String = txtCurrentPage.Text.Split(" "c)
+            Dim pageTextParts() As String = txtCurrentPage.Text.Split(" "c)
 
             Try
 
                 ' The text before the first space is taken as the page number, so the displayed
                 ' "current of total" text can be confirmed with Enter unchanged.
-                Page = Integer.Parse(Pages(0))
+                Page = Integer.Parse(pageTextParts(0))
 
             Catch ex As Exception
                 Beep()
@@ -960,8 +929,7 @@ L0:
 
     Private Function GetThumbnailAbortHandler() As Boolean
 
-        Dim checkStop As Boolean = False
-        Return checkStop
+        Return False
     End Function
     Public Function SetCurrentPageTo(ByVal val As Integer) As Boolean
 
@@ -1092,10 +1060,8 @@ L0:
     End Function
 
     Public Function GetViewerMutexName() As String
-        Dim getViewerMtxName As String
         Dim currProc As System.Diagnostics.Process = System.Diagnostics.Process.GetCurrentProcess()
-        getViewerMtxName = currProc.ProcessName + "_viewer_" + currProc.Id.ToString()
-        Return getViewerMtxName
+        Return currProc.ProcessName + "_viewer_" + currProc.Id.ToString()
     End Function
 
     ''' <summary>
@@ -1103,10 +1069,8 @@ L0:
     ''' tool never share it.
     ''' </summary>
     Public Function GetPageMutexName() As String
-        Dim getViewerMtxName As String
         Dim currProc As System.Diagnostics.Process = System.Diagnostics.Process.GetCurrentProcess()
-        getViewerMtxName = currProc.ProcessName + "_page_" + currProc.Id.ToString()
-        Return getViewerMtxName
+        Return currProc.ProcessName + "_page_" + currProc.Id.ToString()
     End Function
 
 
@@ -1119,18 +1083,18 @@ L0:
     Private Sub btnDecompFmtOptions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDecompFmtOptions.Click
         'Show the option form 
 
-        If cbOutputFormat.SelectedIndex() = 0 Then
+        If cbOutputFormat.SelectedIndex() = PdfGUIConstants.DecompressionOutputTypeCode.U_TIFF_FORMAT Then
             If MainModule.frmTiffOptions Is Nothing Then
                 MainModule.frmTiffOptions = New TiffOptionsForm()
             End If
             MainModule.frmTiffOptions.ShowDialog()
-        ElseIf cbOutputFormat.SelectedIndex() = 2 Then
+        ElseIf cbOutputFormat.SelectedIndex() = PdfGUIConstants.DecompressionOutputTypeCode.U_JPEG_FORMAT Then
             If MainModule.frmJpegOptions Is Nothing Then
                 MainModule.frmJpegOptions = New JpegOptionsForm()
             End If
             MainModule.frmJpegOptions.ShowDialog()
 
-        ElseIf cbOutputFormat.SelectedIndex() = 11 Then
+        ElseIf cbOutputFormat.SelectedIndex() = PdfGUIConstants.DecompressionOutputTypeCode.U_PS_FORMAT Then
             If MainModule.frmPSOptions Is Nothing Then
                 MainModule.frmPSOptions = New PSOptionsForm()
             End If

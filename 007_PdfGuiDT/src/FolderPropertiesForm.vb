@@ -11,11 +11,11 @@ Friend Class FolderPropertiesForm
 	End Sub
 	
 	Private Sub btnDestBrowse_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnDestBrowse.Click
-        Dim szBrowsed, szExtensions As String
+        Dim szBrowsed, szDestFileName As String
         Dim i As Short
-        Dim selDefaultFileFormat As clsCVFileFormat
+        Dim fileFormat As clsCVFileFormat
 
-        szExtensions = TrimWhitespace(txtDestPath.Text) 'used to determine what the current extension is.
+        szDestFileName = TrimWhitespace(txtDestPath.Text)
 
         ' File or folder mode is read from the caption that SetFormProperties sets; a caption
         ' containing "file" in any case selects the file dialog, and anything else selects the
@@ -27,16 +27,16 @@ Friend Class FolderPropertiesForm
                 ' Starts at 2, so the first Formats entry gets no filter entry of its own; the
                 ' TIFF entry written above leads the list.
                 For i = 2 To DecompressionFormats.Formats.Count
-                    selDefaultFileFormat = DecompressionFormats.Formats(i)
-                    FileDialog.Filter = FileDialog.Filter & "|" & selDefaultFileFormat.displayName & _
-                        " files|*." & selDefaultFileFormat.extension
+                    fileFormat = DecompressionFormats.Formats(i)
+                    FileDialog.Filter = FileDialog.Filter & "|" & fileFormat.displayName & _
+                        " files|*." & fileFormat.extension
                 Next i
-                MainModule.ChangeFileExtension(szExtensions, "tif", True)
+                MainModule.ChangeFileExtension(szDestFileName, "tif", True)
                 FileDialog.DefaultExt = ".tif"
 
             ElseIf UISettings.operationType = PdfGUIConstants.OperationTypeSpecifier.ACTION_COMPRESS Then
                 FileDialog.Filter = My.Resources.S_FTYPE_PDF_FILES & "|*.pdf"
-                MainModule.ChangeFileExtension(szExtensions, "pdf", True)
+                MainModule.ChangeFileExtension(szDestFileName, "pdf", True)
                 FileDialog.DefaultExt = ".pdf"
             End If
 
@@ -44,7 +44,7 @@ Friend Class FolderPropertiesForm
             ' its folder must exist.
             FileDialog.CheckFileExists = False
             FileDialog.CheckPathExists = True
-            FileDialog.FileName = szExtensions
+            FileDialog.FileName = szDestFileName
             ' Any error from here to the end of the Sub, or Cancel, leaves txtDestPath as it was.
             On Error GoTo ExitSub
             If FileDialog.ShowDialog() = System.Windows.Forms.DialogResult.OK Then txtDestPath.Text = GetUNCPath(FileDialog.FileName)
@@ -62,7 +62,7 @@ ExitSub:
 	End Sub
 	
 	Private Sub btnOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnOK.Click
-        Dim dummy As Short
+        Dim i As Short
 
         ' Trimming first makes a path of only spaces count as blank, and the trimmed text is what
         ' gets passed back.
@@ -139,15 +139,15 @@ ExitSub:
 
                 Dim bIsOK As Boolean, sExt As String
                 bIsOK = False
-                For dummy = 1 To DecompressionFormats.Formats.Count
-                    sExt = "." & DecompressionFormats.Formats.Item(dummy).extension
+                For i = 1 To DecompressionFormats.Formats.Count
+                    sExt = "." & DecompressionFormats.Formats.Item(i).extension
                     ' Only the last four characters are compared, so a Formats extension can match
                     ' only if it has three letters, for example ".tif".
                     If (LCase(Strings.Right(txtDestPath.Text, 4)) = sExt) Then
                         bIsOK = True
                         Exit For
                     End If
-                Next dummy
+                Next i
                 ' Adds the longer or alternate spellings that the four-character loop above cannot
                 ' match.
                 If LCase(Strings.Right(txtDestPath.Text, 5)) = ".tiff" Or LCase(Strings.Right(txtDestPath.Text, 4)) = ".jpe" Or LCase(Strings.Right(txtDestPath.Text, 5)) = ".jpeg" Then bIsOK = True
@@ -198,26 +198,18 @@ ExitSub:
     End Sub
 
 	Private Sub btnSrcBrowse_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnSrcBrowse.Click
-        Dim sBrowseFolder, sCurrentDestExt As String
-        Dim selDefaultFileFormat As clsCVFileFormat
-        Dim sFilter As String
-        Dim bFileExists As Boolean
+        Dim sBrowseFolder, sDestFileName As String
+        Dim fileFormat As clsCVFileFormat
+        Dim bRenamed As Boolean
 
         If InStr(1, Me.Text, "file", CompareMethod.Text) > 0 Then
             If (UISettings.operationType = PdfGUIConstants.OperationTypeSpecifier.ACTION_COMPRESS) Then
                 FileDialog.Filter = My.Resources.S_FTYPE_IMAGE_FILES & "|*.tif;*.tiff;*.pdf;*.jpg;*.bmp"
-                sFilter = My.Resources.S_FTYPE_IMAGE_FILES & "|"
                 Dim i As Short
                 For i = 1 To CompressionFormats.Formats.Count
-                    selDefaultFileFormat = CompressionFormats.Formats.Item(i)
-                    sFilter = sFilter & "*." & selDefaultFileFormat.extension & ";"
-                Next i
-                ' Drops the trailing ";"; if there are no formats, it drops the "|" instead.
-                sFilter = Strings.Left(sFilter, Len(sFilter) - 1)
-                For i = 1 To CompressionFormats.Formats.Count
-                    selDefaultFileFormat = CompressionFormats.Formats.Item(i)
-                    FileDialog.Filter = FileDialog.Filter & "|" & selDefaultFileFormat.displayName & _
-                        " files|*." & selDefaultFileFormat.extension
+                    fileFormat = CompressionFormats.Formats.Item(i)
+                    FileDialog.Filter = FileDialog.Filter & "|" & fileFormat.displayName & _
+                        " files|*." & fileFormat.extension
                 Next i
                 FileDialog.Filter = FileDialog.Filter & "|All Files|*.*"
             ElseIf (UISettings.operationType = PdfGUIConstants.OperationTypeSpecifier.ACTION_DECOMPRESS) Then
@@ -232,13 +224,13 @@ ExitSub:
             ' Fills in the paths only when a name was chosen (not on Cancel) and exists as a file.
             If FileDialog.ShowDialog() = System.Windows.Forms.DialogResult.OK AndAlso FileIO.FileSystem.FileExists(FileDialog.FileName) Then
                 txtSrcPath.Text = GetUNCPath(FileDialog.FileName)
-                sCurrentDestExt = txtSrcPath.Text
+                sDestFileName = txtSrcPath.Text
                 If (UISettings.operationType = PdfGUIConstants.OperationTypeSpecifier.ACTION_COMPRESS) Then
-                    bFileExists = MainModule.ChangeFileExtension(sCurrentDestExt, "pdf", True)
+                    bRenamed = MainModule.ChangeFileExtension(sDestFileName, "pdf", True)
                 Else
-                    bFileExists = MainModule.ChangeFileExtension(sCurrentDestExt, "tif", True)
+                    bRenamed = MainModule.ChangeFileExtension(sDestFileName, "tif", True)
                 End If
-                If (bFileExists) Then txtDestPath.Text = GetUNCPath(sCurrentDestExt)
+                If (bRenamed) Then txtDestPath.Text = GetUNCPath(sDestFileName)
             End If
 
 ExitSub:

@@ -5,7 +5,7 @@ Public Class Form1
         InitializeComponent()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub btnClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()
     End Sub
 
@@ -31,9 +31,6 @@ Public Class Form1
     ''' Called from Load, so the boxes hold a snapshot and do not follow later moves or resizes.
     ''' </summary>
     Sub ReloadDimensions()
-        Dim cform As PdfCGuiPanel.PdfCGuiPanel
-        cform = FMainForm.childForm
-
         TextBox1.Text = FMainForm.Location.ToString & ", " & FMainForm.Size.ToString
         TextBox2.Text = FMainForm.ClientRectangle.Location.ToString & ", " & FMainForm.ClientRectangle.Size.ToString
         TextBox3.Text = FMainForm.childForm.Location.ToString & ", " & FMainForm.childForm.Size.ToString
@@ -44,7 +41,7 @@ Public Class Form1
             TextBox4.Text = "not available"
             TextBox5.Text = "not available"
         End If
-        TextBox6.Text = cform.picOuter.Location.ToString & ", " & cform.picOuter.Size.ToString
+        TextBox6.Text = FMainForm.childForm.picOuter.Location.ToString & ", " & FMainForm.childForm.picOuter.Size.ToString
         TextBox7.Text = FMainForm.ToolStrip1.Height & ", " & FMainForm.picBottom.Height
         TextBox8.Text = FMainForm.picLeftMain.Location.ToString & ", " & FMainForm.picLeftMain.Size.ToString
 

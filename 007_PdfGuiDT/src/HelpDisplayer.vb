@@ -10,7 +10,7 @@ Module HelpDisplayer
         ' This stays empty when nothing below matches, such as an operation type other than
         ' compress or decompress.
         Dim strHelpPage As String = ""
-        Dim activeTabName As String
+        Dim activeFormName As String
         If fMainForm.childForm.Name = "StartupForm" Then
             strHelpPage = "gui_overview.html"
         ElseIf fMainForm.childForm.Name = "QuickRunForm" Then
@@ -27,9 +27,9 @@ Module HelpDisplayer
             End Select
         ElseIf UISettings.operationType = PdfGUIConstants.OperationTypeSpecifier.ACTION_COMPRESS Then
 
-            activeTabName = fMainForm.childForm.Name
+            activeFormName = fMainForm.childForm.Name
 
-            Select Case activeTabName
+            Select Case activeFormName
 
                 Case "ExplorerForm"
                     strHelpPage = "select_file_compression.html"
@@ -100,9 +100,9 @@ Module HelpDisplayer
                     strHelpPage = "walkthrough.html"
             End Select
         ElseIf UISettings.operationType = PdfGUIConstants.OperationTypeSpecifier.ACTION_DECOMPRESS Then
-            activeTabName = fMainForm.childForm.Name
+            activeFormName = fMainForm.childForm.Name
 
-            Select Case activeTabName
+            Select Case activeFormName
 
                 Case "ExplorerFormDT"
                     strHelpPage = "select_file_decompression.html"

@@ -174,8 +174,8 @@ Friend Class SecurityOptionsForm
         If SecurityOptions.outputFiles.revision = 2 Then
             ' In revision 2, flags And 1 is 0 or 1, which is used directly as the two-entry
             ' printing index. ApplyOptions ORs the index back in the same way.
-            cbPrinting.SelectedIndex = SecurityOptions.outputFiles.flags And 1
-            If SecurityOptions.outputFiles.flags And 4 Then
+            cbPrinting.SelectedIndex = SecurityOptions.outputFiles.flags And PdfGUIConstants.PdfSecurityFeature.ALLOW_PRINT
+            If SecurityOptions.outputFiles.flags And PdfGUIConstants.PdfSecurityFeature.COPY_EXTRACT Then
                 cbExtraction.SelectedIndex = 1
             Else
                 cbExtraction.SelectedIndex = 0
@@ -184,10 +184,10 @@ Friend Class SecurityOptionsForm
             ' Bits 8 and 2 together give full modification. Bit 8 alone gives index 1 with
             ' optFormsEtc_2, which is the only sub-option revision 2 can encode. Bit 2 without 8
             ' reads as index 0.
-            If (SecurityOptions.outputFiles.flags And 8) <> 0 And (SecurityOptions.outputFiles.flags And 2) <> 0 Then
+            If (SecurityOptions.outputFiles.flags And PdfGUIConstants.PdfSecurityFeature.ADD_MODIFY) <> 0 And (SecurityOptions.outputFiles.flags And PdfGUIConstants.PdfSecurityFeature.MODIFY_CONTENTS) <> 0 Then
                 cbModification.SelectedIndex = 2
             Else
-                If SecurityOptions.outputFiles.flags And 8 Then
+                If SecurityOptions.outputFiles.flags And PdfGUIConstants.PdfSecurityFeature.ADD_MODIFY Then
                     cbModification.SelectedIndex = 1
                     Me.optFormsEtc_2.Checked = True
                 Else
@@ -197,8 +197,8 @@ Friend Class SecurityOptionsForm
         Else
             ' Bit 1 is needed for any printing, and bit 128 adds the third entry. So 129 selects
             ' index 2, 1 selects index 1, and 128 alone selects index 0.
-            If SecurityOptions.outputFiles.flags And 1 Then
-                If SecurityOptions.outputFiles.flags And 128 Then
+            If SecurityOptions.outputFiles.flags And PdfGUIConstants.PdfSecurityFeature.ALLOW_PRINT Then
+                If SecurityOptions.outputFiles.flags And PdfGUIConstants.PdfSecurityFeature.PRINT_GOOD Then
                     cbPrinting.SelectedIndex = 2
                 Else
                     cbPrinting.SelectedIndex = 1
@@ -210,8 +210,8 @@ Friend Class SecurityOptionsForm
             ' Bit 32 is needed for any extraction, and bit 4 adds the third entry. So 36 selects
             ' index 2 and 32 selects index 1, while 4 alone selects index 0. Index 2 exists only
             ' in the three-entry list loaded for high encryption.
-            If SecurityOptions.outputFiles.flags And 32 Then
-                If SecurityOptions.outputFiles.flags And 4 Then
+            If SecurityOptions.outputFiles.flags And PdfGUIConstants.PdfSecurityFeature.EXTRACT Then
+                If SecurityOptions.outputFiles.flags And PdfGUIConstants.PdfSecurityFeature.COPY_EXTRACT Then
                     cbExtraction.SelectedIndex = 2
                 Else
                     cbExtraction.SelectedIndex = 1
@@ -222,15 +222,15 @@ Friend Class SecurityOptionsForm
 
             ' Full modification is written as 2, 8, 16 and 64 (2 with 8 marks it); forms and
             ' assembly sub-options as 16, 16 + 8, and 64 for document assembly.
-            If SecurityOptions.outputFiles.flags And (8 Or 16 Or 64) Then
-                If SecurityOptions.outputFiles.flags And 2 Then
+            If SecurityOptions.outputFiles.flags And (PdfGUIConstants.PdfSecurityFeature.ADD_MODIFY Or PdfGUIConstants.PdfSecurityFeature.FILL_FORMS Or PdfGUIConstants.PdfSecurityFeature.ASSEMBLE) Then
+                If SecurityOptions.outputFiles.flags And PdfGUIConstants.PdfSecurityFeature.MODIFY_CONTENTS Then
                     cbModification.SelectedIndex = 2
 
                     ' Make sure the forms etc option is checked
                     Me.optFormsEtc_2.Checked = True
 
                     ' Check for modify doc assembly option
-                    If SecurityOptions.outputFiles.flags And 64 Then
+                    If SecurityOptions.outputFiles.flags And PdfGUIConstants.PdfSecurityFeature.ASSEMBLE Then
                         chkDocAssembly.CheckState = Bool2Check(True)
                     Else
                         chkDocAssembly.CheckState = Bool2Check(False)
@@ -239,14 +239,14 @@ Friend Class SecurityOptionsForm
                     cbModification.SelectedIndex = 1
 
                     ' Check which sub-option of Forms, etc is selected
-                    If SecurityOptions.outputFiles.flags And 8 Then
+                    If SecurityOptions.outputFiles.flags And PdfGUIConstants.PdfSecurityFeature.ADD_MODIFY Then
                         Me.optFormsEtc_2.Checked = True
-                    ElseIf SecurityOptions.outputFiles.flags And 16 Then
+                    ElseIf SecurityOptions.outputFiles.flags And PdfGUIConstants.PdfSecurityFeature.FILL_FORMS Then
                         Me.optFormsEtc_1.Checked = True
                     Else
                         Me.optFormsEtc_0.Checked = True
                     End If
-                    chkDocAssembly.CheckState = Bool2Check(SecurityOptions.outputFiles.flags And 64)
+                    chkDocAssembly.CheckState = Bool2Check(SecurityOptions.outputFiles.flags And PdfGUIConstants.PdfSecurityFeature.ASSEMBLE)
                 End If
             Else
                 ' optFormsEtc_0 matches what cbModification_SelectedIndexChanged selects for index
@@ -765,50 +765,50 @@ Friend Class SecurityOptionsForm
                 ' The printing settings
                 SecurityOptions.outputFiles.flags = SecurityOptions.outputFiles.flags Or cbPrinting.SelectedIndex
                 ' The extraction settings
-                SecurityOptions.outputFiles.flags = SecurityOptions.outputFiles.flags Or 4 * cbExtraction.SelectedIndex
+                SecurityOptions.outputFiles.flags = SecurityOptions.outputFiles.flags Or PdfGUIConstants.PdfSecurityFeature.COPY_EXTRACT * cbExtraction.SelectedIndex
                 ' The content modification settings
                 If cbModification.SelectedIndex = 2 Then
-                    SecurityOptions.outputFiles.flags = SecurityOptions.outputFiles.flags Or 2
-                    SecurityOptions.outputFiles.flags = SecurityOptions.outputFiles.flags Or 8
+                    SecurityOptions.outputFiles.flags = SecurityOptions.outputFiles.flags Or PdfGUIConstants.PdfSecurityFeature.MODIFY_CONTENTS
+                    SecurityOptions.outputFiles.flags = SecurityOptions.outputFiles.flags Or PdfGUIConstants.PdfSecurityFeature.ADD_MODIFY
                 ElseIf cbModification.SelectedIndex = 1 And optFormsEtc_2.Checked Then
-                    SecurityOptions.outputFiles.flags = SecurityOptions.outputFiles.flags Or 8
+                    SecurityOptions.outputFiles.flags = SecurityOptions.outputFiles.flags Or PdfGUIConstants.PdfSecurityFeature.ADD_MODIFY
                 End If
             Else
                 ' The printing settings
                 If cbPrinting.SelectedIndex = 1 Then        ' Printing is allowed
                     ' Example for revision 3 with every top entry: 1 + 128 for printing, 32 + 4
                     ' for extraction, and 2 + 8 + 16 + 64 for modification, so flags = 255.
-                    SecurityOptions.outputFiles.flags = SecurityOptions.outputFiles.flags Or 1
+                    SecurityOptions.outputFiles.flags = SecurityOptions.outputFiles.flags Or PdfGUIConstants.PdfSecurityFeature.ALLOW_PRINT
                 ElseIf cbPrinting.SelectedIndex = 2 Then    ' High quality printing is allowed
-                    SecurityOptions.outputFiles.flags = SecurityOptions.outputFiles.flags Or 1
-                    SecurityOptions.outputFiles.flags = SecurityOptions.outputFiles.flags Or 128
+                    SecurityOptions.outputFiles.flags = SecurityOptions.outputFiles.flags Or PdfGUIConstants.PdfSecurityFeature.ALLOW_PRINT
+                    SecurityOptions.outputFiles.flags = SecurityOptions.outputFiles.flags Or PdfGUIConstants.PdfSecurityFeature.PRINT_GOOD
                 End If
 
                 ' The data extraction settings
                 If cbExtraction.SelectedIndex = 1 Then      ' Limited extraction
-                    SecurityOptions.outputFiles.flags = SecurityOptions.outputFiles.flags Or 32
-                ElseIf cbExtraction.SelectedIndex = 2 Then  ' Extraction for disabilities allowed
-                    SecurityOptions.outputFiles.flags = SecurityOptions.outputFiles.flags Or 32
-                    SecurityOptions.outputFiles.flags = SecurityOptions.outputFiles.flags Or 4
+                    SecurityOptions.outputFiles.flags = SecurityOptions.outputFiles.flags Or PdfGUIConstants.PdfSecurityFeature.EXTRACT
+                ElseIf cbExtraction.SelectedIndex = 2 Then  ' All copying and extraction allowed
+                    SecurityOptions.outputFiles.flags = SecurityOptions.outputFiles.flags Or PdfGUIConstants.PdfSecurityFeature.EXTRACT
+                    SecurityOptions.outputFiles.flags = SecurityOptions.outputFiles.flags Or PdfGUIConstants.PdfSecurityFeature.COPY_EXTRACT
                 End If
 
                 ' The content modification settings
                 If cbModification.SelectedIndex = 2 Then
-                    SecurityOptions.outputFiles.flags = SecurityOptions.outputFiles.flags Or 2
-                    SecurityOptions.outputFiles.flags = SecurityOptions.outputFiles.flags Or 8
-                    SecurityOptions.outputFiles.flags = SecurityOptions.outputFiles.flags Or 16
-                    SecurityOptions.outputFiles.flags = SecurityOptions.outputFiles.flags Or 64
+                    SecurityOptions.outputFiles.flags = SecurityOptions.outputFiles.flags Or PdfGUIConstants.PdfSecurityFeature.MODIFY_CONTENTS
+                    SecurityOptions.outputFiles.flags = SecurityOptions.outputFiles.flags Or PdfGUIConstants.PdfSecurityFeature.ADD_MODIFY
+                    SecurityOptions.outputFiles.flags = SecurityOptions.outputFiles.flags Or PdfGUIConstants.PdfSecurityFeature.FILL_FORMS
+                    SecurityOptions.outputFiles.flags = SecurityOptions.outputFiles.flags Or PdfGUIConstants.PdfSecurityFeature.ASSEMBLE
                 ElseIf cbModification.SelectedIndex = 1 Then
                     ' optFormsEtc_0 adds no bits. Document assembly (64) is added separately from
                     ' the checkbox.
                     If optFormsEtc_1.Checked Then
-                        SecurityOptions.outputFiles.flags = SecurityOptions.outputFiles.flags Or 16
+                        SecurityOptions.outputFiles.flags = SecurityOptions.outputFiles.flags Or PdfGUIConstants.PdfSecurityFeature.FILL_FORMS
                     ElseIf optFormsEtc_2.Checked Then
-                        SecurityOptions.outputFiles.flags = SecurityOptions.outputFiles.flags Or 16
-                        SecurityOptions.outputFiles.flags = SecurityOptions.outputFiles.flags Or 8
+                        SecurityOptions.outputFiles.flags = SecurityOptions.outputFiles.flags Or PdfGUIConstants.PdfSecurityFeature.FILL_FORMS
+                        SecurityOptions.outputFiles.flags = SecurityOptions.outputFiles.flags Or PdfGUIConstants.PdfSecurityFeature.ADD_MODIFY
                     End If
                     If chkDocAssembly.CheckState = System.Windows.Forms.CheckState.Checked Then
-                        SecurityOptions.outputFiles.flags = SecurityOptions.outputFiles.flags Or 64
+                        SecurityOptions.outputFiles.flags = SecurityOptions.outputFiles.flags Or PdfGUIConstants.PdfSecurityFeature.ASSEMBLE
                     End If
                 End If
 
