@@ -13,9 +13,8 @@ Partial Friend Class ImageProcForm
 		' into enable/disable logic.
 		If Not IsInitialized Then Exit Sub
 		
-		' CheckState 1 is Checked. While resampling is off, changing the method leaves the
-		' cutoff combo as it is.
-		If BitonalResampCheckBox.CheckState = 1 Then
+		' While resampling is off, changing the method leaves the cutoff combo as it is.
+		If BitonalResampCheckBox.CheckState = CheckState.Checked Then
 			' A cutoff only applies to resampling choice 0. Any other choice resets the cutoff
 			' to index 0 and locks it.
 			If BitonalResampCombo.SelectedIndex = 0 Then
@@ -32,72 +31,72 @@ Partial Friend Class ImageProcForm
 	Private Sub cbBitonalCrop_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cbBitonalCrop.SelectedIndexChanged
 		If Not IsInitialized Then Exit Sub
 		
-		Dim pageIndex As Short
+		Dim boundIndex As Short
 		
 		' Index 0 disables every margin field. 1 enables outer only, 2 enables outer, inner
 		' and pad, and 3 enables pad only. Fill colour is available only when pad is (2 and
 		' 3).
 		Select Case cbBitonalCrop.SelectedIndex
-			Case 0
+			Case PdfGUIConstants.CroppingType.CROPPING_NONE
 				lblBitonalDimensions.Enabled = False
 				lblBitonalOuter.Enabled = False
 				lblBitonalInner.Enabled = False
 				lblBitonalPad.Enabled = False
 				' Each margin array has four entries, indexes 0 to 3, one per bound label.
-				For pageIndex = 0 To 3
-					lblBitonalBound(pageIndex).Enabled = False
-					txtBitonalOuter(pageIndex).Enabled = False
+				For boundIndex = 0 To 3
+					lblBitonalBound(boundIndex).Enabled = False
+					txtBitonalOuter(boundIndex).Enabled = False
 					' BackColor is switched together with Enabled, Control for disabled and
 					' Window for enabled, so a locked box also looks greyed. Keep the pairs in
 					' step when editing.
-					txtBitonalOuter(pageIndex).BackColor = System.Drawing.SystemColors.Control
-					txtBitonalInner(pageIndex).Enabled = False
-					txtBitonalInner(pageIndex).BackColor = System.Drawing.SystemColors.Control
-					txtBitonalPad(pageIndex).Enabled = False
-					txtBitonalPad(pageIndex).BackColor = System.Drawing.SystemColors.Control
+					txtBitonalOuter(boundIndex).BackColor = System.Drawing.SystemColors.Control
+					txtBitonalInner(boundIndex).Enabled = False
+					txtBitonalInner(boundIndex).BackColor = System.Drawing.SystemColors.Control
+					txtBitonalPad(boundIndex).Enabled = False
+					txtBitonalPad(boundIndex).BackColor = System.Drawing.SystemColors.Control
 				Next 
 				lblBitonalCropFillColor.Enabled = False
 				cbBitonalCropFillColor.Enabled = False
 				' Index -1 leaves the fill colour with no selection while padding is off.
 				cbBitonalCropFillColor.SelectedIndex = -1
-			Case 1
+			Case PdfGUIConstants.CroppingType.CROPPING_FIXED
 				lblBitonalDimensions.Enabled = True
 				lblBitonalOuter.Enabled = True
 				lblBitonalInner.Enabled = False
 				lblBitonalPad.Enabled = False
-				For pageIndex = 0 To 3
-					lblBitonalBound(pageIndex).Enabled = True
-					txtBitonalOuter(pageIndex).Enabled = True
-					txtBitonalOuter(pageIndex).BackColor = System.Drawing.SystemColors.Window
-					txtBitonalInner(pageIndex).Enabled = False
-					txtBitonalInner(pageIndex).BackColor = System.Drawing.SystemColors.Control
-					txtBitonalPad(pageIndex).Enabled = False
-					txtBitonalPad(pageIndex).BackColor = System.Drawing.SystemColors.Control
+				For boundIndex = 0 To 3
+					lblBitonalBound(boundIndex).Enabled = True
+					txtBitonalOuter(boundIndex).Enabled = True
+					txtBitonalOuter(boundIndex).BackColor = System.Drawing.SystemColors.Window
+					txtBitonalInner(boundIndex).Enabled = False
+					txtBitonalInner(boundIndex).BackColor = System.Drawing.SystemColors.Control
+					txtBitonalPad(boundIndex).Enabled = False
+					txtBitonalPad(boundIndex).BackColor = System.Drawing.SystemColors.Control
 					' Only fields being enabled are checked. A non-numeric entry becomes
 					' "0.0", so every enabled margin holds a number. Disabled fields keep
 					' whatever text they had.
-					If Not IsNumeric(txtBitonalOuter(pageIndex).Text) Then txtBitonalOuter(pageIndex).Text = VB6.Format(0.0, "0.0")
+					If Not IsNumeric(txtBitonalOuter(boundIndex).Text) Then txtBitonalOuter(boundIndex).Text = VB6.Format(0.0, "0.0")
 				Next 
 
 				lblBitonalCropFillColor.Enabled = False
 				cbBitonalCropFillColor.Enabled = False
 				cbBitonalCropFillColor.SelectedIndex = -1
-			Case 2
+			Case PdfGUIConstants.CroppingType.CROPPING_CONSTRAINED
 				lblBitonalDimensions.Enabled = True
 				lblBitonalOuter.Enabled = True
 				lblBitonalInner.Enabled = True
 				lblBitonalPad.Enabled = True
-				For pageIndex = 0 To 3
-					lblBitonalBound(pageIndex).Enabled = True
-					txtBitonalOuter(pageIndex).Enabled = True
-					txtBitonalOuter(pageIndex).BackColor = System.Drawing.SystemColors.Window
-					txtBitonalInner(pageIndex).Enabled = True
-					txtBitonalInner(pageIndex).BackColor = System.Drawing.SystemColors.Window
-					txtBitonalPad(pageIndex).Enabled = True
-					txtBitonalPad(pageIndex).BackColor = System.Drawing.SystemColors.Window
-					If Not IsNumeric(txtBitonalOuter(pageIndex).Text) Then txtBitonalOuter(pageIndex).Text = VB6.Format(0.0, "0.0")
-					If Not IsNumeric(txtBitonalInner(pageIndex).Text) Then txtBitonalInner(pageIndex).Text = VB6.Format(0.0, "0.0")
-					If Not IsNumeric(txtBitonalPad(pageIndex).Text) Then txtBitonalPad(pageIndex).Text = VB6.Format(0.0, "0.0")
+				For boundIndex = 0 To 3
+					lblBitonalBound(boundIndex).Enabled = True
+					txtBitonalOuter(boundIndex).Enabled = True
+					txtBitonalOuter(boundIndex).BackColor = System.Drawing.SystemColors.Window
+					txtBitonalInner(boundIndex).Enabled = True
+					txtBitonalInner(boundIndex).BackColor = System.Drawing.SystemColors.Window
+					txtBitonalPad(boundIndex).Enabled = True
+					txtBitonalPad(boundIndex).BackColor = System.Drawing.SystemColors.Window
+					If Not IsNumeric(txtBitonalOuter(boundIndex).Text) Then txtBitonalOuter(boundIndex).Text = VB6.Format(0.0, "0.0")
+					If Not IsNumeric(txtBitonalInner(boundIndex).Text) Then txtBitonalInner(boundIndex).Text = VB6.Format(0.0, "0.0")
+					If Not IsNumeric(txtBitonalPad(boundIndex).Text) Then txtBitonalPad(boundIndex).Text = VB6.Format(0.0, "0.0")
 				Next 
 				lblBitonalCropFillColor.Enabled = True
 				cbBitonalCropFillColor.Enabled = True
@@ -105,20 +104,20 @@ Partial Friend Class ImageProcForm
 				' throws ArgumentOutOfRangeException if it is not -1 or a valid position in
 				' the list.
 				cbBitonalCropFillColor.SelectedIndex = CImageProcessingOptions.bitonalCropping.padFillColor
-			Case 3
+			Case PdfGUIConstants.CroppingType.CROPPING_AUTO
 				lblBitonalDimensions.Enabled = True
 				lblBitonalOuter.Enabled = False
 				lblBitonalInner.Enabled = False
 				lblBitonalPad.Enabled = True
-				For pageIndex = 0 To 3
-					lblBitonalBound(pageIndex).Enabled = True
-					txtBitonalOuter(pageIndex).Enabled = False
-					txtBitonalOuter(pageIndex).BackColor = System.Drawing.SystemColors.Control
-					txtBitonalInner(pageIndex).Enabled = False
-					txtBitonalInner(pageIndex).BackColor = System.Drawing.SystemColors.Control
-					txtBitonalPad(pageIndex).Enabled = True
-					txtBitonalPad(pageIndex).BackColor = System.Drawing.SystemColors.Window
-					If Not IsNumeric(txtBitonalPad(pageIndex).Text) Then txtBitonalPad(pageIndex).Text = VB6.Format(0.0, "0.0")
+				For boundIndex = 0 To 3
+					lblBitonalBound(boundIndex).Enabled = True
+					txtBitonalOuter(boundIndex).Enabled = False
+					txtBitonalOuter(boundIndex).BackColor = System.Drawing.SystemColors.Control
+					txtBitonalInner(boundIndex).Enabled = False
+					txtBitonalInner(boundIndex).BackColor = System.Drawing.SystemColors.Control
+					txtBitonalPad(boundIndex).Enabled = True
+					txtBitonalPad(boundIndex).BackColor = System.Drawing.SystemColors.Window
+					If Not IsNumeric(txtBitonalPad(boundIndex).Text) Then txtBitonalPad(boundIndex).Text = VB6.Format(0.0, "0.0")
 				Next 
 				lblBitonalCropFillColor.Enabled = True
 				cbBitonalCropFillColor.Enabled = True
@@ -131,56 +130,56 @@ Partial Friend Class ImageProcForm
 	Private Sub cbColorCrop_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cbColorCrop.SelectedIndexChanged
 		If Not IsInitialized Then Exit Sub
 		
-		Dim pageIndex As Short
+		Dim boundIndex As Short
 		
 		Select Case cbColorCrop.SelectedIndex
-			Case 0
+			Case PdfGUIConstants.CroppingType.CROPPING_NONE
 				lblColorDimensions.Enabled = False
 				lblColorOuter.Enabled = False
 				lblColorInner.Enabled = False
-				For pageIndex = 0 To 3
-					lblColorBound(pageIndex).Enabled = False
-					txtColorOuter(pageIndex).Enabled = False
-					txtColorOuter(pageIndex).BackColor = System.Drawing.SystemColors.Control
-					txtColorInner(pageIndex).Enabled = False
-					txtColorInner(pageIndex).BackColor = System.Drawing.SystemColors.Control
+				For boundIndex = 0 To 3
+					lblColorBound(boundIndex).Enabled = False
+					txtColorOuter(boundIndex).Enabled = False
+					txtColorOuter(boundIndex).BackColor = System.Drawing.SystemColors.Control
+					txtColorInner(boundIndex).Enabled = False
+					txtColorInner(boundIndex).BackColor = System.Drawing.SystemColors.Control
 				Next 
-			Case 1
+			Case PdfGUIConstants.CroppingType.CROPPING_FIXED
 				lblColorDimensions.Enabled = True
 				lblColorOuter.Enabled = True
 				lblColorInner.Enabled = False
-				For pageIndex = 0 To 3
-					lblColorBound(pageIndex).Enabled = True
-					txtColorOuter(pageIndex).Enabled = True
-					txtColorOuter(pageIndex).BackColor = System.Drawing.SystemColors.Window
-					txtColorInner(pageIndex).Enabled = False
-					txtColorInner(pageIndex).BackColor = System.Drawing.SystemColors.Control
-					If Not IsNumeric(txtColorOuter(pageIndex).Text) Then txtColorOuter(pageIndex).Text = VB6.Format(0.0, "0.0")
+				For boundIndex = 0 To 3
+					lblColorBound(boundIndex).Enabled = True
+					txtColorOuter(boundIndex).Enabled = True
+					txtColorOuter(boundIndex).BackColor = System.Drawing.SystemColors.Window
+					txtColorInner(boundIndex).Enabled = False
+					txtColorInner(boundIndex).BackColor = System.Drawing.SystemColors.Control
+					If Not IsNumeric(txtColorOuter(boundIndex).Text) Then txtColorOuter(boundIndex).Text = VB6.Format(0.0, "0.0")
 				Next 
-			Case 2
+			Case PdfGUIConstants.CroppingType.CROPPING_CONSTRAINED
 				lblColorDimensions.Enabled = True
 				lblColorOuter.Enabled = True
 				lblColorInner.Enabled = True
-				For pageIndex = 0 To 3
-					lblColorBound(pageIndex).Enabled = True
-					txtColorOuter(pageIndex).Enabled = True
-					txtColorOuter(pageIndex).BackColor = System.Drawing.SystemColors.Window
-					txtColorInner(pageIndex).Enabled = True
-					txtColorInner(pageIndex).BackColor = System.Drawing.SystemColors.Window
-					If Not IsNumeric(txtColorOuter(pageIndex).Text) Then txtColorOuter(pageIndex).Text = VB6.Format(0.0, "0.0")
-					If Not IsNumeric(txtColorInner(pageIndex).Text) Then txtColorInner(pageIndex).Text = VB6.Format(0.0, "0.0")
+				For boundIndex = 0 To 3
+					lblColorBound(boundIndex).Enabled = True
+					txtColorOuter(boundIndex).Enabled = True
+					txtColorOuter(boundIndex).BackColor = System.Drawing.SystemColors.Window
+					txtColorInner(boundIndex).Enabled = True
+					txtColorInner(boundIndex).BackColor = System.Drawing.SystemColors.Window
+					If Not IsNumeric(txtColorOuter(boundIndex).Text) Then txtColorOuter(boundIndex).Text = VB6.Format(0.0, "0.0")
+					If Not IsNumeric(txtColorInner(boundIndex).Text) Then txtColorInner(boundIndex).Text = VB6.Format(0.0, "0.0")
 				Next 
 			' Choice 3 locks the same fields as choice 0. Colour cropping has no pad fields.
-			Case 3
+			Case PdfGUIConstants.CroppingType.CROPPING_AUTO
 				lblColorDimensions.Enabled = False
 				lblColorOuter.Enabled = False
 				lblColorInner.Enabled = False
-				For pageIndex = 0 To 3
-					lblColorBound(pageIndex).Enabled = False
-					txtColorOuter(pageIndex).Enabled = False
-					txtColorOuter(pageIndex).BackColor = System.Drawing.SystemColors.Control
-					txtColorInner(pageIndex).Enabled = False
-					txtColorInner(pageIndex).BackColor = System.Drawing.SystemColors.Control
+				For boundIndex = 0 To 3
+					lblColorBound(boundIndex).Enabled = False
+					txtColorOuter(boundIndex).Enabled = False
+					txtColorOuter(boundIndex).BackColor = System.Drawing.SystemColors.Control
+					txtColorInner(boundIndex).Enabled = False
+					txtColorInner(boundIndex).BackColor = System.Drawing.SystemColors.Control
 				Next 
 		End Select
 	End Sub
@@ -205,56 +204,56 @@ Partial Friend Class ImageProcForm
 	Private Sub cbGreyCrop_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cbGreyCrop.SelectedIndexChanged
 		If Not IsInitialized Then Exit Sub
 		
-		Dim pageIndex As Short
+		Dim boundIndex As Short
 		
 		Select Case cbGreyCrop.SelectedIndex
-			Case 0
+			Case PdfGUIConstants.CroppingType.CROPPING_NONE
 				lblGreyDimensions.Enabled = False
 				lblGreyOuter.Enabled = False
 				lblGreyInner.Enabled = False
-				For pageIndex = 0 To 3
-					lblGreyBound(pageIndex).Enabled = False
-					txtGreyOuter(pageIndex).Enabled = False
-					txtGreyOuter(pageIndex).BackColor = System.Drawing.SystemColors.Control
-					txtGreyInner(pageIndex).Enabled = False
-					txtGreyInner(pageIndex).BackColor = System.Drawing.SystemColors.Control
+				For boundIndex = 0 To 3
+					lblGreyBound(boundIndex).Enabled = False
+					txtGreyOuter(boundIndex).Enabled = False
+					txtGreyOuter(boundIndex).BackColor = System.Drawing.SystemColors.Control
+					txtGreyInner(boundIndex).Enabled = False
+					txtGreyInner(boundIndex).BackColor = System.Drawing.SystemColors.Control
 				Next 
-			Case 1
+			Case PdfGUIConstants.CroppingType.CROPPING_FIXED
 				lblGreyDimensions.Enabled = True
 				lblGreyOuter.Enabled = True
 				lblGreyInner.Enabled = False
-				For pageIndex = 0 To 3
-					lblGreyBound(pageIndex).Enabled = True
-					txtGreyOuter(pageIndex).Enabled = True
-					txtGreyOuter(pageIndex).BackColor = System.Drawing.SystemColors.Window
-					txtGreyInner(pageIndex).Enabled = False
-					txtGreyInner(pageIndex).BackColor = System.Drawing.SystemColors.Control
-					If Not IsNumeric(txtGreyOuter(pageIndex).Text) Then txtGreyOuter(pageIndex).Text = VB6.Format(0.0, "0.0")
+				For boundIndex = 0 To 3
+					lblGreyBound(boundIndex).Enabled = True
+					txtGreyOuter(boundIndex).Enabled = True
+					txtGreyOuter(boundIndex).BackColor = System.Drawing.SystemColors.Window
+					txtGreyInner(boundIndex).Enabled = False
+					txtGreyInner(boundIndex).BackColor = System.Drawing.SystemColors.Control
+					If Not IsNumeric(txtGreyOuter(boundIndex).Text) Then txtGreyOuter(boundIndex).Text = VB6.Format(0.0, "0.0")
 				Next 
-			Case 2
+			Case PdfGUIConstants.CroppingType.CROPPING_CONSTRAINED
 				lblGreyDimensions.Enabled = True
 				lblGreyOuter.Enabled = True
 				lblGreyInner.Enabled = True
-				For pageIndex = 0 To 3
-					lblGreyBound(pageIndex).Enabled = True
-					txtGreyOuter(pageIndex).Enabled = True
-					txtGreyOuter(pageIndex).BackColor = System.Drawing.SystemColors.Window
-					txtGreyInner(pageIndex).Enabled = True
-					txtGreyInner(pageIndex).BackColor = System.Drawing.SystemColors.Window
-					If Not IsNumeric(txtGreyOuter(pageIndex).Text) Then txtGreyOuter(pageIndex).Text = VB6.Format(0.0, "0.0")
-					If Not IsNumeric(txtGreyInner(pageIndex).Text) Then txtGreyInner(pageIndex).Text = VB6.Format(0.0, "0.0")
+				For boundIndex = 0 To 3
+					lblGreyBound(boundIndex).Enabled = True
+					txtGreyOuter(boundIndex).Enabled = True
+					txtGreyOuter(boundIndex).BackColor = System.Drawing.SystemColors.Window
+					txtGreyInner(boundIndex).Enabled = True
+					txtGreyInner(boundIndex).BackColor = System.Drawing.SystemColors.Window
+					If Not IsNumeric(txtGreyOuter(boundIndex).Text) Then txtGreyOuter(boundIndex).Text = VB6.Format(0.0, "0.0")
+					If Not IsNumeric(txtGreyInner(boundIndex).Text) Then txtGreyInner(boundIndex).Text = VB6.Format(0.0, "0.0")
 				Next 
 			' Choice 3 locks the same fields as choice 0. Grey cropping has no pad fields.
-			Case 3
+			Case PdfGUIConstants.CroppingType.CROPPING_AUTO
 				lblGreyDimensions.Enabled = False
 				lblGreyOuter.Enabled = False
 				lblGreyInner.Enabled = False
-				For pageIndex = 0 To 3
-					lblGreyBound(pageIndex).Enabled = False
-					txtGreyOuter(pageIndex).Enabled = False
-					txtGreyOuter(pageIndex).BackColor = System.Drawing.SystemColors.Control
-					txtGreyInner(pageIndex).Enabled = False
-					txtGreyInner(pageIndex).BackColor = System.Drawing.SystemColors.Control
+				For boundIndex = 0 To 3
+					lblGreyBound(boundIndex).Enabled = False
+					txtGreyOuter(boundIndex).Enabled = False
+					txtGreyOuter(boundIndex).BackColor = System.Drawing.SystemColors.Control
+					txtGreyInner(boundIndex).Enabled = False
+					txtGreyInner(boundIndex).BackColor = System.Drawing.SystemColors.Control
 				Next 
 		End Select
 	End Sub
@@ -264,7 +263,7 @@ Partial Friend Class ImageProcForm
 		If Not IsInitialized Then Exit Sub
 		
 		'called when checkbox is checked or unchecked
-		If ColorResampCheckBox.CheckState = 1 Then
+		If ColorResampCheckBox.CheckState = CheckState.Checked Then
 			' Turning resampling on re-enables the cutoff only for choice 0. It does not reset
 			' the cutoff for other choices; that reset happens only when the resampling choice
 			' itself changes.
@@ -290,7 +289,7 @@ Partial Friend Class ImageProcForm
 		If Not IsInitialized Then Exit Sub
 		
 		'called when combobox selection changes
-		If ColorResampCheckBox.CheckState = 1 Then
+		If ColorResampCheckBox.CheckState = CheckState.Checked Then
 			If ColorResampCombo.SelectedIndex = 0 Then
 				ColorCutoffCombo.Enabled = True
 			Else
@@ -311,7 +310,7 @@ Partial Friend Class ImageProcForm
 			DpiCombo.Items.Add(CStr(i))
 		Next 
 		
-		'Trigger initialization within control array callbacks.
+		'Set the remap defaults without running their handlers.
 		cbGreyRemapType.Tag = "Nocallback"
 		' The Tag reads "Nocallback" only for the duration of this one assignment and is
 		' cleared straight after, so code that checks it can tell this start-up selection from
@@ -346,7 +345,7 @@ Partial Friend Class ImageProcForm
 		If Not IsInitialized Then Exit Sub
 		
 		'called when checkbox is checked or unchecked
-		If GreyResampCheckBox.CheckState = 1 Then
+		If GreyResampCheckBox.CheckState = CheckState.Checked Then
 			If GreyResampCombo.SelectedIndex = 0 Then
 				GreyCutoffCombo.Enabled = True
 			End If
@@ -367,7 +366,7 @@ Partial Friend Class ImageProcForm
 	Private Sub GreyResampCombo_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles GreyResampCombo.SelectedIndexChanged
 		If Not IsInitialized Then Exit Sub
 		
-		If GreyResampCheckBox.CheckState = 1 Then
+		If GreyResampCheckBox.CheckState = CheckState.Checked Then
 			If GreyResampCombo.SelectedIndex = 0 Then
 				GreyCutoffCombo.Enabled = True
 			Else
@@ -382,9 +381,7 @@ Partial Friend Class ImageProcForm
 	''' Validating handlers instead.
 	''' </summary>
 	Public Overrides Function CheckForm() As Boolean
-           Dim result As Boolean = True
-
-           Return result
+           Return True
 
        End Function
 	
@@ -555,7 +552,7 @@ Partial Friend Class ImageProcForm
 
                ' A stored dpi of -1 or 0 both show 300. Any other value is shown as stored.
                ' Assigning the number 300 to Text relies on Option Strict Off conversion.
-               If CImageProcessingOptions.pdfRasterization.dpi = -1 Then
+               If CImageProcessingOptions.pdfRasterization.dpi = PdfGUIConstants.PDF_AUTO_DPI Then
                    DpiCombo.Text = 300
                ElseIf CImageProcessingOptions.pdfRasterization.dpi = 0 Then
                    DpiCombo.Text = "300"
@@ -681,8 +678,8 @@ Partial Friend Class ImageProcForm
        'UPGRADE_WARNING: Event optInversionPageRange.CheckedChanged may fire when form is initialized. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="88B12AE1-6DE0-48A0-86F1-60C0686C026A"'
        Private Sub optInversionPageRange_0_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles optInversionPageRange_0.CheckedChanged
 
-           ' Unlike the other handlers this has no IsInitialized guard, so it also runs while the
-           ' form is being set up.
+           ' Like the page-range and option handlers in ImageProcForm.PageRangesAndKeys.vb, this
+           ' has no IsInitialized guard, so it also runs while the form is being set up.
            If sender.Checked Then
 
                txtInversionStartPage.Enabled = False

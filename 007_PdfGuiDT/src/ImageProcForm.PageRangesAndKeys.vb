@@ -45,7 +45,7 @@ Partial Friend Class ImageProcForm
     ''' </summary>
     Private Sub cbInvertOption_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cbInvertOption.SelectedIndexChanged
 
-        If (cbInvertOption.SelectedIndex = 0) Then
+        If (cbInvertOption.SelectedIndex = PdfGUIConstants.InversionTypeSpecifier.INVERT_OPTION_NONE) Then
             frInversionPageRange.Enabled = False
             optInversionPageRange_0.Enabled = False
             optInversionPageRange_1.Enabled = False
@@ -76,7 +76,7 @@ Partial Friend Class ImageProcForm
     ''' </summary>
     Private Sub cbRotateOption_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cbRotateOption.SelectedIndexChanged
 
-        If (cbRotateOption.SelectedIndex = 0) Then
+        If (cbRotateOption.SelectedIndex = PdfGUIConstants.RotationTypeSpecifier.ROTATE_OPTION_NONE) Then
             ' Each child is disabled as well as its frame, so its own Enabled flag is already off
             ' when the frame is enabled again below.
             frInterpolationMethods.Enabled = False
@@ -93,7 +93,7 @@ Partial Friend Class ImageProcForm
         Else
             ' Only index 4 enables the explicit rotation angle. Other non-zero choices leave the
             ' angle disabled but keep deskew available.
-            If (cbRotateOption.SelectedIndex = 4) Then
+            If (cbRotateOption.SelectedIndex = PdfGUIConstants.RotationTypeSpecifier.ROTATE_OPTION_MANUAL) Then
                 lblRotationAngle.Enabled = True
                 cbRotationAngle.Enabled = True
             Else
@@ -427,7 +427,7 @@ Partial Friend Class ImageProcForm
         ' change from running this logic again, bouncing back, or showing a second notice.
         If (cbGreyRemapType.Tag = "Nocallback") Then Exit Sub
         ' Index 2 is the only remap choice that makes the threshold spinner usable.
-        If (cbGreyRemapType.SelectedIndex = 2) Then
+        If (cbGreyRemapType.SelectedIndex = PdfGUIConstants.ColorspaceRemappingType.REMAP_BITONAL_MANUAL_THRESHOLD) Then
             GreyscaleThresholdLabel.Enabled = True
             udGreyscaleThreshold.Enabled = True
         Else
@@ -435,7 +435,7 @@ Partial Friend Class ImageProcForm
             udGreyscaleThreshold.Enabled = False
         End If
         'when user selects 'Auto Threshold (MRC)' we have to check and possibly change a lot of things:
-        If (cbGreyRemapType.SelectedIndex = 1) Then
+        If (cbGreyRemapType.SelectedIndex = PdfGUIConstants.ColorspaceRemappingType.REMAP_BITONAL_AUTO_THRESHOLD) Then
             ' The tag must be set before the index changes, because the assignment raises the
             ' colour handler straight away. It is cleared afterwards so that later user changes
             ' are handled normally.
@@ -467,12 +467,12 @@ Partial Friend Class ImageProcForm
                     f.ShowDialog()
                 End If
             End If
-        ElseIf (cbColorRemapType.SelectedIndex = 1) Then
+        ElseIf (cbColorRemapType.SelectedIndex = PdfGUIConstants.ColorspaceRemappingType.REMAP_BITONAL_AUTO_THRESHOLD) Then
             cbColorRemapType.Tag = "Nocallback"
             cbColorRemapType.SelectedIndex = cbGreyRemapType.SelectedIndex
             ' Enabling follows the copied index, so moving to index 2 unlocks the colour spinner
             ' as well.
-            If (cbColorRemapType.SelectedIndex = 2) Then
+            If (cbColorRemapType.SelectedIndex = PdfGUIConstants.ColorspaceRemappingType.REMAP_BITONAL_MANUAL_THRESHOLD) Then
                 ColorThresholdLabel.Enabled = True
                 udColorThreshold.Enabled = True
             Else
@@ -497,7 +497,7 @@ Partial Friend Class ImageProcForm
         ' The early exit stops the greyscale handler's change to this combo from re-entering this
         ' logic or repeating a notice.
         If (cbColorRemapType.Tag = "Nocallback") Then Exit Sub
-        If (cbColorRemapType.SelectedIndex = 2) Then
+        If (cbColorRemapType.SelectedIndex = PdfGUIConstants.ColorspaceRemappingType.REMAP_BITONAL_MANUAL_THRESHOLD) Then
             ColorThresholdLabel.Enabled = True
             udColorThreshold.Enabled = True
         Else
@@ -506,7 +506,7 @@ Partial Friend Class ImageProcForm
         End If
 
         'when user selects 'Auto Threshold (MRC)' we have to check and possibly change a lot of things:
-        If (cbColorRemapType.SelectedIndex = 1) Then
+        If (cbColorRemapType.SelectedIndex = PdfGUIConstants.ColorspaceRemappingType.REMAP_BITONAL_AUTO_THRESHOLD) Then
             ' The tag is set before the assignment because it raises the greyscale handler at
             ' once. It is cleared straight after.
             cbGreyRemapType.Tag = "Nocallback"
@@ -532,10 +532,10 @@ Partial Friend Class ImageProcForm
                     f.ShowDialog()
                 End If
             End If
-        ElseIf (cbGreyRemapType.SelectedIndex = 1) Then
+        ElseIf (cbGreyRemapType.SelectedIndex = PdfGUIConstants.ColorspaceRemappingType.REMAP_BITONAL_AUTO_THRESHOLD) Then
             cbGreyRemapType.Tag = "Nocallback"
             cbGreyRemapType.SelectedIndex = cbColorRemapType.SelectedIndex
-            If (cbGreyRemapType.SelectedIndex = 2) Then
+            If (cbGreyRemapType.SelectedIndex = PdfGUIConstants.ColorspaceRemappingType.REMAP_BITONAL_MANUAL_THRESHOLD) Then
                 GreyscaleThresholdLabel.Enabled = True
                 udGreyscaleThreshold.Enabled = True
             Else

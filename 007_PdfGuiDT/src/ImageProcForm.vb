@@ -101,9 +101,9 @@ Partial Friend Class ImageProcForm
 			cbColorRemapType.Tag = "Nocallback"
 			cbColorRemapType.SelectedIndex = .colorRemapping
 			cbColorRemapType.Tag = ""
-			GreyscaleThresholdLabel.Enabled = (cbGreyRemapType.SelectedIndex = 2)
+			GreyscaleThresholdLabel.Enabled = (cbGreyRemapType.SelectedIndex = PdfGUIConstants.ColorspaceRemappingType.REMAP_BITONAL_MANUAL_THRESHOLD)
 			udGreyscaleThreshold.Enabled = GreyscaleThresholdLabel.Enabled
-			ColorThresholdLabel.Enabled = (cbColorRemapType.SelectedIndex = 2)
+			ColorThresholdLabel.Enabled = (cbColorRemapType.SelectedIndex = PdfGUIConstants.ColorspaceRemappingType.REMAP_BITONAL_MANUAL_THRESHOLD)
 			udColorThreshold.Enabled = ColorThresholdLabel.Enabled
 			udGreyscaleThreshold.Value = .greyThreshold
 			udColorThreshold.Value = .colorThreshold
@@ -116,7 +116,7 @@ Partial Friend Class ImageProcForm
 			Else
 				optDontRasterize.Checked = True
 			End If
-			If .pdfRasterization.dpi = -1 Then
+			If .pdfRasterization.dpi = PdfGUIConstants.PDF_AUTO_DPI Then
 				ResolutionOption_0.Checked = True
 			Else
 				ResolutionOption_1.Checked = True
@@ -207,7 +207,7 @@ Partial Friend Class ImageProcForm
 			.pdfRasterization.rasterize = optRasterizeAll.Checked
 			OCROptions.rasterize = optRasterizeOCROnly.Checked
 			If ResolutionOption_0.Checked Then
-				.pdfRasterization.dpi = -1
+				.pdfRasterization.dpi = PdfGUIConstants.PDF_AUTO_DPI
 			Else
 				.pdfRasterization.dpi = CShort(Val(DpiCombo.Text))
 			End If
@@ -305,7 +305,7 @@ Partial Friend Class ImageProcForm
 	Private Sub BitonalResampCheckBox_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BitonalResampCheckBox.CheckStateChanged
 		If Not IsInitialized Then Exit Sub
 
-		If BitonalResampCheckBox.CheckState = 1 Then
+		If BitonalResampCheckBox.CheckState = CheckState.Checked Then
 			If BitonalResampCombo.SelectedIndex = 0 Then
 				BitonalCutoffCombo.Enabled = True
 			End If

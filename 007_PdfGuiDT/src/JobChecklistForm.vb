@@ -39,9 +39,7 @@ Partial Friend Class JobChecklistForm
     ''' </summary>
     Public Overrides Function CheckForm() As Boolean
 
-        Dim rtn_val As Boolean = True
-
-        Return rtn_val
+        Return True
 
     End Function
 

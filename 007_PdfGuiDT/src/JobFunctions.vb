@@ -11,7 +11,7 @@ Imports SolneLin
 Module JobFunctions
 
     ''' <summary>
-    ''' 005's default compression flags, each from its setting (a setting still zero keeps 005's
+    ''' pdfcrc's default compression flags, each from its setting (a setting still zero keeps pdfcrc's
     ''' value), then the custom flags.
     ''' </summary>
     Public Function GetCompressionOptionString() As String
@@ -52,7 +52,7 @@ Module JobFunctions
         Return " -rs" & kind & "dwndpi " & IIf(item.value > 0, item.value, 300) & " -rs" & kind & "interp " & interp
     End Function
 
-    ''' <summary>005 decompresses with default options, so only the custom flags are passed.</summary>
+    ''' <summary>pdfcrc decompresses with default options, so only the custom flags are passed.</summary>
     Public Function GetDecompressionOptionString() As String
         Return Trim(BatchDecompressionSettings.customFlags)
     End Function
@@ -116,7 +116,7 @@ Module JobFunctions
         End If
 
         compressor.Open(outputName, tCompOptions)
-        If compressor.GetLastError() <> 0 Then Return compressor.GetErrorString(compressor.GetLastError())
+        If compressor.GetLastError() <> PdfGUIConstants.APIErr.NO_ERROR Then Return compressor.GetErrorString(compressor.GetLastError())
 
         iNumPages = compressor.NumInputPages(strInputFilename)
 
@@ -125,14 +125,14 @@ Module JobFunctions
         SetProgressBarMax(CUInt(Math.Max(iNumPages, 1)))
 
         compressor.AddFile(strInputFilename, tCompOptions)
-        If compressor.GetLastError() <> 0 Then
+        If compressor.GetLastError() <> PdfGUIConstants.APIErr.NO_ERROR Then
             sError = compressor.GetErrorString(compressor.GetLastError())
             compressor.Close()
             Return sError
         End If
 
         compressor.Close()
-        If compressor.GetLastError() <> ERROR_NONE Then Return compressor.GetErrorString(compressor.GetLastError())
+        If compressor.GetLastError() <> PdfGUIConstants.APIErr.NO_ERROR Then Return compressor.GetErrorString(compressor.GetLastError())
 
         ' pdfcrc compresses with the options last used here
         If LCase(Path.GetExtension(strInputFilename)) = ".pdf" Then
@@ -167,17 +167,17 @@ Module JobFunctions
     Private Function DecompressOne(ByVal strInputFilename As String, ByVal outputName As String, ByVal strExtension As String) As String
         Dim iNumPages As Integer
         Dim sError As String
-        Dim tCompOptions As String = GetDecompressionOptionString()
+        Dim decompOptions As String = GetDecompressionOptionString()
 
         Dim decompressor As APICVistaPDFReaderNET = CreateAPIReaderObject()
         If decompressor Is Nothing Then
             Return "Could not initialize compression engine"
-        ElseIf decompressor.GetLastError() <> ERROR_NONE Then
+        ElseIf decompressor.GetLastError() <> PdfGUIConstants.APIErr.NO_ERROR Then
             Return decompressor.GetErrorString(decompressor.GetLastError())
         End If
 
-        decompressor.Open(strInputFilename, tCompOptions)
-        If decompressor.GetLastError() <> ERROR_NONE Then Return decompressor.GetErrorString(decompressor.GetLastError())
+        decompressor.Open(strInputFilename, decompOptions)
+        If decompressor.GetLastError() <> PdfGUIConstants.APIErr.NO_ERROR Then Return decompressor.GetErrorString(decompressor.GetLastError())
 
         iNumPages = decompressor.NumPages()
 
@@ -190,8 +190,8 @@ Module JobFunctions
             For i As Integer = 1 To iNumPages
                 SetStatusText(String.Format("Page {0} of {1}", i, iNumPages), False)
                 decompressor.GoToPage(i)
-                decompressor.SavePageToFile(pageBase & "_" & i & "." & strExtension, tCompOptions)
-                If decompressor.GetLastError() <> ERROR_NONE Then
+                decompressor.SavePageToFile(pageBase & "_" & i & "." & strExtension, decompOptions)
+                If decompressor.GetLastError() <> PdfGUIConstants.APIErr.NO_ERROR Then
                     sError = decompressor.GetErrorString(decompressor.GetLastError())
                     decompressor.Close()
                     Return sError
@@ -199,9 +199,9 @@ Module JobFunctions
                 IncrementProgressBar(1)
             Next
         Else
-            decompressor.SaveToFile(outputName, tCompOptions)
+            decompressor.SaveToFile(outputName, decompOptions)
             ' A one-page format gets only the first page of a longer PDF: a warning, not an error.
-            If decompressor.GetLastError() <> ERROR_NONE And Not _
+            If decompressor.GetLastError() <> PdfGUIConstants.APIErr.NO_ERROR And Not _
                (decompressor.GetLastError() = 4 And iNumPages > 1 And Not (strExtension = "pdf" Or strExtension = "tif")) Then
                 sError = decompressor.GetErrorString(decompressor.GetLastError())
                 decompressor.Close()
@@ -213,7 +213,7 @@ Module JobFunctions
 
         ' pdfcrc decompresses to the format and with the options last used here
         SetKeyValue(HKEY_LOCAL_MACHINE, szMainRegKey, "LastDecompFormat", strExtension, REG_SZ)
-        SetKeyValue(HKEY_LOCAL_MACHINE, szMainRegKey, "LastDecompOptions", tCompOptions, REG_SZ)
+        SetKeyValue(HKEY_LOCAL_MACHINE, szMainRegKey, "LastDecompOptions", decompOptions, REG_SZ)
 
         FillProgressBar()
         Return ""

@@ -231,7 +231,7 @@ Friend Class OCRForm
         If Not IsInitialized Then Exit Sub
         ' Line length applies only to text grouping index 1. It is reloaded from the saved value,
         ' which drops any unsaved edit, and is editable only when OCR is included.
-        If Me.cbTextFormat.SelectedIndex = 1 Then
+        If Me.cbTextFormat.SelectedIndex = PdfGUIConstants.OcrFormatSpecifier.OCR_FORMAT_LINES Then
             Me.udLineLength.Value = OCROptions.wordsPerLine
             If Me.chkIncludeOCR.CheckState = CheckState.Checked Then
                 Me.lblLineLength.Enabled = True
@@ -307,7 +307,6 @@ Friend Class OCRForm
     Private Sub optLangDict_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles optLangDict.CheckedChanged
         If Not IsInitialized Then Exit Sub
         If CBool(eventSender.Checked) Then
-            Dim Index As Short = optLangDict.GetIndex(eventSender)
             ' Option 0 selects a built-in language, and option 1 selects a dictionary file.
             If optLangDict(0).Checked Then
                 Me.cbLanguage.Enabled = True
@@ -334,7 +333,7 @@ Friend Class OCRForm
         ' The path is trimmed first so stray spaces do not fail the existence check. A missing
         ' file blocks saving only while the checkbox is enabled; otherwise the setting is silently
         ' cleared.
-        If CBool(Me.chkUseCustomDict.Checked) And Not FileIO.FileSystem.FileExists(Me.txtLangDictFile.Text) Then
+        If Me.chkUseCustomDict.Checked And Not FileIO.FileSystem.FileExists(Me.txtLangDictFile.Text) Then
             If Me.chkUseCustomDict.Enabled Then
                 MsgBox(My.Resources.S_LANGUAGE_DICTIONARY_NONEXISTENT, CType(MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, MsgBoxStyle), My.Resources.S_INPUT_ERROR)
                 Me.txtLangDictFile.Focus()
@@ -519,7 +518,7 @@ Friend Class OCRForm
                 Me.frTextFormat.Enabled = True
                 Me.lblTextFormat.Enabled = True
                 Me.cbTextFormat.Enabled = True
-                If Me.cbTextFormat.SelectedIndex = 1 Then
+                If Me.cbTextFormat.SelectedIndex = PdfGUIConstants.OcrFormatSpecifier.OCR_FORMAT_LINES Then
                     Me.lblLineLength.Enabled = True
                     Me.udLineLength.Enabled = True
                 End If

@@ -9,13 +9,13 @@ Public Class OCRLanguagesForm
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         Dim lvi As ListViewItem
         'First, make sure that at least one langauge has been selected
-        Dim anySelected As Integer = 0
+        Dim checkedCount As Integer = 0
         For Each lvi In Me.lstLanguages.Items
-            If lvi.Checked = True Then anySelected += 1
+            If lvi.Checked = True Then checkedCount += 1
         Next
         ' The count is finished before any setting changes, so an empty choice leaves the
         ' recognition settings untouched and keeps the dialog open.
-        If anySelected = 0 Then
+        If checkedCount = 0 Then
             MsgBox(My.Resources.S_MUST_SELECT_A_LANGUAGE, MsgBoxStyle.Exclamation, My.Resources.S_INVALID_OPTIONS)
             Exit Sub
         End If

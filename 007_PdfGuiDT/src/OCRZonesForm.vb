@@ -90,18 +90,15 @@ Partial Friend Class OCRZonesForm
 
     Private Sub btnOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnOK.Click
         Dim curZone As clsCVOcrZone
-        Dim Index As Object
 
         ' Only the displayed zone is written back here. The others were stored when the user moved
         ' away from them.
         If OCROptions.zones.zoneList.Count > 0 Then
 
-            Index = Me.txtIndex.Text
-
             '*** get the zone
-            curZone = CType(OCROptions.zones.zoneList.Item(CShort(Index)), clsCVOcrZone)
+            curZone = CType(OCROptions.zones.zoneList.Item(CShort(Me.txtIndex.Text)), clsCVOcrZone)
 
-            ' Bounds must be whole numbers from -32768 to 32767, or CShort throws.
+            ' Bounds must be numeric text within Short range, or CShort throws.
             curZone.leftBound = CShort(Me.txtLeft.Text)
             curZone.rightBound = CShort(Me.txtRight.Text)
             curZone.topBound = CShort(Me.txtTop.Text)
@@ -157,7 +154,7 @@ Partial Friend Class OCRZonesForm
             txtRight.Text = ""
             txtTop.Text = ""
             txtBottom.Text = ""
-            Me.cbZoneType.SelectedIndex = 0
+            Me.cbZoneType.SelectedIndex = PdfGUIConstants.OCRZoneTypeSpecifier.ZONETYPE_OCR
 
         Else
             ' Steps back one so the index stays within the shorter list. With 3 zones, removing
@@ -207,7 +204,7 @@ Partial Friend Class OCRZonesForm
             Next index
 
             '*** we are focused on the first zone
-            txtIndex.Text = CStr(1)
+            txtIndex.Text = "1"
 
             '*** scroll bar
             IndexScrollBar.Enabled = True
@@ -235,7 +232,7 @@ Partial Friend Class OCRZonesForm
             Me.IndexScrollBar.Value = 0
 
             '*** Set default zone type
-            cbZoneType.SelectedIndex = 0
+            cbZoneType.SelectedIndex = PdfGUIConstants.OCRZoneTypeSpecifier.ZONETYPE_OCR
 
         End If
 

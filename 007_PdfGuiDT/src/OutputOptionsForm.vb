@@ -132,9 +132,7 @@ Friend Class OutputOptionsForm
 
 
     Public Overrides Function CheckForm() As Boolean
-        Dim result As Boolean = True
-
-        Return result
+        Return True
     End Function
 
     Private Sub cbPageSize_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbPageSize.SelectedIndexChanged

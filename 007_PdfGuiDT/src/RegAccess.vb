@@ -53,7 +53,7 @@ Module RegAccess
         Dim sRetVal As String = ""
 
         ' The version test compares strings character by character. And/Or do not short-circuit,
-        ' so IsUACBasedOS is always called.
+        ' so the currver tests run even when IsUACBasedOS is False.
         If IsUACBasedOS() And (currver = "" Or currver >= "4.1") Then
             'if on Vista or Windows 7, read the text from a file stored in appdata
             'in all versions 4.1 and up
@@ -90,9 +90,9 @@ Module RegAccess
     ' Writes a single registry value
     '                                
     ' Parameters in:
-    '   lhMainKey: HKEY_xyz constants
+    '   lhKey: HKEY_xyz constants
     '   sSubkeyName: full registry path under main key 
-    '   sValueName: name of value to be read
+    '   sValueName: name of value to be written
     '   vValueSetting: new value for variable
     '   lValueType: one of REG_xyz value type constants
     ' Parameters out:

@@ -204,10 +204,9 @@ Partial Module SettingsParserModule
     End Function
 
     Public Sub SaveGUIOptions(ByRef fname As String)
-        On Error GoTo Err_SaveJobProperties
+        On Error GoTo Err_SaveGUIOptions
         Dim fout As System.IO.StreamWriter
         Dim cur_node As TreeNode
-        Dim cur_val As String
         Dim tvTemp As TreeNodeCollection
         Dim blnWriteSuccess As Boolean
         Dim tmpStr As String
@@ -300,12 +299,12 @@ Partial Module SettingsParserModule
         fout.Close()
 
         If Not blnWriteSuccess Then
-            GoTo Err_SaveJobProperties
+            GoTo Err_SaveGUIOptions
         End If
 
         Exit Sub
 
-Err_SaveJobProperties:
+Err_SaveGUIOptions:
         ' the file is released and the user told that the settings were not saved
         If Not fout Is Nothing Then fout.Close()
         MsgBox(My.Resources.S_ERROR_WRITING_CONFIG_FILE, MsgBoxStyle.Exclamation, My.Resources.S_ERROR)
@@ -314,12 +313,11 @@ Err_SaveJobProperties:
 
     Public Sub LoadGUIOptions(ByRef fname As String)
 
-        On Error GoTo Err_LoadJobProperties
+        On Error GoTo Err_LoadGUIOptions
 
         Dim tmpNod As TreeNode
         Dim node_program As TreeNode
-        Dim node_startup As TreeNode
-        Dim node_filesizes As TreeNode
+        Dim cur_node As TreeNode
         Dim tmpStr As String
         Dim values() As Object
 
@@ -332,12 +330,12 @@ Err_SaveJobProperties:
         With fMainForm.tvConfigSettings.Nodes
             .Clear()
             ReadXMLFile(fname, fMainForm.tvConfigSettings.Nodes)
-            ' Item(0) raises when nothing was read, which also sends control to the handler.
+            ' When nothing was read, FirstNode is Nothing and the .Text test below raises, sending control to the handler.
             tmpNod = .Item(0).FirstNode
 
             ' node should be a config node
             If tmpNod.Text <> "config" Then
-                GoTo Err_LoadJobProperties
+                GoTo Err_LoadGUIOptions
             End If
 
             ' get default startup mode
@@ -345,8 +343,8 @@ Err_SaveJobProperties:
             ' If program or startup is missing, these lookups give Nothing, GetTreeValue returns
             ' "" and the mode falls to choose; the .Parent step below then raises and lands in the
             ' handler.
-            tmpStr = "startup" : node_startup = ChooseTreeChild(tmpStr, fMainForm.tvConfigSettings.Nodes, node_program)
-            tmpStr = "guimode" : tmpStr = LCase(GetTreeValue(tmpStr, fMainForm.tvConfigSettings.Nodes, node_startup))
+            tmpStr = "startup" : cur_node = ChooseTreeChild(tmpStr, fMainForm.tvConfigSettings.Nodes, node_program)
+            tmpStr = "guimode" : tmpStr = LCase(GetTreeValue(tmpStr, fMainForm.tvConfigSettings.Nodes, cur_node))
             If tmpStr = "quickrun" Then
                 UISettings.startupGUIMode = StartupModeSpecifier.STARTMODE_QUICKRUN
                 UISettings.useQuickRun = True
@@ -359,75 +357,75 @@ Err_SaveJobProperties:
             End If
             ' Steps back to the program node, the parent for the watchedfolders and notices
             ' lookups.
-            node_startup = node_startup.Parent
+            cur_node = cur_node.Parent
 
             ' get whether we should show existing watched folders or not
             tmpStr = "watchedfolders"
             ' watchedfolders is optional: when absent, showExistingWatchedFolders keeps its
             ' current value and the file is still accepted.
-            If Not ChooseTreeChild(tmpStr, fMainForm.tvConfigSettings.Nodes, node_startup) Is Nothing Then
-                tmpStr = "watchedfolders" : node_startup = ChooseTreeChild(tmpStr, fMainForm.tvConfigSettings.Nodes, node_startup)
+            If Not ChooseTreeChild(tmpStr, fMainForm.tvConfigSettings.Nodes, cur_node) Is Nothing Then
+                tmpStr = "watchedfolders" : cur_node = ChooseTreeChild(tmpStr, fMainForm.tvConfigSettings.Nodes, cur_node)
                 With UISettings
-                    tmpStr = "showexisting" : .showExistingWatchedFolders = CBool(GetTreeValue(tmpStr, fMainForm.tvConfigSettings.Nodes, node_startup))
+                    tmpStr = "showexisting" : .showExistingWatchedFolders = CBool(GetTreeValue(tmpStr, fMainForm.tvConfigSettings.Nodes, cur_node))
                 End With
-                node_startup = node_startup.Parent
+                cur_node = cur_node.Parent
             End If
 
             ' get notice options
-            tmpStr = "notices" : node_startup = ChooseTreeChild(tmpStr, fMainForm.tvConfigSettings.Nodes, node_startup)
+            tmpStr = "notices" : cur_node = ChooseTreeChild(tmpStr, fMainForm.tvConfigSettings.Nodes, cur_node)
             With UISettings
                 ' Unlike watchedfolders, a missing notices group or value gives "", and CBool("")
                 ' raises, so the whole file is deleted and defaults are restored.
-                tmpStr = "streammerge" : .warnOnStreamMerge = CBool(GetTreeValue(tmpStr, fMainForm.tvConfigSettings.Nodes, node_startup))
+                tmpStr = "streammerge" : .warnOnStreamMerge = CBool(GetTreeValue(tmpStr, fMainForm.tvConfigSettings.Nodes, cur_node))
             End With
-            node_startup = node_startup.Parent
+            cur_node = cur_node.Parent
 
             ' get sticky value options
-            tmpStr = "stickyoptions" : node_startup = ChooseTreeChild(tmpStr, fMainForm.tvConfigSettings.Nodes, node_program)
+            tmpStr = "stickyoptions" : cur_node = ChooseTreeChild(tmpStr, fMainForm.tvConfigSettings.Nodes, node_program)
             With StickyOptions
                 ' Each sticky value must be present and read as a Boolean; a missing or
                 ' non-Boolean value raises and resets everything to defaults, including values
                 ' already read above.
-                tmpStr = "autosave" : .autoSave = CBool(GetTreeValue(tmpStr, fMainForm.tvConfigSettings.Nodes, node_startup))
-                tmpStr = "compression" : .saveCompressionOptions = CBool(GetTreeValue(tmpStr, fMainForm.tvConfigSettings.Nodes, node_startup))
-                tmpStr = "docfeatures" : .saveDocFeatures = CBool(GetTreeValue(tmpStr, fMainForm.tvConfigSettings.Nodes, node_startup))
-                tmpStr = "annotations" : .saveAnnotations = CBool(GetTreeValue(tmpStr, fMainForm.tvConfigSettings.Nodes, node_startup))
-                tmpStr = "security" : .saveSecuritySettings = CBool(GetTreeValue(tmpStr, fMainForm.tvConfigSettings.Nodes, node_startup))
-                tmpStr = "doclist" : .saveDocList = CBool(GetTreeValue(tmpStr, fMainForm.tvConfigSettings.Nodes, node_startup))
-                tmpStr = "logging" : .saveLoggingOptions = CBool(GetTreeValue(tmpStr, fMainForm.tvConfigSettings.Nodes, node_startup))
-                tmpStr = "uisettings" : .saveUIOptions = CBool(GetTreeValue(tmpStr, fMainForm.tvConfigSettings.Nodes, node_startup))
+                tmpStr = "autosave" : .autoSave = CBool(GetTreeValue(tmpStr, fMainForm.tvConfigSettings.Nodes, cur_node))
+                tmpStr = "compression" : .saveCompressionOptions = CBool(GetTreeValue(tmpStr, fMainForm.tvConfigSettings.Nodes, cur_node))
+                tmpStr = "docfeatures" : .saveDocFeatures = CBool(GetTreeValue(tmpStr, fMainForm.tvConfigSettings.Nodes, cur_node))
+                tmpStr = "annotations" : .saveAnnotations = CBool(GetTreeValue(tmpStr, fMainForm.tvConfigSettings.Nodes, cur_node))
+                tmpStr = "security" : .saveSecuritySettings = CBool(GetTreeValue(tmpStr, fMainForm.tvConfigSettings.Nodes, cur_node))
+                tmpStr = "doclist" : .saveDocList = CBool(GetTreeValue(tmpStr, fMainForm.tvConfigSettings.Nodes, cur_node))
+                tmpStr = "logging" : .saveLoggingOptions = CBool(GetTreeValue(tmpStr, fMainForm.tvConfigSettings.Nodes, cur_node))
+                tmpStr = "uisettings" : .saveUIOptions = CBool(GetTreeValue(tmpStr, fMainForm.tvConfigSettings.Nodes, cur_node))
             End With
-            node_startup = node_startup.Parent
+            cur_node = cur_node.Parent
 
             ' Two steps up: stickyoptions, then program, then config. The text check confirms the
             ' file had the expected nesting.
-            node_startup = node_startup.Parent
+            cur_node = cur_node.Parent
 
-            If node_startup.Text <> "config" Then
-                GoTo Err_LoadJobProperties
+            If cur_node.Text <> "config" Then
+                GoTo Err_LoadGUIOptions
             End If
 
             ' settings kept from job to job, the groups SaveGUIOptions wrote for the ticked boxes
             values = {CompressionOptions, CImageProcessingOptions, OutputSettings, OCROptions, CompressionFormats}
-            If GetXMLTreeGroup("compression", "options imageprocessing output ocr formats", fMainForm.tvConfigSettings.Nodes, node_startup, values) Then CompressionOptions = values(0) : CImageProcessingOptions = values(1) : OutputSettings = values(2) : OCROptions = values(3) : CompressionFormats = values(4)
+            If GetXMLTreeGroup("compression", "options imageprocessing output ocr formats", fMainForm.tvConfigSettings.Nodes, cur_node, values) Then CompressionOptions = values(0) : CImageProcessingOptions = values(1) : OutputSettings = values(2) : OCROptions = values(3) : CompressionFormats = values(4)
             values = {DocumentFeatures}
-            If GetXMLTreeGroup("docfeatures", "features", fMainForm.tvConfigSettings.Nodes, node_startup, values) Then DocumentFeatures = values(0)
+            If GetXMLTreeGroup("docfeatures", "features", fMainForm.tvConfigSettings.Nodes, cur_node, values) Then DocumentFeatures = values(0)
             values = {HeaderAnnotations, FooterAnnotations, StampItems, Watermark}
-            If GetXMLTreeGroup("annotations", "headers footers stamps watermark", fMainForm.tvConfigSettings.Nodes, node_startup, values) Then HeaderAnnotations = values(0) : FooterAnnotations = values(1) : StampItems = values(2) : Watermark = values(3)
+            If GetXMLTreeGroup("annotations", "headers footers stamps watermark", fMainForm.tvConfigSettings.Nodes, cur_node, values) Then HeaderAnnotations = values(0) : FooterAnnotations = values(1) : StampItems = values(2) : Watermark = values(3)
             values = {SecurityOptions}
-            If GetXMLTreeGroup("security", "options", fMainForm.tvConfigSettings.Nodes, node_startup, values) Then SecurityOptions = values(0)
+            If GetXMLTreeGroup("security", "options", fMainForm.tvConfigSettings.Nodes, cur_node, values) Then SecurityOptions = values(0)
             values = {frmExplorer.txtSrcPath.Text, frmExplorer.txtDestPath.Text}
-            If GetXMLTreeGroup("doclist", "source destination", fMainForm.tvConfigSettings.Nodes, node_startup, values) Then frmExplorer.txtSrcPath.Text = values(0) : frmExplorer.txtDestPath.Text = values(1)
+            If GetXMLTreeGroup("doclist", "source destination", fMainForm.tvConfigSettings.Nodes, cur_node, values) Then frmExplorer.txtSrcPath.Text = values(0) : frmExplorer.txtDestPath.Text = values(1)
             values = {LogFiles}
-            If GetXMLTreeGroup("logging", "logfiles", fMainForm.tvConfigSettings.Nodes, node_startup, values) Then LogFiles = values(0)
+            If GetXMLTreeGroup("logging", "logfiles", fMainForm.tvConfigSettings.Nodes, cur_node, values) Then LogFiles = values(0)
             values = {UISettings.warnOnMRCAutoThreshold, DefaultUnitSystem}
-            If GetXMLTreeGroup("uisettings", "mrcautothreshold units", fMainForm.tvConfigSettings.Nodes, node_startup, values) Then UISettings.warnOnMRCAutoThreshold = values(0) : DefaultUnitSystem = values(1)
+            If GetXMLTreeGroup("uisettings", "mrcautothreshold units", fMainForm.tvConfigSettings.Nodes, cur_node, values) Then UISettings.warnOnMRCAutoThreshold = values(0) : DefaultUnitSystem = values(1)
 
         End With
 
         Exit Sub
 
-Err_LoadJobProperties:
+Err_LoadGUIOptions:
         ' ------------------------------------------------------------------- '
         ' ------------------- Error parsing config.xml -------------------- '
         ' ------------------------------------------------------------------- '

@@ -9,72 +9,70 @@ Partial Module SettingsParserModule
             ReadXMLFile = False
             Exit Function
         End If
-        Dim fnum As New IO.StreamReader(fname)
+        Dim reader As New IO.StreamReader(fname)
         ' A read that throws ends as a failed read too, so the file is closed.
         On Error GoTo Close_Err
 
         ' The tree is cleared before parsing, so a failed read leaves the nodes built so far.
         tree.Clear()
 
-        Dim b As String = ""
-        Dim t As String
-        Dim s As String
+        Dim tagName As String
+        Dim line As String
         Dim more As String
-        Dim n As TreeNode
+        Dim curNode As TreeNode
         Dim iClose As Short
         Dim iOpen As Short
-        Dim r As String
-        n = tree.Add("root")
-        While fnum.EndOfStream = False
+        Dim valueText As String
+        curNode = tree.Add("root")
+        While reader.EndOfStream = False
 
-            s = fnum.ReadLine
-            s = TrimWhitespace(s)
-            If s = "" Then Continue While
+            line = reader.ReadLine
+            line = TrimWhitespace(line)
+            If line = "" Then Continue While
             ' Every non-blank line must start with a tag.
-            If Left(s, 1) <> "<" Then GoTo Close_Err
-            iClose = InStr(2, s, ">", CompareMethod.Text)
+            If Left(line, 1) <> "<" Then GoTo Close_Err
+            iClose = InStr(2, line, ">", CompareMethod.Text)
             If iClose = 0 Then GoTo Close_Err
-            t = Mid(s, 2, iClose - 2)
-            If t = "" Then GoTo Close_Err
-            If Left(t, 1) = "/" Then
-                If n Is Nothing Then GoTo Close_Err
-                t = Mid(t, 2)
-                If t = n.Text Then
-                    n = n.Parent
+            tagName = Mid(line, 2, iClose - 2)
+            If tagName = "" Then GoTo Close_Err
+            If Left(tagName, 1) = "/" Then
+                If curNode Is Nothing Then GoTo Close_Err
+                tagName = Mid(tagName, 2)
+                If tagName = curNode.Text Then
+                    curNode = curNode.Parent
                 Else
                     GoTo Close_Err
                 End If
             Else
-                n = n.Nodes.Add(t)
-                If iClose < Len(s) Then
+                curNode = curNode.Nodes.Add(tagName)
+                If iClose < Len(line) Then
                     While True
                         ' A value may span several lines. Non-empty continuation lines are joined
                         ' with CrLf until a "<" appears, and reaching end of file first fails.
-                        iOpen = InStr(iClose + 1, s, "<", CompareMethod.Text)
+                        iOpen = InStr(iClose + 1, line, "<", CompareMethod.Text)
                         If iOpen = 0 Then
-                            If fnum.EndOfStream Then GoTo Close_Err
-                            more = fnum.ReadLine
+                            If reader.EndOfStream Then GoTo Close_Err
+                            more = reader.ReadLine
                             more = TrimWhitespace(more)
                             If more <> "" Then
-                                s = s & vbCrLf & more
+                                line = line & vbCrLf & more
                             End If
                         Else
                             Exit While
                         End If
                     End While
                     ' The trimmed value becomes a child of its tag node.
-                    r = Trim(Mid(s, iClose + 1, iOpen - 1 - iClose))    'get tag data 
-                    n.Nodes.Add(r)
-                    n.Tag = "VALUE" ' as AddXMLTreeValue marks it, so the tree can be written again
-                    iClose = InStr(iOpen + 1, s, ">", CompareMethod.Text)
+                    valueText = Trim(Mid(line, iClose + 1, iOpen - 1 - iClose))    'get tag data 
+                    curNode.Nodes.Add(valueText)
+                    curNode.Tag = "VALUE" ' as AddXMLTreeValue marks it, so the tree can be written again
+                    iClose = InStr(iOpen + 1, line, ">", CompareMethod.Text)
                     ' The closing tag must end the line, so any text after it fails.
-                    If iClose = 0 Or iClose <> Len(s) Then GoTo Close_Err
-                    t = Mid(s, iOpen + 1, iClose - 1 - iOpen) ' get item name
-                    If Left(t, 1) <> "/" Then GoTo Close_Err
-                    t = Mid(t, 2)
-                    If t = n.Text Then
-                        n = n.Parent
-                        b = n.FullPath
+                    If iClose = 0 Or iClose <> Len(line) Then GoTo Close_Err
+                    tagName = Mid(line, iOpen + 1, iClose - 1 - iOpen) ' get item name
+                    If Left(tagName, 1) <> "/" Then GoTo Close_Err
+                    tagName = Mid(tagName, 2)
+                    If tagName = curNode.Text Then
+                        curNode = curNode.Parent
                     Else
                         GoTo Close_Err
                     End If
@@ -82,13 +80,13 @@ Partial Module SettingsParserModule
             End If
         End While
         ' Tags are balanced only when the walk has returned to the synthetic root node.
-        If n.FullPath = "root" Then
-            fnum.Close()
+        If curNode.FullPath = "root" Then
+            reader.Close()
             Return True
         End If
 Close_Err:
 
-        fnum.Close()
+        reader.Close()
         Return False
     End Function
 
