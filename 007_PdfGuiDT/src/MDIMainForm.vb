@@ -242,7 +242,7 @@ Public Class MDIMainForm
     End Sub
 
     Private Sub mnuViewLayout_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuViewLayout.Click
-        Dim frm As New Form1
+        Dim frm As New LayoutFiguresForm
         frm.Show(Me)
     End Sub
 

@@ -1,6 +1,6 @@
 Imports PdfCGuiPanel
 Imports System.Windows.Forms
-Public Class Form1
+Public Class LayoutFiguresForm
     Public Sub New()
         InitializeComponent()
     End Sub
@@ -9,7 +9,7 @@ Public Class Form1
         Me.Close()
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub LayoutFiguresForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ReloadDimensions()
         ' Setting SelectedIndex raises SelectedIndexChanged, so on load every guide button takes
         ' button 0's layout. The index can stand for the ImageLayout value because the list items

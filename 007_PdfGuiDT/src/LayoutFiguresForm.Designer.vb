@@ -1,4 +1,4 @@
-Partial Class Form1
+Partial Class LayoutFiguresForm
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.
@@ -297,7 +297,7 @@ Partial Class Form1
         Me.LogFilesToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
         Me.LogFilesToolStripMenuItem.Text = "Log Files..."
         '
-        'Form1
+        'LayoutFiguresForm
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.BackColor = System.Drawing.Color.LightBlue
@@ -328,7 +328,7 @@ Partial Class Form1
         Me.Controls.Add(Me.btnClose)
         Me.Controls.Add(Me.MenuStrip1)
         Me.MainMenuStrip = Me.MenuStrip1
-        Me.Name = "Form1"
+        Me.Name = "LayoutFiguresForm"
         Me.Text = "Form1"
         Me.TopMost = True
         Me.MenuStrip1.ResumeLayout(False)
