@@ -15,7 +15,7 @@ Module HelpDisplayer
             strHelpPage = "gui_overview.html"
         ElseIf fMainForm.childForm.Name = "QuickRunForm" Then
             ' Only steps 1 to 4 have a page; any other step leaves the page empty.
-            Select Case frmQuickRun1.currentStep
+            Select Case frmQuickRun.currentStep
                 Case 1
                     strHelpPage = "quickrun_startup.html"
                 Case 2

@@ -51,7 +51,7 @@ Friend Module MainModule
     Public fMainForm As MDIMainForm
     Public frmSplash As SplashForm
     Public frmStartup As StartupForm
-    Public frmQuickRun1 As QuickRunForm
+    Public frmQuickRun As QuickRunForm
     Public frmExplorer As ExplorerFormDT
     Public frmProgress As CompressionProgressForm
     ''' <summary>The walkthrough panels of the current job, in order, from 0.</summary>
@@ -72,8 +72,6 @@ Friend Module MainModule
     Public frmDecompImageProc As DecompImageProcForm
     Public frmDecompSecurity As DecompSecurityForm
     Public frmJobChecklist As JobChecklistForm
-
-    Public Const MAX_PATH As Integer = 260
 
     Private Const PRODUCT_KEY As String = "Software\SolneLin Technologies\PdfCompressor DeskTop"
 
@@ -181,7 +179,7 @@ Friend Module MainModule
         DecompressionOptions.rasterization.dpi = -1
 
         frmStartup = New StartupForm
-        frmQuickRun1 = New QuickRunForm
+        frmQuickRun = New QuickRunForm
         ' the walkthrough panels; MDIMainForm.BuildWalkthrough puts a job's panels in order
         frmOutputOptions = New OutputOptionsForm
         frmImageProc = New ImageProcForm

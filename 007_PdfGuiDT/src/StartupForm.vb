@@ -89,9 +89,9 @@ Class StartupForm
 
         End If
 
-        fMainForm.childForm = frmQuickRun1
+        fMainForm.childForm = frmQuickRun
         fMainForm.EnableToolbar(False)  ' added 4.0
-        frmQuickRun1.Initialize()
+        frmQuickRun.Initialize()
         fMainForm.DoChildLayout()
 
         Dim Loc As Point = fMainForm.childForm.Location

@@ -53,13 +53,13 @@ Public Class FolderJobTests
         InMainWindow(
             Sub()
                 frmStartup.btnQuickRun.PerformClick()
-                frmQuickRun1.optDecompress.Checked = True
-                frmQuickRun1.btnNext.PerformClick()
+                frmQuickRun.optDecompress.Checked = True
+                frmQuickRun.btnNext.PerformClick()
                 frmExplorer.txtSrcPath.Text = src
                 frmExplorer.txtDestPath.Text = dest
-                frmQuickRun1.btnNext.PerformClick()
-                frmQuickRun1.btnNext.PerformClick()
-                frmQuickRun1.btnRun.PerformClick()
+                frmQuickRun.btnNext.PerformClick()
+                frmQuickRun.btnNext.PerformClick()
+                frmQuickRun.btnRun.PerformClick()
                 Assert.Equal("Completed", WaitForJob().lblStatus.Text)
                 Assert.Equal(New String() {"a.tif", "b.tif"}, Directory.GetFiles(dest).Select(AddressOf Path.GetFileName).OrderBy(Function(n) n).ToArray())
                 For Each n As String In {"a", "b"}
@@ -69,7 +69,7 @@ Public Class FolderJobTests
                 Next
 
                 frmExplorer.txtSrcPath.Text = dest
-                frmQuickRun1.btnRun.PerformClick()
+                frmQuickRun.btnRun.PerformClick()
                 Assert.Equal(PdfGuiDT.My.Resources.Resources.S_NOTHING_TO_PROCESS, WaitForJob().lblStatus.Text)
             End Sub)
     End Sub

@@ -38,8 +38,8 @@ Public Class GuiStartTests
 
                         frmStartup.chkDontAsk.Checked = True
                         frmStartup.btnQuickRun.PerformClick()
-                        Assert.Same(frmQuickRun1, fMainForm.childForm)
-                        Assert.True(frmQuickRun1.Visible)
+                        Assert.Same(frmQuickRun, fMainForm.childForm)
+                        Assert.True(frmQuickRun.Visible)
                         Assert.Equal(0, fMainForm.cbJobType.SelectedIndex)
                         Assert.Equal(PdfGUIConstants.StartupModeSpecifier.STARTMODE_QUICKRUN, UISettings.startupGUIMode)
                     End Sub,
@@ -49,11 +49,11 @@ Public Class GuiStartTests
                 ' Closing saved the options; the next start reads them and skips the chooser.
                 Assert.True(IO.File.Exists(GUIOptionsFile()))
                 UISettings.startupGUIMode = PdfGUIConstants.StartupModeSpecifier.STARTMODE_CHOOSE
-                frmQuickRun1 = Nothing
+                frmQuickRun = Nothing
                 GuiThread.WhenRunning(
                     Sub()
                         Assert.Equal(PdfGUIConstants.StartupModeSpecifier.STARTMODE_QUICKRUN, UISettings.startupGUIMode)
-                        Assert.Same(frmQuickRun1, fMainForm.childForm)
+                        Assert.Same(frmQuickRun, fMainForm.childForm)
                         Assert.False(frmStartup.Visible)
                     End Sub,
                     Sub() fMainForm.Close(),

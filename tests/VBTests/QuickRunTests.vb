@@ -19,7 +19,7 @@ Public Class QuickRunTests
                 MainModule.szMainRegKey = regKey
                 UISettings.operationType = PdfGUIConstants.OperationTypeSpecifier.ACTION_COMPRESS
                 frmStartup.btnQuickRun.PerformClick()
-                Assert.Same(frmQuickRun1, fMainForm.childForm)
+                Assert.Same(frmQuickRun, fMainForm.childForm)
                 body()
             End Sub)
     End Sub
@@ -27,17 +27,17 @@ Public Class QuickRunTests
 
     ' Step 1 (compress or decompress), then step 2 with the source file.
     Private Sub ChooseFile(ByVal decompress As Boolean, ByVal source As String)
-        If decompress Then frmQuickRun1.optDecompress.Checked = True Else frmQuickRun1.optCompress.Checked = True
-        frmQuickRun1.btnNext.PerformClick()
+        If decompress Then frmQuickRun.optDecompress.Checked = True Else frmQuickRun.optCompress.Checked = True
+        frmQuickRun.btnNext.PerformClick()
         frmExplorer.txtSrcPath.Text = source
     End Sub
 
     ' Steps 3 and 4, Run, and the progress window until its OK button is enabled.
     Private Function RunJob() As CompressionProgressForm
-        frmQuickRun1.btnNext.PerformClick()
-        frmQuickRun1.btnNext.PerformClick()
-        Assert.Equal(4, frmQuickRun1.currentStep)
-        frmQuickRun1.btnRun.PerformClick()
+        frmQuickRun.btnNext.PerformClick()
+        frmQuickRun.btnNext.PerformClick()
+        Assert.Equal(4, frmQuickRun.currentStep)
+        frmQuickRun.btnRun.PerformClick()
         Return WaitForJob()
     End Function
 
@@ -73,8 +73,8 @@ Public Class QuickRunTests
                 frmProgress.btnOK.PerformClick()
 
                 ' JPEG holds one page, so choosing it forces split: one file a page.
-                frmQuickRun1.btnBack.PerformClick()
-                frmQuickRun1.btnBack.PerformClick()
+                frmQuickRun.btnBack.PerformClick()
+                frmQuickRun.btnBack.PerformClick()
                 frmExplorer.cbOutputFormat.SelectedIndex = 2
                 Assert.True(frmExplorer.chkSplit.Checked)
                 Assert.Equal("Completed", RunJob().lblStatus.Text)
@@ -91,8 +91,8 @@ Public Class QuickRunTests
     Public Sub QuickRun_FormatChosenBeforeTheFileStillSplits()
         InQuickRun(
             Sub()
-                frmQuickRun1.optDecompress.Checked = True
-                frmQuickRun1.btnNext.PerformClick()
+                frmQuickRun.optDecompress.Checked = True
+                frmQuickRun.btnNext.PerformClick()
                 frmExplorer.cbOutputFormat.SelectedIndex = 7
                 frmExplorer.txtSrcPath.Text = MakePdf(dir, "two.pdf", 2)
                 Assert.Equal(Path.Combine(dir, "two.png"), frmExplorer.txtDestPath.Text)

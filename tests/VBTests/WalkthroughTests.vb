@@ -192,7 +192,7 @@ Public Class WalkthroughTests
 
                 ' Quick Run in the job type list leaves the walkthrough
                 main.cbJobType.SelectedIndex = 0
-                Assert.Same(frmQuickRun1, main.childForm)
+                Assert.Same(frmQuickRun, main.childForm)
                 Assert.False(main.picLeftMain.Visible)
                 Assert.False(main.btnNext.Visible)
                 Assert.False(main.mnuRunStart.Enabled)
